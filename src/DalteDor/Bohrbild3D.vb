@@ -1,7 +1,7 @@
 Imports BricscadDb
 Imports BricscadApp
 
-Namespace DalteDor
+Namespace ZendeRo_Win_25
 Public Class Bohrbild3D
     Public Const Key As String = "3_BB"
     ''' <summary>
@@ -233,7 +233,7 @@ Public Class Bohrbild3D
         Dim ob As Short
         Dim uv As Short
         Dim KürzenOB As Short
-        Dim Dateien As IO.ObjectModel.ReadOnlyCollection(Of String)
+        Dim Dateien As System.Collections.ObjectModel.ReadOnlyCollection(Of String)
 
         Try
             ListeErstellen.Items.Clear()

@@ -1,6 +1,5 @@
-Namespace DalteDor
+Namespace ZendeRo_Win_25
 Partial Friend Class CAD
-    Private Shared WithEvents BcadEventsLisp As BricscadApp.AcadApplication
 
     Public Shared Function ASK_MaßstabLesen(ByVal Elemet As BricscadDb.AcadEntity) As Object
         Dim XDatTyp, XDaten

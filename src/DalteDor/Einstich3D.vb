@@ -1,4 +1,4 @@
-Namespace DalteDor
+Namespace ZendeRo_Win_25
 ''' <summary>
 ''' Dialog for 3D circlip grooves. W=1 is the outer groove with the DIN471 lists, and W=2 is the
 ''' inner groove with the DIN472 lists. Settings are kept under Key and "O_EI".

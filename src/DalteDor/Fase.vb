@@ -1,4 +1,4 @@
-Namespace DalteDor
+Namespace ZendeRo_Win_25
 Public Class Fase
 	Public Const Key As String = "Z_FA"
 	Public aktuall As Boolean
@@ -104,7 +104,7 @@ Public Class Fase
 		mnuTsErw.Checked = CType(Lesen(Key, "TsErw"), Boolean)
 		mnuTsFix.Checked = CType(Lesen(Key, "TsFix"), Boolean)
 
-		Anpassen(Me, Key, 1)
+		Fenster.Anpassen(Me, Key, 1)
 		aktuall = True
 	End Sub
 	Private Sub Text_HelpButtonClicked(ByVal sender As Object, ByVal e As System.ComponentModel.CancelEventArgs) Handles MyBase.HelpButtonClicked
@@ -114,14 +114,14 @@ Public Class Fase
 		ZoomBildAnzeigen(CStr(InfoBild.Tag), InfoBild.BackColor, Nothing)
 	End Sub
 	Private Sub Übersicht_FormClosed(ByVal sender As Object, ByVal e As System.Windows.Forms.FormClosedEventArgs) Handles MyBase.FormClosed
-		WennMöglichSchließen(Me)
+		Fenster.WennMöglichSchließen(Me)
 	End Sub
 	Private Sub ESC_Click(sender As Object, e As EventArgs) Handles ESC.Click
 		' While mnuTsFix is checked, Escape does not close the dialog.
 		If mnuTsFix.Checked = False Then Close()
 	End Sub
 	Private Sub Form_Move(sender As Object, e As EventArgs) Handles Me.Move
-		If aktuall Then Schieben(Me)
+		If aktuall Then Fenster.Schieben(Me)
 	End Sub
 #Region "Wahl Datei"
 	Private Sub Wahl_MouseDoubleClick(sender As Object, e As System.Windows.Forms.MouseEventArgs) Handles Wahl.MouseDoubleClick
@@ -249,12 +249,12 @@ Public Class Fase
 	Private Sub mnuTsErw_Click(ByVal sender As Object, ByVal e As EventArgs) Handles mnuTsErw.Click
 		If aktuall Then
 			Schreiben(Key, "TsErw", mnuTsErw.Checked)
-			Anpassen(Me, Key, 1)
+			Fenster.Anpassen(Me, Key, 1)
 		End If
 	End Sub
 	Private Sub mnuTsFix_Click(sender As Object, e As EventArgs) Handles mnuTsFix.Click
 		Schreiben(Key, "TsFix", mnuTsFix.Checked)
-		Anpassen(Me, Key, 1)
+		Fenster.Anpassen(Me, Key, 1)
 	End Sub
 	Private Sub mnuTsOK_Click(ByVal sender As Object, ByVal e As EventArgs) Handles mnuTsOK0.Click
 		OK(False)
@@ -278,7 +278,7 @@ Public Class Fase
 		' If Start fails, nothing has been changed yet.
 		If Start(True, True, Nothing) = False Then Exit Sub
 
-		EinAus(Me, False, True)
+		Fenster.EinAus(Me, False, True)
 
 		Dim Wahl As Short = CInt(Lesen(Key, "Wahl"))
 		Dim AbWahl As Short = CInt(Lesen(Key, "ABWAHL"))
@@ -373,12 +373,12 @@ Public Class Fase
 		StatusAnzeige("", False, True)
 		AltParameterSetzen()
 		BksSetzen()
-		EinAus(Me, True, True)
+		Fenster.EinAus(Me, True, True)
 		ZurückEnde()
 	End Sub
 #End Region
 	Private Sub FormVordergrund(sender As Object, e As EventArgs) Handles Me.MouseMove, mnuTS.MouseMove, Wahl.MouseMove, Wahl1.MouseMove, Wahl2.MouseMove, Wahl3.MouseMove, Wahl4.MouseMove, Wahl5.MouseMove, Wahl6.MouseMove, Wahl6.MouseMove, Wahl8.MouseMove, mnuTsFix.MouseMove, mnuTsAus.MouseMove, mnuTsHilf.MouseMove, mnuTsMin.MouseMove, mnuTsOK1.MouseMove, mnuTsOK0.MouseMove, mnuTsErw.MouseMove
-		InVordergrund(Me, ContainsFocus)
+		Fenster.InVordergrund(Me, ContainsFocus)
 	End Sub
 End Class
 End Namespace

@@ -1,4 +1,4 @@
-Namespace DalteDor
+Namespace ZendeRo_Win_25
 Partial Friend Class Gewinde
     Inherits System.Windows.Forms.Form
 

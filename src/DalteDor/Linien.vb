@@ -3,7 +3,7 @@ Imports System.Runtime.InteropServices.Marshal
 Imports BricscadApp
 Imports BricscadDb
 
-Namespace DalteDor
+Namespace ZendeRo_Win_25
 ''' <summary>
 ''' Dialog for the centre-line, light-edge, break-line and section-line variants and for LTSCALE and
 ''' the per-object linetype scale. All its own settings persist in the registry under Key.

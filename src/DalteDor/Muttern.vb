@@ -3,7 +3,7 @@ Option Explicit On
 
 Imports System.ComponentModel
 
-Namespace DalteDor
+Namespace ZendeRo_Win_25
 ''' <summary>
 ''' Dialog for choosing a nut norm, view and size, and for drawing it into the drawing as a block.
 ''' </summary>

@@ -1,4 +1,4 @@
-Namespace DalteDor
+Namespace ZendeRo_Win_25
 Partial Class NutenTaschen3D
     Inherits System.Windows.Forms.Form
 

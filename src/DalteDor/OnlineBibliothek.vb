@@ -3,9 +3,9 @@ Imports System.IO
 Imports Renci.SshNet.Sftp
 Imports System.Windows.Forms.TreeNode
 Imports System.Drawing.Color
-Imports DalteDor.Strato
+Imports ZendeRo_Win_25.Strato
 
-Namespace DalteDor
+Namespace ZendeRo_Win_25
 ''' <summary>
 ''' Dialog that lists one remote drawing library as a checkable tree and copies the checked folders
 ''' and drawings into the local data folder of the calling module. Folder nodes carry the remote
@@ -217,10 +217,10 @@ Public Class OnlineBibliothek
                 End Try
 
             Else
-                FehlerAnzeige(Sp.OB(20) & vbCrLf & vbCrLf & Sp.OB(21), "I", "", Me, 410, 170, ContentAlignment.MiddleCenter)
+                Meldung.FehlerAnzeige(Sp.OB(20) & vbCrLf & vbCrLf & Sp.OB(21), "I", "", Me, 410, 170, ContentAlignment.MiddleCenter)
             End If
         Else
-            FehlerAnzeige(Sp.OB(22) & vbCrLf & vbCrLf & Sp.OB(23), "I", "", Me, 410, 170, ContentAlignment.MiddleCenter)
+            Meldung.FehlerAnzeige(Sp.OB(22) & vbCrLf & vbCrLf & Sp.OB(23), "I", "", Me, 410, 170, ContentAlignment.MiddleCenter)
         End If
 
         ' Set even when the connection or the listing failed, so the tree events work on whatever
@@ -622,7 +622,7 @@ Public Class OnlineBibliothek
     End Sub
 
     Private Sub FormVordergrund(sender As Object, e As EventArgs) Handles SC1.Panel1.MouseMove, SC1.Panel2.MouseMove, L.MouseMove, InfoBild.MouseMove, mnuTS.MouseMove
-        InVordergrund(Me, ContainsFocus)
+        Fenster.InVordergrund(Me, ContainsFocus)
     End Sub
 
     Private Sub OnlineTimer_Tick(sender As Object, e As EventArgs) Handles OnlineTimer.Tick

@@ -1,4 +1,4 @@
-Namespace DalteDor
+Namespace ZendeRo_Win_25
 Public Class Radius
     Public Const Key As String = "Z_RA"
 
@@ -75,7 +75,7 @@ Public Class Radius
         mnuTsFix.Checked = CBool(Reg.Lesen(Key, "TsFix"))
 
         AnzeigeAK()
-        Anpassen(Me, Key, 1)
+        Fenster.Anpassen(Me, Key, 1)
         ' Set last so the handlers guarded by aktuall ignore the values loaded above. Otherwise
         ' setting RadiusW and RadiusNull would write back to the registry, and moving the form
         ' would call Schieben.
@@ -91,7 +91,7 @@ Public Class Radius
     End Sub
 
     Private Sub Übersicht_FormClosed(sender As Object, e As FormClosedEventArgs) Handles MyBase.FormClosed
-        WennMöglichSchließen(Me)
+        Fenster.WennMöglichSchließen(Me)
     End Sub
 
     Private Sub ESC_Click(sender As Object, e As EventArgs) Handles ESC.Click
@@ -102,7 +102,7 @@ Public Class Radius
 
     Public aktuall As Boolean
     Private Sub Form_Move(sender As Object, e As EventArgs) Handles Me.Move
-        If aktuall Then Schieben(Me)
+        If aktuall Then Fenster.Schieben(Me)
     End Sub
 
 #Region " WAHL "
@@ -181,13 +181,13 @@ Public Class Radius
     Private Sub mnuTsErw_Click(sender As Object, e As EventArgs) Handles mnuTsErw.Click
         If aktuall Then
             Reg.Schreiben(Key, "TsErw", mnuTsErw.Checked)
-            Anpassen(Me, Key, 1)
+            Fenster.Anpassen(Me, Key, 1)
         End If
     End Sub
 
     Private Sub mnuTsFix_Click(sender As Object, e As EventArgs) Handles mnuTsFix.Click
         Reg.Schreiben(Key, "TsFix", mnuTsFix.Checked)
-        Anpassen(Me, Key, 1)
+        Fenster.Anpassen(Me, Key, 1)
     End Sub
 
     Private Sub mnuTsOK_Click(sender As Object, e As EventArgs) Handles mnuTsOK0.Click
@@ -222,7 +222,7 @@ Public Class Radius
         ' Leaves before the form is disabled or any setting is saved, so nothing needs to be
         ' undone on this path.
         If CAD.Start(True, True, Nothing) = False Then Exit Sub
-        EinAus(Me, False, True)
+        Fenster.EinAus(Me, False, True)
         Wahl = CInt(Reg.Lesen(Key, "Wahl"))
         CAD.ZurückAnfang()
         CAD.StatusAnzeige(Sp.Rad(0), False, True)
@@ -303,12 +303,12 @@ Public Class Radius
         CAD.StatusAnzeige("", False, True)
         CAD.AltParameterSetzen()
         CAD.BksSetzen()
-        EinAus(Me, True, True)
+        Fenster.EinAus(Me, True, True)
         CAD.ZurückEnde()
     End Sub
 
     Private Sub FormVordergrund(sender As Object, e As EventArgs) Handles Me.MouseMove, Wahl.MouseMove, mnuTS.MouseMove, Wahl4.MouseMove, Wahl3.MouseMove, Wahl1.MouseMove, Wahl5.MouseMove, Wahl2.MouseMove, mnuTsOK0.MouseMove, mnuTsHilf.MouseMove, mnuTsFix.MouseMove, mnuTsErw.MouseMove, mnuTsAus.MouseMove, mnuTsMin.MouseMove, Wahl6.MouseMove, mnuTsOK1.MouseMove
-        InVordergrund(Me, ContainsFocus)
+        Fenster.InVordergrund(Me, ContainsFocus)
     End Sub
 
 

@@ -1,6 +1,6 @@
-Imports DalteDor.Definitionen
+Imports ZendeRo_Win_25.Definitionen
 
-Namespace DalteDor
+Namespace ZendeRo_Win_25
 Public Class Sicherungsringe
     Public Const Key As String = "M_SR"
     ''' <summary>

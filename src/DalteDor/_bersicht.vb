@@ -1,4 +1,4 @@
-Namespace DalteDor
+Namespace ZendeRo_Win_25
 Partial Public Class Übersicht
     Inherits System.Windows.Forms.Form
 
@@ -6,98 +6,6 @@ Partial Public Class Übersicht
     ''' Settings section for every Reg read and write in this form, covering both the button and
     ''' group flags and the icon size IG.
     ''' </summary>
-    Public Const Key As String = "UE"
-    Public aktuall As Boolean
-
-    Friend WithEvents mnuÜbersicht As ToolStrip
-    Friend WithEvents mnuZ_Bohrung As ToolStripButton
-    Friend WithEvents mnuZ_Gewinde As ToolStripButton
-    Friend WithEvents mnuZ_Nuten As ToolStripButton
-    Friend WithEvents mnuZ_Senkungen As ToolStripButton
-    Friend WithEvents mnuZ_Einstiche As ToolStripButton
-    Friend WithEvents mnuV_Pos As ToolStripButton
-    Friend WithEvents mnuS_OFZ As ToolStripButton
-    Friend WithEvents mnuS_TEXT As ToolStripButton
-    Friend WithEvents mnuS_FLT As ToolStripButton
-    Friend WithEvents mnuS_SCHweisszeichen As ToolStripButton
-    Friend WithEvents mnuB_Toleranz As ToolStripButton
-    Friend WithEvents mnuM_GeStift As ToolStripButton
-    Friend WithEvents mnuM_Scheibe As ToolStripButton
-    Friend WithEvents mnuM_Mutter As ToolStripButton
-    Friend WithEvents mnuM_Zylinderschraube As ToolStripButton
-    Friend WithEvents mnuM_Sechskantschraube As ToolStripButton
-    Friend WithEvents mnuM_Sicherungsringe As ToolStripButton
-    Friend WithEvents mnuM_Feder As ToolStripButton
-    Friend WithEvents mnuM_Profil As ToolStripButton
-    Friend WithEvents mnuV_Neu As ToolStripButton
-    Friend WithEvents mnuV_Rahmen As ToolStripButton
-    Friend WithEvents mnuP_Blockverwaltung As ToolStripButton
-    Friend WithEvents mnuO_Layer As ToolStripButton
-    Friend WithEvents mnuO_Einstellungen As ToolStripButton
-    Friend WithEvents mnuP_TAEM As ToolStripButton
-    Friend WithEvents mnuM_Senkschrauben As ToolStripButton
-    Friend WithEvents mnuP_Stapelverarbeitung As ToolStripButton
-    Friend WithEvents mnuV_Öffnen As ToolStripButton
-    Friend WithEvents mnuP_ElementeRedu As ToolStripButton
-    Friend WithEvents mnuV_STK As ToolStripButton
-    Friend WithEvents mnuM_Kugellager As ToolStripButton
-    Friend WithEvents mnuZ_Mittellinie As ToolStripButton
-    Friend WithEvents mnuM_Bolzen As ToolStripButton
-    Friend WithEvents mnuO_Maßstab As ToolStripButton
-    Friend WithEvents mnuO_RefListe As ToolStripButton
-    Friend WithEvents mnuM_Sicherung As ToolStripButton
-    Friend WithEvents mnuZ_Radius As ToolStripButton
-    Friend WithEvents mnuZ_Fase As ToolStripButton
-    Friend WithEvents L As TreeView
-    Friend WithEvents Timer1 As Timer
-    Friend WithEvents IconGröße As TrackBar
-    Friend WithEvents IconGrößeT As GroupBox
-    Friend WithEvents mnuP_Bohrlochliste As ToolStripButton
-    Friend WithEvents mnuS_Kantensymbol As ToolStripButton
-    Friend WithEvents mnuS_Freistich As ToolStripButton
-    Friend WithEvents mnuS_Rändeln As ToolStripButton
-    Friend WithEvents mnuB_LinearHorVer As ToolStripButton
-    Friend WithEvents mnuB_LinearGedr As ToolStripButton
-    Friend WithEvents mnuB_Radius As ToolStripButton
-    Friend WithEvents mnuB_HalbSchnitt As ToolStripButton
-    Friend WithEvents mnuB_Textbearbeitung As ToolStripButton
-    Friend WithEvents mnuB_Durchmesser As ToolStripButton
-    Friend WithEvents mnuB_Winkel As ToolStripButton
-    Friend WithEvents mnuB_Bogen As ToolStripButton
-    Friend WithEvents mnuB_Weiter As ToolStripButton
-    Friend WithEvents mnuB_Basis As ToolStripButton
-    Friend WithEvents mnuB_Linear3D As ToolStripButton
-    Friend WithEvents mnuB_Radius3D As ToolStripButton
-    Friend WithEvents mnuB_Durchmesser3D As ToolStripButton
-    Friend WithEvents mnuB_Winkel3D As ToolStripButton
-    Friend WithEvents mnuB_Sort As ToolStripButton
-    Friend WithEvents mnuV_Ansicht As ToolStripButton
-    Friend WithEvents mnuS_Zentrierbohrung As ToolStripButton
-    Friend WithEvents mnu3_Bohrung As ToolStripButton
-    Friend WithEvents mnu3_Gewinde As ToolStripButton
-    Friend WithEvents mnu3_NutenTaschen As ToolStripButton
-    Friend WithEvents mnu3_Senkungen As ToolStripButton
-    Friend WithEvents mnu3_Bohrbild As ToolStripButton
-    Friend WithEvents mnu3_Zentrierbohrung As ToolStripButton
-    Friend WithEvents mnu3_Rändeln As ToolStripButton
-    Friend WithEvents mnu3_Freistich As ToolStripButton
-    Friend WithEvents mnu3_Einstich As ToolStripButton
-    Friend WithEvents mnu3_Text As ToolStripButton
-    Friend WithEvents mnu3_GewindeZapfen As ToolStripButton
-    Friend WithEvents mnuV_DatenEditor As ToolStripButton
-    Friend WithEvents mnuO_LayerSeite As ToolStripButton
-    Friend WithEvents mnuM_Zahn As ToolStripButton
-    Friend WithEvents mnu3_GewindeEcht As ToolStripButton
-    Friend WithEvents mnuP_AttListe As ToolStripButton
-    Friend WithEvents mnuP_Design As ToolStripButton
-    Friend WithEvents mnuZ_Schraffur As ToolStripButton
-    Friend WithEvents mnuB_WinkelP As ToolStripButton
-    Friend WithEvents mnuB_ToleranzListe As ToolStripButton
-    Friend WithEvents mnuB_StilPmSetzen As ToolStripButton
-    Friend WithEvents mnuO_EinListe As ToolStripButton
-    Friend WithEvents mnuB_Bruch As ToolStripButton
-    Friend WithEvents mnuB_BruchEntfernen As ToolStripButton
-    Friend WithEvents mnuP_BKS As ToolStripButton
 
     ''' <summary>
     ''' Sets each tool button from its stored flag under Key, then derives each group flag (A_Z_,

@@ -2,7 +2,7 @@ Imports System.ComponentModel
 Imports System.IO
 Imports System.Text
 
-Namespace DalteDor
+Namespace ZendeRo_Win_25
 Public Class mnuEditor
     ''' <summary>
     ''' Registry section for this form's settings. The value names WS, T, L, W and H must match in

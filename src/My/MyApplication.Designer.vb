@@ -13,7 +13,7 @@ Namespace My
 
         <Global.System.Diagnostics.DebuggerStepThroughAttribute()>
         Protected Overrides Sub OnCreateMainForm()
-            Me.MainForm = Global.PmStart
+            Me.MainForm = Global.ZendeRo_Win_25.PmStart
         End Sub
 
     End Class

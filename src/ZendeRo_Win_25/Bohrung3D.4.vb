@@ -1,11 +1,6 @@
 Namespace ZendeRo_Win_25
 Partial Public Class Bohrung3D
     Inherits System.Windows.Forms.Form    'erbt aus forms
-    ''' <summary>
-    ''' Registry section under which this dialog's stored settings, such as the hole type "W", are
-    ''' read.
-    ''' </summary>
-    Public Const Key$ = "3_BO"
 
     ''' <summary>
     ''' Builds the hole type last stored in the registry. The returned ID and the value from

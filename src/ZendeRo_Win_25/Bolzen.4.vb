@@ -24,7 +24,7 @@ Namespace ZendeRo_Win_25
             ZurückAnfang()
 
             ' Maske
-            EinAus(Me, False, True)
+            Fenster.EinAus(Me, False, True)
 
             ' Bks - Sichern - Setzen
             BksSichernWsetzen()
@@ -2489,7 +2489,7 @@ Namespace ZendeRo_Win_25
             ZurückEnde()
 
             ' Maske
-            EinAus(Me, True, True)
+            Fenster.EinAus(Me, True, True)
 
         End Sub
 

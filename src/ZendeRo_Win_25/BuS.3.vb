@@ -221,7 +221,7 @@ Partial Friend Class BuS
         ' A pending cell edit in SNL is committed before the focus handling.
         SNL.EndEdit() 'SNL abschließen
 
-        InVordergrund(Me, Me.ContainsFocus)
+        Fenster.InVordergrund(Me, Me.ContainsFocus)
 
     End Sub
 

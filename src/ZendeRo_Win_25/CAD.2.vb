@@ -74,7 +74,7 @@ Partial Class CAD
         End Try
     End Function
 
-    Public Shared Function Inters(ByVal P As Object, ByVal L1A As Object, ByVal L1E As Object, ByVal W1 As Object, ByVal L2A As Object, ByVal L2E As Object, ByVal W2 As Object, ByVal BerechnungsArt As Short)
+    Public Shared Function Inters(ByVal P As Object, ByVal L1A As Object, Optional ByVal L1E As Object = Nothing, Optional ByVal W1 As Object = Nothing, Optional ByVal L2A As Object = Nothing, Optional ByVal L2E As Object = Nothing, Optional ByVal W2 As Object = Nothing, Optional ByVal BerechnungsArt As Short = 3)
         'Übergabe: einander geschnittende Linien L1 und L2
         Try
             Dim L1 As Object

@@ -316,7 +316,7 @@ Partial Friend Class CAD
             Return -1
         End Try
     End Function
-    Public Shared Function AddDimLinear(P As Array, aP As Short, eP As Short, abstText As Single, ausRicht As String, Text As String) As Object
+    Public Shared Function AddDimLinear(P As Array, aP As Short, eP As Short, abstText As Single, ausRicht As String, Optional Text As String = "") As Object
         Dim p1() As Double
         Dim p2() As Double
         Dim Pkt() As Double

@@ -3,14 +3,14 @@ Option Explicit On
 Imports BricscadApp
 Imports BricscadDb
 Namespace ZendeRo_Win_25
-Partial Module CAD
+Partial Class CAD
 
 
     ''' <summary>
     ''' Draws an angular dimension with its vertex at row mP of P and its arms through rows aP and
     ''' eP. Each row holds x, y, z. Returns Nothing on failure.
     ''' </summary>
-    Public Function AddDimAngular(ByVal P As Array, ByVal aP As Short, ByVal mP As Short, ByVal eP As Short, ByVal abstText As Single, ByVal Text As String) As Object
+    Public Shared Function AddDimAngular(ByVal P As Array, ByVal aP As Short, ByVal mP As Short, ByVal eP As Short, ByVal abstText As Single, Optional ByVal Text As String = "") As Object
         Dim asW As Double
         Dim alpha As Double
         Dim beta As Double
@@ -55,7 +55,7 @@ Partial Module CAD
         End Try
     End Function
 
-    Public Function AddDimArc(ByVal P As Array, ByVal cP As Short, ByVal sP As Short, ByVal eP As Short, ByVal abstText As Single, ByVal Text As String) As Object
+    Public Shared Function AddDimArc(ByVal P As Array, ByVal cP As Short, ByVal sP As Short, ByVal eP As Short, ByVal abstText As Single, ByVal Text As String) As Object
         Dim asW As Double
         Dim LinienInfo(2) As Double
         Dim cP1(2) As Double
@@ -95,7 +95,7 @@ Partial Module CAD
     ''' Saves the current UCS as "AskBuSAlt" and activates "AskBuSWelt", creating either with world
     ''' axes if missing. BksSetzen restores the saved one.
     ''' </summary>
-    Public Sub BksSichernWsetzen()
+    Public Shared Sub BksSichernWsetzen()
         Try
 
             Dim Doc As AcadDocument
@@ -134,7 +134,7 @@ Partial Module CAD
             If Expert Then Call FehlerMeldung("CAD_BksSichernWsetzen")
         End Try
     End Sub
-    Public Sub BksWeltSetzen()
+    Public Shared Sub BksWeltSetzen()
         Dim Doc As AcadDocument
         Dim ZeroPoint3D(2) As Double
         Dim XVektor3D(2) As Double
@@ -157,7 +157,7 @@ Partial Module CAD
         End Try
     End Sub
 
-    Public Sub BksSetzen()
+    Public Shared Sub BksSetzen()
         Try
             ' Needs a prior BksSichernWsetzen. Without "AskBuSAlt", Item throws and the UCS stays
             ' unchanged.
@@ -172,7 +172,7 @@ Partial Module CAD
     ''' registry, deletes the selection and inserts the file in its place; with a path it only
     ''' writes. Returns False on any error.
     ''' </summary>
-    Public Function AddWBlock(Optional ByVal Auswahlsatz As AcadSelectionSet = Nothing, Optional ByVal Anfang As Integer = 0, Optional ByVal Ende As Integer = 0, Optional ByVal WBlockPfad As String = "", Optional ByVal Dateinamen As String = "", Optional ByVal ep() As Double = Nothing, Optional ByVal LayerNullEinfügen As Boolean = True) As Boolean
+    Public Shared Function AddWBlock(Optional ByVal Auswahlsatz As AcadSelectionSet = Nothing, Optional ByVal Anfang As Integer = 0, Optional ByVal Ende As Integer = 0, Optional ByVal WBlockPfad As String = "", Optional ByVal Dateinamen As String = "", Optional ByVal ep() As Double = Nothing, Optional ByVal LayerNullEinfügen As Boolean = True) As Boolean
         Dim FKl As AcadEntity
         Try
             ' Without a selection set, one is built from Anfang and Ende.
@@ -234,7 +234,7 @@ Partial Module CAD
         End Try
     End Function
 
-    Public Function SearchBlockRef(ByVal SuchBlockNamen As String, Optional ByVal NurStartString As Boolean = False) As Object
+    Public Shared Function SearchBlockRef(ByVal SuchBlockNamen As String, Optional ByVal NurStartString As Boolean = False) As Object
         Dim i As Integer
         SearchBlockRef = Nothing
         Try
@@ -264,7 +264,7 @@ Partial Module CAD
         End Try
     End Function
 
-    Public Function GetAttributes(ByVal blockObj As Object) As LiAtt
+    Public Shared Function GetAttributes(ByVal blockObj As Object) As LiAtt
         GetAttributes = New LiAtt
         Dim block As Object
         Dim blockRef As Object
@@ -300,7 +300,7 @@ Partial Module CAD
         End Try
     End Function
 
-    Public Sub SetAttributesAndAcadSummaryInfo(ByVal blockObj As Object, ByVal AttListe As LiAtt)
+    Public Shared Sub SetAttributesAndAcadSummaryInfo(ByVal blockObj As Object, ByVal AttListe As LiAtt)
         Dim ei As Short
         Dim j As Short
         Dim BEbl As String
@@ -347,7 +347,7 @@ Partial Module CAD
         End Try
     End Sub
 
-    Public Function AddInsert(ByVal BlockNamen As String, ByVal eP As Object, ByVal xF As Double, ByVal yF As Double, ByVal zF As Double, ByVal Dr As Double) As Object
+    Public Shared Function AddInsert(ByVal BlockNamen As String, ByVal eP As Object, ByVal xF As Double, ByVal yF As Double, ByVal zF As Double, ByVal Dr As Double) As Object
         Dim eP1(2) As Double
         Try
             Try
@@ -371,7 +371,7 @@ Partial Module CAD
         End Try
     End Function
 
-    Public Function GetPoint(ByVal PunktVorher As Object, ByVal Msg As String) As Object
+    Public Shared Function GetPoint(ByVal PunktVorher As Object, ByVal Msg As String) As Object
         VorderGrund()
         If PunktVorher Is Nothing Then
             Try
@@ -389,5 +389,5 @@ Partial Module CAD
             End Try
         End If
     End Function
-End Module
+End Class
 End Namespace

@@ -77,7 +77,7 @@ Partial Class CAD
         End If
     End Sub
     Public Shared Function Start(InVordergund As Boolean,
-PrüfenZeichnungVorhanden As Boolean,
+Optional PrüfenZeichnungVorhanden As Boolean = True,
      Optional ByVal VonFormObjekt As Form = Nothing) As Boolean
         Start = False
         Try

@@ -6,8 +6,8 @@ Partial Module FU_Proflie
     ''' Draws one profile view at insertion point eP, chosen by Art. Any other Art draws nothing,
     ''' and hs3D stays Nothing.
     ''' </summary>
-    Sub AluProfilUzeichnen(ByVal eP, ByVal B As Double, ByVal H As Double, ByVal W As Double, ByVal Lg As Double,
-                                   AbBe1, AbBe2, SA, SchWi, SchD, MUb, Art, ByVal Kurzbezeichnung As String)
+    Sub AluProfilUzeichnen(ByVal eP As Object, ByVal B As Double, ByVal H As Double, ByVal W As Double, ByVal Lg As Double,
+                                   AbBe1 As Object, AbBe2 As Object, SA As Object, SchWi As Object, SchD As Object, MUb As Object, Art As Object, ByVal Kurzbezeichnung As String)
         Dim z As Double
         Dim P(22, 3) As Double, hs3D
         ' Half the width, so P(0) sits at the middle of the bottom edge of the section.

@@ -511,7 +511,7 @@ Public Class Fenster
     ''' Ausgeblendete Fenster nur wiedereinblenden,
     ''' wenn Einblenden über Menü, nicht über Rechtsklick.
     ''' </summary>
-    Public Shared Sub EinAus(obj As Object, ein As Boolean, Optional BeiBefehlAusführenGesperrt As Boolean = False)
+    Public Shared Sub EinAus(obj As Object, Optional ein As Boolean = False, Optional BeiBefehlAusführenGesperrt As Boolean = False)
         Try
             ' While a command runs, a pinned window is only disabled instead of hidden, so it
             ' stays in place.

@@ -7,7 +7,7 @@ Partial Friend Class Gewinde
     ''' </summary>
     Private Sub FormVordergrund(sender As Object, e As System.EventArgs)
         ' ContainsFocus is also true when a child control holds the focus.
-        InVordergrund(Me, Me.ContainsFocus)
+        Fenster.InVordergrund(Me, Me.ContainsFocus)
     End Sub
 
 End Class

@@ -423,7 +423,7 @@ Partial Public Class NutenTaschen3D
     Private Sub FormVordergrund(sender As Object, e As EventArgs) Handles Me.MouseMove, mnuTS.MouseMove,
             mnuTsErw.MouseMove, mnuTsFix.MouseMove, mnuTsAus.MouseMove, mnuTsHilf.MouseMove, mnuTsMin.MouseMove,
             Wahl.MouseMove, Wahl1.MouseMove, Wahl2.MouseMove, Wahl3.MouseMove, mnuTsOK0.MouseMove, mnuTsOK1.MouseMove, mnuTsOk2.MouseMove
-        InVordergrund(Me, Me.ContainsFocus)
+        Fenster.InVordergrund(Me, Me.ContainsFocus)
     End Sub
 
 End Class

@@ -337,7 +337,7 @@ Partial Public Class Pos
     End Sub
 
     Private Sub FormVordergrund(sender As Object, e As EventArgs) Handles Me.MouseMove
-        InVordergrund(Me, Me.ContainsFocus)
+        Fenster.InVordergrund(Me, Me.ContainsFocus)
     End Sub
 
     Private Sub DatenVonAnzeigeInPosNr(sender As Object, e As EventArgs)

@@ -123,7 +123,7 @@ Partial Public Class Profile
 
         BrowserUmschaltenMitBilderText(Me, L, ImagelistFürListe, 45, BrowserMGT, True)
 
-        Anpassen(Me, Key, 4)
+        Fenster.Anpassen(Me, Key, 4)
     End Sub
 
     ''' <summary>
@@ -142,7 +142,7 @@ Partial Public Class Profile
 
 
     Private Sub Form_Closed(ByVal eventSender As System.Object, ByVal eventArgs As FormClosedEventArgs) Handles Me.FormClosed
-        WennMöglichSchließen(Me)
+        Fenster.WennMöglichSchließen(Me)
     End Sub
 
     ''' <summary>

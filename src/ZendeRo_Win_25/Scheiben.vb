@@ -130,7 +130,7 @@ Public Class Scheiben
         End With
     End Sub
     Private Sub Übersicht_FormClosed(sender As Object, e As FormClosedEventArgs) Handles Me.FormClosed
-        Call WennMöglichSchließen(Me)
+        Call Fenster.WennMöglichSchließen(Me)
     End Sub
     Private Sub ESC_Click(sender As Object, e As EventArgs) Handles ESC.Click
         ' ESC is the form's CancelButton, so the Escape key ends up here. With mnuTsFix checked
@@ -1244,7 +1244,7 @@ Public Class Scheiben
     End Sub
 
     Private Sub FormVordergrund(sender As Object, e As EventArgs) Handles Me.MouseMove, L.MouseMove, mnuTsErw.MouseMove, mnuTsFix.MouseMove, mnuTsAus.MouseMove, mnuTsHilf.MouseMove, mnuTsMin.MouseMove, mnuTS.MouseMove, mnuTsOK0.MouseMove, mnuTsOK1.MouseMove, mnuTsOk2.MouseMove
-        Call InVordergrund(Me, ContainsFocus)
+        Call Fenster.InVordergrund(Me, ContainsFocus)
     End Sub
 End Class
 End Namespace

@@ -18,7 +18,6 @@ Partial Public Class Zahnrad
     Public Structure SplineListe
         Public Koordinaten() As Double
     End Structure
-    Private Const EingriffsWinkelGrad As Double = 20
 
     ''' <summary>
     ''' Builds one tooth from an involute spline, mirrors it and repeats it z times, then makes a

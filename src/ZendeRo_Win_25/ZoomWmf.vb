@@ -162,7 +162,7 @@ Friend Class ZoomWmf
     End Sub
 
     Private Sub FormVordergrund(sender As Object, e As EventArgs) Handles MyBase.MouseMove, Bild.MouseMove
-        InVordergrund(Me, ContainsFocus)
+        Fenster.InVordergrund(Me, ContainsFocus)
     End Sub
 
 End Class

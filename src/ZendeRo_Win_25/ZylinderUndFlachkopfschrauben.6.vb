@@ -55,7 +55,7 @@ Partial Public Class ZylinderUndFlachkopfschrauben
     End Sub
 
     Private Sub FormVordergrund(sender As Object, e As EventArgs) Handles Me.MouseMove, L.MouseMove, mnuTS.MouseMove, mnuTsErw.MouseMove, mnuTsFix.MouseMove, mnuTsAus.MouseMove, mnuTsHilf.MouseMove, mnuTsMin.MouseMove, mnuTsOK0.MouseMove, mnuTsOK1.MouseMove, mnuTsOk2.MouseMove
-        Call InVordergrund(Me, Me.ContainsFocus)
+        Call Fenster.InVordergrund(Me, Me.ContainsFocus)
     End Sub
 End Class
 End Namespace

@@ -54,7 +54,7 @@ Partial Public Class Übersicht
 
 	Private Sub Form_Closed(ByVal sender As System.Object, ByVal e As System.Windows.Forms.FormClosedEventArgs) Handles Me.FormClosed
 
-		Call WennMöglichSchließen(Me)
+		Call Fenster.WennMöglichSchließen(Me)
 
 	End Sub
 

@@ -131,7 +131,7 @@ Partial Class CAD
     ''' <param name="schliesen">Polylinie schlißen</param>
     ''' <returns></returns>
     ''' <remarks>BEACHTE die Bögen arbeitet in diesem Kontext negativ</remarks>
-    Public Shared Function AddLwPolyline(ByVal P As System.Array, ByVal aPindex As Short, ByVal ePindex As Short, ByVal schliesen As Boolean)
+    Public Shared Function AddLwPolyline(ByVal P As System.Array, ByVal aPindex As Short, ByVal ePindex As Short, Optional ByVal schliesen As Boolean = False)
         '29.11.2015
         Try
             AddLwPolyline = Nothing
