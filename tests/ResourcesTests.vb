@@ -1,0 +1,54 @@
+Imports System.Resources
+Imports System.Threading
+
+' Jedes Fenster liest in InitializeComponent My.Resources (ZendeRo_Win_25.Resources) und seine
+' eigene .resx (ComponentResourceManager: Bilder, Icons, ImageListStreamer, bei den lokalisierbaren
+' Fenstern auch Lage, Größe und Texte der Steuerelemente).
+Public Class ResourcesTests
+
+    <Fact>
+    Public Sub JedesFenster_ErzeugenUndZeigen_OhneFehlendeRessource()
+        Fu.Init()
+        Sp.AktuelleSpracheEinlesen()
+        Dim Formulare As List(Of Type) = GetType(Scheiben).Assembly.GetTypes().Where(
+            Function(T) GetType(Form).IsAssignableFrom(T) AndAlso Not T.IsAbstract AndAlso T.GetConstructor(Type.EmptyTypes) IsNot Nothing).ToList()
+        Dim Fehler As New List(Of String)
+        Dim Aktuell As Form = Nothing
+        ' Ein Load, das scheitert, kommt über Application.ThreadException an. Gezählt wird nur eine
+        ' fehlende Ressource; andere Gründe prüfen die Tests des jeweiligen Auftrags.
+        Dim Melden As New ThreadExceptionEventHandler(
+            Sub(s, e)
+                If TypeOf e.Exception.GetBaseException() Is MissingManifestResourceException Then Fehler.Add(Aktuell.Name & ": " & e.Exception.GetBaseException().Message)
+            End Sub)
+        ' Schließt Meldungen und Dialoge, die ein Load öffnet.
+        Dim Uhr As New Windows.Forms.Timer With {.Interval = 100}
+        AddHandler Uhr.Tick, Sub()
+                                 For Each F As Form In Application.OpenForms.Cast(Of Form).ToList()
+                                     If F IsNot Aktuell Then F.Close()
+                                 Next
+                             End Sub
+        AddHandler Application.ThreadException, Melden
+        Uhr.Start()
+        Try
+            For Each T As Type In Formulare
+                Try
+                    Aktuell = CType(Activator.CreateInstance(T), Form)
+                    Aktuell.Show()
+                    Application.DoEvents()
+                Catch Ex As Exception
+                    Fehler.Add(T.Name & ": " & Ex.GetBaseException().Message)
+                Finally
+                    If Aktuell IsNot Nothing Then Aktuell.Dispose()
+                    Aktuell = Nothing
+                End Try
+            Next
+        Finally
+            Uhr.Stop()
+            RemoveHandler Application.ThreadException, Melden
+        End Try
+
+        Assert.Contains(Formulare, Function(T) T.Name = "Muttern")
+        Assert.Empty(Fehler)
+    End Sub
+
+End Class
