@@ -17,7 +17,18 @@ Friend Class Reg
     Public Shared Function Lesen(keyName As String, valueName As String) As Object
         ' Returns Nothing when the key or the value is absent, so callers must handle Nothing as
         ' well as the stored types.
-        Return My.Computer.Registry.GetValue("HKEY_CURRENT_USER\Software\ASK_PowerMenu\25\" & keyName, valueName, Nothing)
+        Return My.Computer.Registry.GetValue("HKEY_CURRENT_USER\Software\ASK_PowerMenu\25\" & keyName, GespeicherterName(keyName, valueName), Nothing)
+    End Function
+
+    ''' <summary>
+    ''' Gives the spelling under which the value is stored, so that names match regardless of case
+    ''' as on Windows (Mono's file registry tells LicKey and LICKEY apart).
+    ''' </summary>
+    Private Shared Function GespeicherterName(keyName As String, valueName As String) As String
+        Using Schlüssel = My.Computer.Registry.CurrentUser.OpenSubKey("Software\ASK_PowerMenu\25\" & keyName)
+            If Schlüssel IsNot Nothing Then Return If(Schlüssel.GetValueNames.FirstOrDefault(Function(n) String.Equals(n, valueName, StringComparison.OrdinalIgnoreCase)), valueName)
+        End Using
+        Return valueName
     End Function
 
     ''' <summary>
@@ -30,7 +41,7 @@ Friend Class Reg
     Public Shared Function Schreiben(keyName As String, valueName As String, value As Object) As Boolean
         Try
             ' SetValue creates missing keys along the path. Any failure is reported only as False.
-            My.Computer.Registry.SetValue("HKEY_CURRENT_USER\Software\ASK_PowerMenu\25\" & keyName, valueName, value)
+            My.Computer.Registry.SetValue("HKEY_CURRENT_USER\Software\ASK_PowerMenu\25\" & keyName, GespeicherterName(keyName, valueName), value)
             Return True
         Catch ex As Exception
             Return False

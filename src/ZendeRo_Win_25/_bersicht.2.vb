@@ -19,7 +19,7 @@ Partial Public Class Übersicht
 
 		Call Vorgabe(Key, "L", 0)
 		Call Vorgabe(Key, "T", 0)
-		Call Vorgabe(Key, "Hmin", BefehlsÜbersichtStartHöhe(Programm.ProgArtWahl))
+		Call Vorgabe(Key, "Hmin", BefehlsÜbersichtStartHöhe(Math.Max(Programm.ProgArtWahl, 0)))
 		Call Schreiben("O_EI", "WahlBe1", Programm.ProgArtWahl)
 		Call Vorgabe(Key, "Hmax", 700)
 		Call Vorgabe(Key, "Wmin", 385)
