@@ -543,10 +543,10 @@ Partial Friend Class CAD
     ''' <summary>
     ''' Sets the same flag that ends the wait loop in LispCodeStart.
     ''' </summary>
-    Private Shared Sub E_EndLisp()
+    Private Shared Sub E_EndLisp() Handles BcadEventsLisp.EndLisp
         LISP_ENDE = True
     End Sub
-    Public Shared Sub BcadEventsLisp_EndCommand(ByVal CommandName As String)
+    Public Shared Sub BcadEventsLisp_EndCommand(ByVal CommandName As String) Handles BcadEventsLisp.EndCommand
         Select Case CommandName
             Case "BMINSERT"
                 Try
@@ -563,7 +563,7 @@ Partial Friend Class CAD
         End Select
     End Sub
 
-    Public Shared Sub BcadEventsLisp_BeginCommand(ByVal CommandName As String)
+    Public Shared Sub BcadEventsLisp_BeginCommand(ByVal CommandName As String) Handles BcadEventsLisp.BeginCommand
         Select Case CommandName
             Case "BMINSERT"
                 Try

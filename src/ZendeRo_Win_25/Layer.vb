@@ -588,7 +588,7 @@ Public Class Layer
         If AlsTempLayerSetzen Then
             LayerName = "ZendeRoTemp_" & LayerNamenNr.ToString.PadLeft(2, "0") + "_" & s.Seitennummer
             LS1 = BCadObj.ActiveDocument.Layers.Add(LayerName)
-            BCadObj.ActiveDocument.SetVariable("clayer", "LayerNamen")
+            BCadObj.ActiveDocument.SetVariable("clayer", LayerName)
             With LS1
                 .Lock = False
                 .LayerOn = False
