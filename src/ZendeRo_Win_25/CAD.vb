@@ -95,7 +95,7 @@ Optional PrüfenZeichnungVorhanden As Boolean = True,
                     Start = True
                 Case 1
                     If PrüfenZeichnungVorhanden Then
-                        Fenster.Starten("V_NE", "BF") : Start = False
+                        Fenster.Starten("V_NE", "BC") : Start = False
                     Else
                         Start = True
                     End If

@@ -71,6 +71,29 @@ Partial Module Fu
         Reg.Vorgabe("O_EI", "FileFont", "isocp.shx")
         Reg.Vorgabe("O_EI", "FontHeight", 0)
 
+        '*** Einstellungen der Fenster O_LS, O_LA, O_MA und O_PE, die jede Zeichenfunktion liest ***
+        ' Layerseiten (Layer.SeitenNamenVorgabeSuchen): zweistellige Seitennummer je Gruppe.
+        Dim Seite As Integer = 1
+        For Each Gruppe In {"NZ", "SY", "ZE", "ME", "3E", "CN", "PN", "RS"}
+            Reg.Vorgabe("O_LS", Gruppe, Seite.ToString("00"))
+            Seite += 1
+        Next
+        ' Layer (Layer.RegLesen): Farbspalte 1 und Liniengruppe 2 (0,50), ohne eigene Linientypdatei.
+        Reg.Vorgabe("O_LA", "W", 1)
+        Reg.Vorgabe("O_LA", "LinieGruppe", 2)
+        Reg.Vorgabe("O_LA", "LinieTypDatei", "")
+        ' Maßstab 1:1 in Millimeter (Bem, Listen.Maßstab, Fu.MassStab).
+        Reg.Vorgabe("O_MA", "SC", 1)
+        Reg.Vorgabe("O_MA", "MA", "1:1")
+        Reg.Vorgabe("O_MA", "Einheit", "mm")
+        ' Positionsnummern (Pos): Texthöhe, Text mittig im Kreis, Trennzeichen, ohne Rahmen.
+        Reg.Vorgabe("O_PE", "Texthöhe", 3.5)
+        Reg.Vorgabe("O_PE", "TextPosition", 0)
+        Reg.Vorgabe("O_PE", "Symbol", 0)
+        Reg.Vorgabe("O_PE", "Trennzeichen", " ")
+        Reg.Vorgabe("O_PE", "Umranden", False)
+        Reg.Vorgabe("O_PE", "FarbeAnpassen", False)
+
     End Sub
 
 End Module
