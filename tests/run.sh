@@ -7,6 +7,7 @@ dotnet build tests/Tests.vbproj -c Release -v q -clp:NoSummary || exit 1
 [ -f stubs/sftp/start.sh ] && bash stubs/sftp/start.sh
 runner="${NUGET_PACKAGES:-$HOME/.nuget/packages}/xunit.runner.console/2.9.3/tools/net48/xunit.console.exe"
 export MONO_IOMAP=all HOME="${TEST_HOME:-$(mktemp -d)}"
+mkdir -p "$HOME/.fonts"
 xml=$(mktemp)
 timeout 2400 xvfb-run -a mono "$runner" tests/bin/Release/net48/Tests.dll -noshadow -xml "$xml"
 rc=$?
