@@ -45,9 +45,10 @@ Public Class StartTests
         Dim Datei As String = Reg.Lesen("Pfad", "App") & "SP" & Nr & ".txt"
         Dim AltNr As Short = Sp.Nr
         Dim Meldungen As Integer = 0
+        Dim Vorher As List(Of Form) = Application.OpenForms.Cast(Of Form).ToList()
         Dim Uhr As New Timer With {.Interval = 100}
         AddHandler Uhr.Tick, Sub()
-                                 For Each F As Form In Application.OpenForms.Cast(Of Form).ToList()
+                                 For Each F As Form In Application.OpenForms.Cast(Of Form).Except(Vorher).ToList()
                                      Meldungen += 1
                                      F.Close()
                                  Next
