@@ -10,6 +10,11 @@ Public Class ResourcesTests
     Public Sub JedesFenster_ErzeugenUndZeigen_OhneFehlendeRessource()
         Fu.Init()
         Sp.AktuelleSpracheEinlesen()
+        ' A Load that fails reaches MyApplication's error report; without a server it is shown,
+        ' not uploaded, so the program does not restart inside the test.
+        Strato.ServerVorgaben()
+        Dim Port As Object = Reg.Lesen("Strato", "Port")
+        Reg.Schreiben("Strato", "Port", 1)
         Dim Formulare As List(Of Type) = GetType(Scheiben).Assembly.GetTypes().Where(
             Function(T) GetType(Form).IsAssignableFrom(T) AndAlso Not T.IsAbstract AndAlso T.GetConstructor(Type.EmptyTypes) IsNot Nothing).ToList()
         Dim Fehler As New List(Of String)
@@ -45,6 +50,7 @@ Public Class ResourcesTests
         Finally
             Uhr.Stop()
             RemoveHandler Application.ThreadException, Melden
+            Reg.Schreiben("Strato", "Port", Port)
         End Try
 
         Assert.Contains(Formulare, Function(T) T.Name = "Muttern")
