@@ -115,10 +115,10 @@ Partial Friend Class BuS
 
     End Sub
 
-    Private Sub mSVL_Auf_Click(sender As Object, e As EventArgs)
+    Private Sub mSVL_Auf_Click(sender As Object, e As EventArgs) Handles mSVL_Auf.Click
         SVL_Auf(True)
     End Sub
-    Private Sub mnuTe_Auf_Click(sender As Object, e As EventArgs)
+    Private Sub mnuTe_Auf_Click(sender As Object, e As EventArgs) Handles mnuTe_Auf.Click
         Ein_Auf(True)
     End Sub
 

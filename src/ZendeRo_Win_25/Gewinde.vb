@@ -321,7 +321,7 @@ Partial Class Gewinde
     ''' The change is ignored while aktuall is False, which is the case while GewindeEinlesen
     ''' refills the lists.
     ''' </summary>
-    Private Sub GeWa_SelectedIndexChanged(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub GeWa_SelectedIndexChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles GeWa.SelectedIndexChanged
         If aktuall Then
             ' Stored before GewindeEinlesen runs, because it reads the standard from "GA" and not
             ' from GeWa.
@@ -332,7 +332,7 @@ Partial Class Gewinde
             WahlAktive1(Reg.Lesen(Key, "Wahl1"))
         End If
     End Sub
-    Private Sub GeWa_MouseDoubleClick(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs)
+    Private Sub GeWa_MouseDoubleClick(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles GeWa.MouseDoubleClick
         GewindeErstellen(0)
     End Sub
     ''' <summary>
