@@ -78,10 +78,11 @@ Partial Module Fu
             Reg.Vorgabe("O_LS", Gruppe, Seite.ToString("00"))
             Seite += 1
         Next
-        ' Layer (Layer.RegLesen): Farbspalte 1 und Liniengruppe 2 (0,50), ohne eigene Linientypdatei.
+        ' Layer (Layer.RegLesen): Farbspalte 1 und Liniengruppe 2 (0,50); die Linientypen der
+        ' PM-Layer (VERDECKT, STRICHPUNKT, STRICHPUNKT2) stehen in PM_mechanical.lin im Programmordner.
         Reg.Vorgabe("O_LA", "W", 1)
         Reg.Vorgabe("O_LA", "LinieGruppe", 2)
-        Reg.Vorgabe("O_LA", "LinieTypDatei", "")
+        Reg.Vorgabe("O_LA", "LinieTypDatei", Reg.Lesen("Pfad", "App") & "PM_mechanical.lin")
         ' Maßstab 1:1 in Millimeter (Bem, Listen.Maßstab, Fu.MassStab).
         Reg.Vorgabe("O_MA", "SC", 1)
         Reg.Vorgabe("O_MA", "MA", "1:1")
