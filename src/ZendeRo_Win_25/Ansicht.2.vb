@@ -17,10 +17,10 @@ Partial Public Class Ansicht
     Public WithEvents DetailWahl As System.Windows.Forms.ToolStrip
     Public WithEvents DetailMasstab As System.Windows.Forms.ComboBox
 
-    Private Sub SchnittWahl_MouseDoubleClick(sender As System.Object, e As System.Windows.Forms.MouseEventArgs)
+    Private Sub SchnittWahl_MouseDoubleClick(sender As System.Object, e As System.Windows.Forms.MouseEventArgs) Handles SchnittWahl.MouseDoubleClick
         Ok()
     End Sub
-    Private Sub SchnittWahl_Click(sender As System.Object, e As System.EventArgs)
+    Private Sub SchnittWahl_Click(sender As System.Object, e As System.EventArgs) Handles SchnittWahl1.Click, SchnittWahl2.Click, SchnittWahl3.Click, SchnittWahl4.Click
         ' A sender whose name is not listed writes nothing, but the check states are still
         ' refreshed from the stored value.
         Select Case sender.name
@@ -66,13 +66,13 @@ Partial Public Class Ansicht
                 SchnittWahl4.Checked = False
         End Select
     End Sub
-    Private Sub SchnittMasstab_SelectedIndexChanged(sender As System.Object, e As System.EventArgs)
+    Private Sub SchnittMasstab_SelectedIndexChanged(sender As System.Object, e As System.EventArgs) Handles SchnittMasstab.SelectedIndexChanged
         ' The position is stored only while aktuall is True. Changes made while it is False are
         ' not saved.
         If aktuall Then Reg.Schreiben(Key, "SchnittMaPos", SchnittMasstab.SelectedIndex)
     End Sub
 
-    Private Sub SchnittStil_Click(sender As System.Object, e As System.EventArgs)
+    Private Sub SchnittStil_Click(sender As System.Object, e As System.EventArgs) Handles SchnittStil.Click
         If CAD.ObjektSuchen(True) = 2 Then
             Fenster.EinAus(Me, False, True)
             ' The wrapper defines a Lisp command so that LispCodeStart can run it by name.
@@ -340,10 +340,10 @@ Partial Public Class Ansicht
             Return True
         End If
     End Function
-    Private Sub DetailWahl_MouseDoubleClick(sender As System.Object, e As System.Windows.Forms.MouseEventArgs)
+    Private Sub DetailWahl_MouseDoubleClick(sender As System.Object, e As System.Windows.Forms.MouseEventArgs) Handles DetailWahl.MouseDoubleClick
         Ok()
     End Sub
-    Private Sub DetailWahl_Click(sender As System.Object, e As System.EventArgs)
+    Private Sub DetailWahl_Click(sender As System.Object, e As System.EventArgs) Handles DetailWahl1.Click, DetailWahl2.Click
         Select Case sender.name
             Case "DetailWahl1"
                 Reg.Schreiben(Key, "DetailWahl", 1)
@@ -367,7 +367,7 @@ Partial Public Class Ansicht
                 DetailWahl2.Checked = False
         End Select
     End Sub
-    Private Sub DetailMasstab_SelectedIndexChanged(sender As System.Object, e As System.EventArgs)
+    Private Sub DetailMasstab_SelectedIndexChanged(sender As System.Object, e As System.EventArgs) Handles DetailMasstab.SelectedIndexChanged
         If aktuall Then Reg.Schreiben(Key, "DetailMaPos", DetailMasstab.SelectedIndex)
     End Sub
 End Class

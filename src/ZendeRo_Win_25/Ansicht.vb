@@ -12,13 +12,13 @@ Partial Public Class Ansicht
     ''' time keeps its event wiring.
     ''' </summary>
     Friend WithEvents mnuTS As System.Windows.Forms.ToolStrip
-    Friend WithEvents mnuTsErw As ToolStripButton
-    Friend WithEvents mnuTsFix As ToolStripButton
+    Public WithEvents mnuTsErw As ToolStripButton
+    Public WithEvents mnuTsFix As ToolStripButton
     Friend WithEvents mnuTsAus As ToolStripButton
     Friend WithEvents mnuTsHilf As ToolStripButton
     Friend WithEvents mnuTsMin As ToolStripButton
     Friend WithEvents mnuTsOK0 As ToolStripButton
-    Friend WithEvents SC1 As SplitContainer
+    Public WithEvents SC1 As SplitContainer
     Friend WithEvents TT As ToolTip
     Friend WithEvents AFenster As CheckBox
     Friend WithEvents ViewAutoUpdate As CheckBox
