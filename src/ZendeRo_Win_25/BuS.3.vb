@@ -216,7 +216,7 @@ Partial Friend Class BuS
 
     End Sub
 
-    Private Sub FormVordergrund(sender As Object, e As EventArgs) Handles Me.MouseMove, mnuTS.MouseMove, mnuTsFix.MouseMove, mnuTsAus.MouseMove, mnuTsHilf.MouseMove, mnuTsMin.MouseMove, mnuTsOK0.MouseMove, mDIA_Einfügen.MouseMove, mDIA_Öffnen.MouseMove, mDIA_Erstellen.MouseMove, mDIA_Löschen.MouseMove, mDIA_Zoom.MouseMove, mDIA_Hilfe.MouseMove, mDIA_VerschiebenEin.MouseMove, mDIA_TooltipsEin.MouseMove, mSVL_BibLad.MouseMove, mSVL_Hinzu.MouseMove, mSVL_Löschen.MouseMove, mSVL_Aktuell.MouseMove, mSVL_Hilfe.MouseMove, mSVL_Öffnen.MouseMove
+    Private Sub FormVordergrund(sender As Object, e As EventArgs) Handles Me.MouseMove, mnuTS.MouseMove, mnuTsFix.MouseMove, mnuTsAus.MouseMove, mnuTsHilf.MouseMove, mnuTsMin.MouseMove, mnuTsOK0.MouseMove, mDIA_Einfügen.MouseMove, mDIA_Öffnen.MouseMove, mDIA_Erstellen.MouseMove, mDIA_Löschen.MouseMove, mDIA_Zoom.MouseMove, mDIA_Hilfe.MouseMove, mDIA_VerschiebenEin.MouseMove, mDIA_TooltipsEin.MouseMove, mSVL_BibLad.MouseMove, mSVL_Hinzu.MouseMove, mSVL_Löschen.MouseMove, mSVL_Aktuell.MouseMove, mSVL_Hilfe.MouseMove, mSVL_Öffnen.MouseMove, SVL.MouseMove, mDIA.MouseMove, mSNL.MouseMove, mSVL.MouseMove
 
         ' A pending cell edit in SNL is committed before the focus handling.
         SNL.EndEdit() 'SNL abschließen
