@@ -22,6 +22,9 @@ Partial Public Class Bolzen
     <System.Diagnostics.DebuggerNonUserCode()> _
     Protected Overrides Sub Dispose(ByVal disposing As Boolean)
         Try
+            ' Disposing clears the grid selection, which raises SelectionChanged; the handlers
+            ' then must not read the tree that is already gone.
+            aktuall = False
             ' When disposing is False the call comes from the finalizer, and managed objects must
             ' not be touched there. components stays Nothing if the form holds no designer
             ' components.
@@ -38,8 +41,8 @@ Partial Public Class Bolzen
     'Required by the Windows Form Designer
     Private components As System.ComponentModel.IContainer
 
-    Friend WithEvents mnuTsErw As ToolStripButton
-    Friend WithEvents mnuTsFix As ToolStripButton
+    Public WithEvents mnuTsErw As ToolStripButton
+    Public WithEvents mnuTsFix As ToolStripButton
     Friend WithEvents mnuTsAus As ToolStripButton
     Friend WithEvents mnuTsHilf As ToolStripButton
     Friend WithEvents mnuTsMin As ToolStripButton

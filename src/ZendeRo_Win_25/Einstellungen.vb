@@ -15,12 +15,12 @@ Partial Friend Class Einstellungen
     ''' field moves those handlers to the new object.
     ''' </summary>
     Friend WithEvents mnuTS As ToolStrip
-    Friend WithEvents mnuTsErw As ToolStripButton
-    Friend WithEvents mnuTsFix As ToolStripButton
+    Public WithEvents mnuTsErw As ToolStripButton
+    Public WithEvents mnuTsFix As ToolStripButton
     Friend WithEvents mnuTsAus As ToolStripButton
     Friend WithEvents mnuTsHilf As ToolStripButton
     Friend WithEvents mnuTsMin As ToolStripButton
-    Friend WithEvents SC1 As SplitContainer
+    Public WithEvents SC1 As SplitContainer
     Friend WithEvents ColorDialog1 As ColorDialog
     Friend WithEvents ColorDialog2 As ColorDialog
     Friend WithEvents mnuOnlineAnzeige As ToolStripButton

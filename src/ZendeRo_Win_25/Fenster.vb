@@ -254,6 +254,8 @@ Public Class Fenster
                 Return Bolzen
             Case "M_ZA"
                 Return Zahnrad
+            Case "M_ZA_ZRA"
+                Return ZahnradAnimation
             Case "V_NE"
                 Return Neu
             Case "V_RA"
@@ -470,7 +472,9 @@ Public Class Fenster
 
         EinAus(obj, True)
 
-        obj.aktuall = Aktuall
+        ' Under Mono the Visible = True of EinAus raises Shown at once, inside Load; a form whose
+        ' Shown has already set aktuall keeps it.
+        obj.aktuall = Aktuall Or obj.aktuall
     End Sub
     ''' <summary>
     ''' Form zur Fix Liste hinzufügen bzw. aus Liste entfernen.

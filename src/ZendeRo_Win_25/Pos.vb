@@ -39,7 +39,7 @@ Partial Public Class Pos
     Friend WithEvents ET_Preis As Label
     Friend WithEvents E_PreisEinheit As ComboBox
     Friend WithEvents E_bLängenEinheit As Label
-    Friend WithEvents SC1 As SplitContainer
+    Public WithEvents SC1 As SplitContainer
     Friend WithEvents P12 As Panel
     Friend WithEvents P10 As Panel
     Friend WithEvents P8 As Panel
@@ -63,8 +63,8 @@ Partial Public Class Pos
     Friend WithEvents P2 As Panel
     Friend WithEvents E_ZeichnungNr As TextBox
     Friend WithEvents ET_ZeichnungNr As Label
-    Friend WithEvents mnuTsErw As ToolStripButton
-    Friend WithEvents mnuTsFix As ToolStripButton
+    Public WithEvents mnuTsErw As ToolStripButton
+    Public WithEvents mnuTsFix As ToolStripButton
     Friend WithEvents P16 As Panel
     Friend WithEvents ET_Bemerkung As Label
     Friend WithEvents E_Bemerkung As TextBox

@@ -45,11 +45,11 @@ Partial Class Toleranzen
     Friend WithEvents Liste_NK_2 As RadioButton
     Friend WithEvents ListenTextNachkommaStellenT As Label
     Friend WithEvents mnuTS As ToolStrip
-    Friend WithEvents mnuTsFix As ToolStripButton
+    Public WithEvents mnuTsFix As ToolStripButton
     Friend WithEvents mnuTsAus As ToolStripButton
     Friend WithEvents mnuTsHilf As ToolStripButton
     Friend WithEvents mnuTsMin As ToolStripButton
-    Friend WithEvents SC1 As SplitContainer
+    Public WithEvents SC1 As SplitContainer
     Friend WithEvents mnuTsOK0 As ToolStripButton
     Friend WithEvents Liste As Panel
     Friend WithEvents Eingabe As Panel

@@ -123,13 +123,13 @@ Partial Public Class Wälzlager
     End Sub
 
 
-    Private Sub mnuTsOK0_Click(sender As Object, e As EventArgs)
+    Private Sub mnuTsOK0_Click(sender As Object, e As EventArgs) Handles mnuTsOK0.Click
         Erstellen(0)
     End Sub
-    Private Sub mnuTsOK1_Click(sender As Object, e As EventArgs)
+    Private Sub mnuTsOK1_Click(sender As Object, e As EventArgs) Handles mnuTsOK1.Click
         Erstellen(1)
     End Sub
-    Private Sub mnuTsOk2_Click(sender As Object, e As EventArgs)
+    Private Sub mnuTsOk2_Click(sender As Object, e As EventArgs) Handles mnuTsOk2.Click
         Erstellen(2)
     End Sub
 
@@ -137,7 +137,7 @@ Partial Public Class Wälzlager
     ''' Stored only while the gate is open, so setting Checked from code does not overwrite the
     ''' saved value.
     ''' </summary>
-    Private Sub mnuTsErw_Click(sender As Object, e As EventArgs)
+    Private Sub mnuTsErw_Click(sender As Object, e As EventArgs) Handles mnuTsErw.Click
         If aktuall Then
             Reg.Schreiben(Key, "TsErw", mnuTsErw.Checked)
             Fenster.Anpassen(Me, Key, 4)
@@ -146,21 +146,21 @@ Partial Public Class Wälzlager
     ''' <summary>
     ''' Unlike TsErw, this is stored regardless of aktuall.
     ''' </summary>
-    Private Sub mnuTsFix_Click(sender As Object, e As EventArgs)
+    Private Sub mnuTsFix_Click(sender As Object, e As EventArgs) Handles mnuTsFix.Click
         Reg.Schreiben(Key, "TsFix", mnuTsFix.Checked)
         Fenster.Anpassen(Me, Key, 4)
     End Sub
-    Private Sub mnuTsMin_Click(sender As Object, e As EventArgs)
+    Private Sub mnuTsMin_Click(sender As Object, e As EventArgs) Handles mnuTsMin.Click
         ' Closes the gate while the window state changes, then opens it again, even if it was
         ' closed before.
         aktuall = False
         Me.WindowState = FormWindowState.Minimized
         aktuall = True
     End Sub
-    Private Sub mnuTsHilf_Click(sender As Object, e As EventArgs)
+    Private Sub mnuTsHilf_Click(sender As Object, e As EventArgs) Handles mnuTsHilf.Click
         Call Fu.HilfeDateiStart("walzlager.html")
     End Sub
-    Private Sub mnuTsAus_Click(sender As Object, e As EventArgs)
+    Private Sub mnuTsAus_Click(sender As Object, e As EventArgs) Handles mnuTsAus.Click
         Close()
     End Sub
 
@@ -168,13 +168,13 @@ Partial Public Class Wälzlager
     ''' <summary>
     ''' Not guarded by Checked, so this also runs when the button is unchecked.
     ''' </summary>
-    Private Sub RiKuAusf_0_CheckedChanged(sender As Object, e As EventArgs)
+    Private Sub RiKuAusf_0_CheckedChanged(sender As Object, e As EventArgs) Handles RiKuAusf_0.CheckedChanged
         If aktuall Then
             Reg.Schreiben(Key, "RiKuAusf", "")
             AnzeigeAK()
         End If
     End Sub
-    Private Sub RiKuAusf_1_CheckedChanged(sender As Object, e As EventArgs)
+    Private Sub RiKuAusf_1_CheckedChanged(sender As Object, e As EventArgs) Handles RiKuAusf_1.CheckedChanged
         ' CheckedChanged fires on both the button losing the selection and the one gaining it.
         ' Testing Checked lets only the newly selected variant be stored.
         If aktuall And RiKuAusf_1.Checked Then
@@ -182,19 +182,19 @@ Partial Public Class Wälzlager
             AnzeigeAK()
         End If
     End Sub
-    Private Sub RiKuAusf_2_CheckedChanged(sender As Object, e As EventArgs)
+    Private Sub RiKuAusf_2_CheckedChanged(sender As Object, e As EventArgs) Handles RiKuAusf_2.CheckedChanged
         If aktuall And RiKuAusf_2.Checked Then
             Reg.Schreiben(Key, "RiKuAusf", "2Z")
             AnzeigeAK()
         End If
     End Sub
-    Private Sub RiKuAusf_3_CheckedChanged(sender As Object, e As EventArgs)
+    Private Sub RiKuAusf_3_CheckedChanged(sender As Object, e As EventArgs) Handles RiKuAusf_3.CheckedChanged
         If aktuall And RiKuAusf_3.Checked Then
             Reg.Schreiben(Key, "RiKuAusf", "RS")
             AnzeigeAK()
         End If
     End Sub
-    Private Sub RiKuAusf_4_CheckedChanged(sender As Object, e As EventArgs)
+    Private Sub RiKuAusf_4_CheckedChanged(sender As Object, e As EventArgs) Handles RiKuAusf_4.CheckedChanged
         If aktuall And RiKuAusf_4.Checked Then
             Reg.Schreiben(Key, "RiKuAusf", "2RS")
             AnzeigeAK()

@@ -27,7 +27,7 @@ Partial Class Wälzlager
     'Wird vom Windows Form-Designer benötigt.
     Private components As System.ComponentModel.IContainer
 
-    Friend WithEvents SC1 As SplitContainer
+    Public WithEvents SC1 As SplitContainer
     Friend WithEvents L As TreeView
     Friend WithEvents L1 As ComboBox
     Friend WithEvents InfoBild As PictureBox

@@ -1571,7 +1571,7 @@ Public Class ZahnradAnimation
 
     End Sub
 
-    Private Sub FormVordergrund(sender As Object, e As EventArgs) Handles L.MouseMove, TS_1.MouseMove, TS_2.MouseMove, mnuTS.MouseMove
+    Private Sub FormVordergrund(sender As Object, e As EventArgs) Handles L.MouseMove, TS_1.MouseMove, TS_2.MouseMove, mnuTS.MouseMove, mnuTsAus.MouseMove
 
         Call Fenster.InVordergrund(Me, Me.ContainsFocus)
 

@@ -1,0 +1,140 @@
+Namespace ZendeRo_Win_25
+Partial Friend Class Einstellungen
+
+    ''' <summary>
+    ''' Füllt die Karten aus dem Register (die Vorgaben schreibt Fu.Init): Sprache und Tooltips,
+    ''' CAD-Werkzeugkästen, Textstil und Layer-Seitennamen (O_LS), Variablen MlÜs/AbBemBem/AbVollBem,
+    ''' Fensterverhalten (Vorgabe FensterVorgabe 0 bis 2 über Fenster.Vorgabe, die auch Position,
+    ''' Vordergrund und Magnet anzeigt) und die installierte Version; dann Fenster.Anpassen.
+    ''' </summary>
+    Private Sub Einstellungen_Load(sender As Object, e As EventArgs) Handles MyBase.Load
+        Reg.Vorgabe(Key, "L", 0)
+        Reg.Vorgabe(Key, "T", 0)
+        Reg.Vorgabe(Key, "Wmin", 540)
+        Reg.Vorgabe(Key, "Wmax", 540)
+        Reg.Vorgabe(Key, "Hmin", 500)
+        Reg.Vorgabe(Key, "Hmax", 500)
+        Reg.Vorgabe(Key, "FensterVorgabe", 0)
+        Reg.Vorgabe(Key, "TsErw", False)
+        Reg.Vorgabe(Key, "TsFix", False)
+
+        Text = Sp.EiSt(0) & Programm.Überschrift
+        Visible = False
+
+        If CBool(Reg.Lesen(Key, "mTT")) Then
+            ControlBox = True
+            TT.Active = True
+            mnuTsErw.ToolTipText = Sp.A(25)
+            mnuTsFix.ToolTipText = Sp.A(26)
+            mnuTsMin.ToolTipText = Sp.A(27)
+            mnuTsHilf.ToolTipText = Sp.A(28)
+            mnuTsAus.ToolTipText = Sp.A(29)
+        Else
+            ControlBox = False
+            TT.Active = False
+        End If
+        mnuTS.Cursor = Cursors.Hand
+
+        ' Sprache
+        Sprache_D.Text = Sp.Sprache(0)
+        Sprache_E.Text = Sp.Sprache(1)
+        Sprache_D.Checked = (Sp.Nr = 0)
+        Sprache_E.Checked = (Sp.Nr = 1)
+        Sprache_TT.Checked = CBool(Reg.Lesen(Key, "mTT"))
+
+        ' CAD
+        CAD_EinstellungenMenüWerkzeug.Checked = CBool(Reg.Lesen(Key, "CAD_WKon"))
+        CAD_FontfileListe.Text = CStr(Reg.Lesen(Key, "FileFont"))
+        CAD_LSN_NZ_L.Text = CStr(Reg.Lesen("O_LS", "NZ"))
+        CAD_LSN_ZE_L.Text = CStr(Reg.Lesen("O_LS", "ZE"))
+        CAD_LSN_ME_L.Text = CStr(Reg.Lesen("O_LS", "ME"))
+        CAD_LSN_RS_L.Text = CStr(Reg.Lesen("O_LS", "RS"))
+        CAD_LSN_PN_L.Text = CStr(Reg.Lesen("O_LS", "PN"))
+        CAD_LSN_SY_L.Text = CStr(Reg.Lesen("O_LS", "SY"))
+        CAD_LSN_3E_L.Text = CStr(Reg.Lesen("O_LS", "3E"))
+
+        ' Ein Wert außerhalb des Bereichs eines Feldes lässt dessen Vorgabe aus dem Designer stehen.
+        Try
+            CAD_TS_H.Value = CDec(Reg.Lesen(Key, "FontHeight"))
+        Catch ex As Exception
+        End Try
+        Try
+            VaMlÜs.Value = CDec(Reg.Lesen(Key, "MlÜs"))
+        Catch ex As Exception
+        End Try
+        Try
+            VaAbBemBem.Value = CDec(Reg.Lesen(Key, "AbBemBem"))
+        Catch ex As Exception
+        End Try
+        Try
+            VaAbVollBem.Value = CDec(Reg.Lesen(Key, "AbVollBem"))
+        Catch ex As Exception
+        End Try
+
+        ' Fenster
+        Dim Vorgabe As Short = CShort(Reg.Lesen(Key, "FensterVorgabe"))
+        For Each Knopf As RadioButton In {FensterVorgabe_0, FensterVorgabe_1, FensterVorgabe_2}
+            Knopf.Checked = (CStr(Knopf.Tag) = Vorgabe.ToString)
+        Next
+        Fenster.Vorgabe(Vorgabe)
+
+        ' Update
+        UpdateIV.Text = My.Application.Info.Version.ToString
+
+        mnuTsErw.Checked = CBool(Reg.Lesen(Key, "TsErw"))
+        mnuTsFix.Checked = CBool(Reg.Lesen(Key, "TsFix"))
+        Fenster.Anpassen(Me, Key, FensterArt)
+    End Sub
+
+    Private Sub Einstellungen_Shown(sender As Object, e As EventArgs) Handles Me.Shown
+        aktuall = True
+    End Sub
+
+    Private Sub Form_Move(sender As Object, e As EventArgs) Handles Me.Move
+        If aktuall Then Fenster.Schieben(Me)
+    End Sub
+
+    Private Sub FormVordergrund(sender As Object, e As EventArgs) Handles Me.MouseMove
+        Fenster.InVordergrund(Me, ContainsFocus)
+    End Sub
+
+    Private Sub Einstellungen_HelpButtonClicked(sender As Object, e As System.ComponentModel.CancelEventArgs) Handles Me.HelpButtonClicked
+        Fu.HilfeDateiStart("einstellungen.html")
+    End Sub
+
+    Private Sub Übersicht_FormClosed(sender As Object, e As FormClosedEventArgs) Handles Me.FormClosed
+        Fenster.WennMöglichSchließen(Me)
+    End Sub
+
+    Private Sub ESC_Click(sender As Object, e As EventArgs) Handles ESC.Click
+        If Not mnuTsFix.Checked Then Close()
+    End Sub
+
+    Private Sub mnuTsErw_Click(sender As Object, e As EventArgs) Handles mnuTsErw.Click
+        If aktuall Then
+            Reg.Schreiben(Key, "TsErw", mnuTsErw.Checked)
+            Fenster.Anpassen(Me, Key, FensterArt)
+        End If
+    End Sub
+
+    Private Sub mnuTsFix_Click(sender As Object, e As EventArgs) Handles mnuTsFix.Click
+        Reg.Schreiben(Key, "TsFix", mnuTsFix.Checked)
+        Fenster.Anpassen(Me, Key, FensterArt)
+    End Sub
+
+    Private Sub mnuTsMin_Click(sender As Object, e As EventArgs) Handles mnuTsMin.Click
+        aktuall = False
+        WindowState = FormWindowState.Minimized
+        aktuall = True
+    End Sub
+
+    Private Sub mnuTsHilf_Click(sender As Object, e As EventArgs) Handles mnuTsHilf.Click
+        Fu.HilfeDateiStart("einstellungen.html")
+    End Sub
+
+    Private Sub mnuTsAus_Click(sender As Object, e As EventArgs) Handles mnuTsAus.Click
+        Close()
+    End Sub
+
+End Class
+End Namespace

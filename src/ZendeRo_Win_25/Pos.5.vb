@@ -1,0 +1,104 @@
+Namespace ZendeRo_Win_25
+Partial Public Class Pos
+
+    ''' <summary>
+    ''' Vorgaben schreiben und das Fenster füllen: Zähler der automatischen Positionsnummer (PosAk,
+    ''' PosAuto), gewählte Art (Wahl 1 bis 3 = Tag der Knöpfe in Wahl), Zeilen und Höhe aus den
+    ''' Positionsdaten-Einstellungen (Aktuallisieren), dann Größe und Lage über Fenster.Anpassen.
+    ''' </summary>
+    Private Sub Pos_Load(sender As Object, e As EventArgs) Handles MyBase.Load
+        Reg.Vorgabe(Key, "L", 0)
+        Reg.Vorgabe(Key, "T", 0)
+        Reg.Vorgabe(Key, "Wmin", 380)
+        Reg.Vorgabe(Key, "Wmax", 580)
+        Reg.Vorgabe(Key, "Wahl", 1)
+        Reg.Vorgabe(Key, "PosAuto", True)
+        Reg.Vorgabe(Key, "PosAk", 1)
+        Reg.Vorgabe(Key, "TsErw", False)
+        Reg.Vorgabe(Key, "TsFix", False)
+
+        Text = Sp.PosER(0) & Programm.Überschrift
+        Visible = False
+
+        If CBool(Reg.Lesen("O_EI", "mTT")) Then
+            ControlBox = True
+            TT.Active = True
+            mnuTsErw.ToolTipText = Sp.A(25)
+            mnuTsFix.ToolTipText = Sp.A(26)
+            mnuTsMin.ToolTipText = Sp.A(27)
+            mnuTsHilf.ToolTipText = Sp.A(28)
+            mnuTsAus.ToolTipText = Sp.A(29)
+        Else
+            ControlBox = False
+            TT.Active = False
+        End If
+        mnuTS.Cursor = Cursors.Hand
+
+        PosPlusAutomatisch.Checked = CBool(Reg.Lesen(Key, "PosAuto"))
+        Try
+            E_1a.Value = CDec(Reg.Lesen(Key, "PosAk"))
+        Catch ex As Exception
+        End Try
+        For Each Knopf As ToolStripItem In Wahl.Items
+            If TypeOf Knopf Is ToolStripButton Then
+                CType(Knopf, ToolStripButton).Checked = (CStr(Knopf.Tag) = CStr(Reg.Lesen(Key, "Wahl")))
+            End If
+        Next
+
+        ' Schreibt Hmin/Hmax passend zu den sichtbaren Zeilen, bevor Anpassen sie liest.
+        Aktuallisieren(True)
+
+        mnuTsErw.Checked = CBool(Reg.Lesen(Key, "TsErw"))
+        mnuTsFix.Checked = CBool(Reg.Lesen(Key, "TsFix"))
+        Fenster.Anpassen(Me, Key, FensterArt)
+    End Sub
+
+    Private Sub Pos_Shown(sender As Object, e As EventArgs) Handles Me.Shown
+        aktuall = True
+        E_Positionsnummer.Focus()
+    End Sub
+
+    Private Sub Form_Move(sender As Object, e As EventArgs) Handles Me.Move
+        If aktuall Then Fenster.Schieben(Me)
+    End Sub
+
+    Private Sub Pos_HelpButtonClicked(sender As Object, e As System.ComponentModel.CancelEventArgs) Handles Me.HelpButtonClicked
+        Fu.HilfeDateiStart("positionsnummern.html")
+    End Sub
+
+    Private Sub Übersicht_FormClosed(sender As Object, e As FormClosedEventArgs) Handles Me.FormClosed
+        Fenster.WennMöglichSchließen(Me)
+    End Sub
+
+    Private Sub ESC_Click(sender As Object, e As EventArgs) Handles ESC.Click
+        If Not mnuTsFix.Checked Then Close()
+    End Sub
+
+    Private Sub mnuTsErw_Click(sender As Object, e As EventArgs) Handles mnuTsErw.Click
+        If aktuall Then
+            Reg.Schreiben(Key, "TsErw", mnuTsErw.Checked)
+            Fenster.Anpassen(Me, Key, FensterArt)
+        End If
+    End Sub
+
+    Private Sub mnuTsFix_Click(sender As Object, e As EventArgs) Handles mnuTsFix.Click
+        Reg.Schreiben(Key, "TsFix", mnuTsFix.Checked)
+        Fenster.Anpassen(Me, Key, FensterArt)
+    End Sub
+
+    Private Sub mnuTsMin_Click(sender As Object, e As EventArgs) Handles mnuTsMin.Click
+        aktuall = False
+        WindowState = FormWindowState.Minimized
+        aktuall = True
+    End Sub
+
+    Private Sub mnuTsHilf_Click(sender As Object, e As EventArgs) Handles mnuTsHilf.Click
+        Fu.HilfeDateiStart("positionsnummern.html")
+    End Sub
+
+    Private Sub mnuTsAus_Click(sender As Object, e As EventArgs) Handles mnuTsAus.Click
+        Close()
+    End Sub
+
+End Class
+End Namespace

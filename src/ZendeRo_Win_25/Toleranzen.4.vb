@@ -1,0 +1,116 @@
+Namespace ZendeRo_Win_25
+Partial Class Toleranzen
+
+    ''' <summary>
+    ''' Vorgaben schreiben und das Fenster aus dem Register füllen: Listenart (LW 0 = Abmaße,
+    ''' 1 = Grenzmaße) mit den Spaltenköpfen der Toleranzliste, Nachkommastellen (LNK als
+    ''' Format, "0.000" = 3 Stellen), die gewählte Funktion (Wahl 1 bis 8, Tag der Knöpfe in Wahl),
+    ''' Menüzustand und Größe/Lage über Fenster.Anpassen.
+    ''' </summary>
+    Private Sub Toleranzen_Load(sender As Object, e As EventArgs) Handles MyBase.Load
+        Reg.Vorgabe(Key, "L", 0)
+        Reg.Vorgabe(Key, "T", 0)
+        Reg.Vorgabe(Key, "Wmin", 300)
+        Reg.Vorgabe(Key, "Wmax", 655)
+        Reg.Vorgabe(Key, "Hmin", 755)
+        Reg.Vorgabe(Key, "Hmax", 755)
+        Reg.Vorgabe(Key, "Wahl", 1)
+        Reg.Vorgabe(Key, "LW", 0)
+        Reg.Vorgabe(Key, "LNK", "0.000")
+        Reg.Vorgabe(Key, "TsErw", False)
+        Reg.Vorgabe(Key, "TsFix", False)
+
+        Text = Sp.Tol(0) & Programm.Überschrift
+        Visible = False
+
+        If CBool(Reg.Lesen("O_EI", "mTT")) Then
+            ControlBox = True
+            TT.Active = True
+            mnuTsErw.ToolTipText = Sp.A(25)
+            mnuTsFix.ToolTipText = Sp.A(26)
+            mnuTsMin.ToolTipText = Sp.A(27)
+            mnuTsHilf.ToolTipText = Sp.A(28)
+            mnuTsAus.ToolTipText = Sp.A(29)
+        Else
+            ControlBox = False
+            TT.Active = False
+        End If
+        mnuTS.Cursor = Cursors.Hand
+
+        ' Listenart und Nachkommastellen so anzeigen, wie ListeAK und ListenToleranzenInListeSchreiben
+        ' sie aus dem Register lesen.
+        LW1.Checked = (CInt(Reg.Lesen(Key, "LW")) = 0)
+        LW2.Checked = (CInt(Reg.Lesen(Key, "LW")) = 1)
+        Select Case CInt(Reg.Lesen(Key, "LW"))
+            Case 0
+                SP3.HeaderText = Sp.Tol(12)
+                SP4.HeaderText = Sp.Tol(13)
+            Case 1
+                SP3.HeaderText = Sp.Tol(14)
+                SP4.HeaderText = Sp.Tol(15)
+        End Select
+        SP2.HeaderText = Sp.Tol(57)
+        Dim Stellen As Integer = CStr(Reg.Lesen(Key, "LNK")).Length - 2
+        For Each NK As RadioButton In {Liste_NK_1, Liste_NK_2, Liste_NK_3, Liste_NK_4, Liste_NK_5}
+            NK.Checked = (NK.Text = Stellen.ToString)
+        Next
+        For Each Knopf As ToolStripItem In Wahl.Items
+            If TypeOf Knopf Is ToolStripButton Then
+                CType(Knopf, ToolStripButton).Checked = (CStr(Knopf.Tag) = CStr(Reg.Lesen(Key, "Wahl")))
+            End If
+        Next
+
+        mnuTsErw.Checked = CBool(Reg.Lesen(Key, "TsErw"))
+        mnuTsFix.Checked = CBool(Reg.Lesen(Key, "TsFix"))
+        Fenster.Anpassen(Me, Key, FensterArt)
+    End Sub
+
+    Private Sub Toleranzen_Shown(sender As Object, e As EventArgs) Handles Me.Shown
+        ' Erst nach dem Laden werden Verschieben und Größe gespeichert.
+        aktuall = True
+    End Sub
+
+    Private Sub Form_Move(sender As Object, e As EventArgs) Handles Me.Move
+        If aktuall Then Fenster.Schieben(Me)
+    End Sub
+
+    Private Sub Toleranzen_HelpButtonClicked(sender As Object, e As System.ComponentModel.CancelEventArgs) Handles Me.HelpButtonClicked
+        HilfeStarten()
+    End Sub
+
+    Private Sub Übersicht_FormClosed(sender As Object, e As FormClosedEventArgs) Handles Me.FormClosed
+        Fenster.WennMöglichSchließen(Me)
+    End Sub
+
+    Private Sub ESC_Click(sender As Object, e As EventArgs) Handles ESC.Click
+        If Not mnuTsFix.Checked Then Close()
+    End Sub
+
+    Private Sub mnuTsErw_Click(sender As Object, e As EventArgs) Handles mnuTsErw.Click
+        If aktuall Then
+            Reg.Schreiben(Key, "TsErw", mnuTsErw.Checked)
+            Fenster.Anpassen(Me, Key, FensterArt)
+        End If
+    End Sub
+
+    Private Sub mnuTsFix_Click(sender As Object, e As EventArgs) Handles mnuTsFix.Click
+        Reg.Schreiben(Key, "TsFix", mnuTsFix.Checked)
+        Fenster.Anpassen(Me, Key, FensterArt)
+    End Sub
+
+    Private Sub mnuTsMin_Click(sender As Object, e As EventArgs) Handles mnuTsMin.Click
+        aktuall = False
+        WindowState = FormWindowState.Minimized
+        aktuall = True
+    End Sub
+
+    Private Sub mnuTsHilf_Click(sender As Object, e As EventArgs) Handles mnuTsHilf.Click
+        HilfeStarten()
+    End Sub
+
+    Private Sub mnuTsAus_Click(sender As Object, e As EventArgs) Handles mnuTsAus.Click
+        Close()
+    End Sub
+
+End Class
+End Namespace
