@@ -318,7 +318,7 @@ Partial Class OnlineBibliothek
     End Sub
     Friend WithEvents InfoBild As PictureBox
     Friend WithEvents L As TreeView
-    Friend WithEvents SC1 As SplitContainer
+    Public WithEvents SC1 As SplitContainer
     Friend WithEvents AW As Button
     Public WithEvents TT As ToolTip
     Public WithEvents mnuTS As ToolStrip

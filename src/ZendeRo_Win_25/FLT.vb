@@ -14,12 +14,12 @@ Partial Friend Class FLT
     Friend WithEvents WahlA2 As ToolStripButton
     Friend WithEvents WahlA As ToolStrip
     Friend WithEvents mnuTS As ToolStrip
-    Friend WithEvents mnuTsErw As ToolStripButton
-    Friend WithEvents mnuTsFix As ToolStripButton
+    Public WithEvents mnuTsErw As ToolStripButton
+    Public WithEvents mnuTsFix As ToolStripButton
     Friend WithEvents mnuTsAus As ToolStripButton
     Friend WithEvents mnuTsHilf As ToolStripButton
     Friend WithEvents mnuTsMin As ToolStripButton
-    Friend WithEvents SC1 As SplitContainer
+    Public WithEvents SC1 As SplitContainer
     Friend WithEvents mnuTsOK0 As ToolStripButton
     Friend WithEvents mnuM As ContextMenuStrip
     Friend WithEvents mnuM_Leer As ToolStripMenuItem
