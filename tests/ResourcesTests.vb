@@ -43,6 +43,8 @@ Public Class ResourcesTests
                 Catch Ex As Exception
                     Fehler.Add(T.Name & ": " & Ex.GetBaseException().Message)
                 Finally
+                    ' As on closing (Fenster.WennMöglichSchließen): handlers stay quiet while disposing.
+                    Try : CObj(Aktuell).aktuall = False : Catch : End Try
                     If Aktuell IsNot Nothing Then Aktuell.Dispose()
                     Aktuell = Nothing
                 End Try

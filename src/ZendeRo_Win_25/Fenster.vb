@@ -116,6 +116,9 @@ Public Class Fenster
         Dim ZuStartendeSubS As String
 
         If Not FormObjekt Is Nothing Then
+            ' Under Mono, disposing a closed window still raises its lists' selection events; with
+            ' aktuall cleared their handlers leave at once instead of reading emptied lists.
+            Try : CObj(FormObjekt).aktuall = False : Catch ex As Exception : End Try
             ' The Tag is split at its last "|": "UE|Z_BO" starts "Z_BO" with caller "UE", which
             ' restores the chain one step back. A Tag without "|" gives PosCursorL 0, so the whole
             ' Tag is the key and the caller is "".
