@@ -256,7 +256,7 @@ Public Class Bohrbild3D
                 ' All counters are Short, so more than 32767 files, or longer paths, raise
                 ' OverflowException.
                 For n = 0 To CShort(Dateien.Count - 1)
-                    ob = CShort(InStrRev(Dateien(n), "\"))
+                    ob = CShort(InStrRev(Dateien(n), IO.Path.DirectorySeparatorChar))
                     uv = CShort(InStrRev(Dateien(n), "."))
                     KürzenOB = CShort(uv - ob - 1)
                     ListeErstellen.Items.Add(Dateien(n).Substring(ob, KürzenOB))

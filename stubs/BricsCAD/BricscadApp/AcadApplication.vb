@@ -17,6 +17,7 @@ Namespace BricscadApp
 
         Public Sub New()
             Sitzung.Anmelden(Me)
+            LaufendeObjekte.Laufend = Me
         End Sub
 
         Public ReadOnly Property ActiveDocument As AcadDocument
@@ -100,6 +101,7 @@ Namespace BricscadApp
         ''' <summary>Writes the dump; the drawing state stays for the next application object of the process.</summary>
         Public Sub Quit()
             Sitzung.Notieren("Quit")
+            If LaufendeObjekte.Laufend Is Me Then LaufendeObjekte.Laufend = Nothing
             Sitzung.DumpSchreiben()
         End Sub
 

@@ -1,7 +1,8 @@
 ' Stand-in for BricsCAD: the command line. Every string sent is logged; LISP in it is evaluated;
 ' the commands whose results the program reads back are carried out plainly (UCS, -INSERT/INSERT,
-' BMINSERT, ROTATE, MOVE, ERASE, EXPLODE, HELIX, MLEADER, MLEADEREDITEXT, a system variable as
-' command), every other command is only logged. BeginCommand/EndCommand are raised around each
+' BMINSERT, ROTATE, MOVE, ERASE, EXPLODE, HELIX, MLEADER, MLEADEREDITEXT, the dimension commands of
+' Bemaszen.vb, a system variable as command, a command defined in LISP as C:name), every other
+' command is only logged. BeginCommand/EndCommand are raised around each
 ' command, EndLisp after each LISP expression. An input PAUSE with no queued answer cancels like
 ' ESC: the rest is dropped and ERRNO becomes -3.
 Imports BricscadDb
@@ -233,6 +234,14 @@ Namespace BricscadStandIn
             Dim n = Befehl.TrimStart("_"c, "."c).ToUpperInvariant()
             Sitzung.Notieren("Command " & n)
             Sitzung.BefehlBeginnt(n)
+            Dim c As Object = Nothing
+            If Sitzung.Lisp.TryGetValue("C:" & n, c) AndAlso TypeOf c Is LispFunktion Then
+                ' A command defined in LISP: its function runs; EndLisp follows EndCommand.
+                Lisp.Auswerten(d, New List(Of Object) From {New LispSymbol("C:" & n)})
+                Sitzung.BefehlEndet(n)
+                Sitzung.LispEndet()
+                Return
+            End If
             Select Case n
                 Case "UCS" : Bks(d, q)
                 Case "-INSERT", "INSERT" : Einfügen(d, q, False)
@@ -244,11 +253,14 @@ Namespace BricscadStandIn
                 Case "EXPLODE" : Auflösen(d, q)
                 Case "HELIX" : Wendel(d, q)
                 Case "MLEADER" : Führung(d, q)
+                Case "DIMLINEAR", "DIMALIGNED", "DIMRADIUS", "DIMDIAMETER", "DIMANGULAR", "DIMARC", "DIMBASELINE", "DIMCONTINUE"
+                    Bemaßen.Befehl(d, n, q)
                 Case "MLEADEREDITEXT"
                     Do While q.KommtStichwort() : q.Nächstes() : Loop
                     Do While q.Übrig : q.Punkt("Specify point") : Loop
                 Case Else
-                    If IstVariable(d, n) AndAlso q.Übrig Then
+                    If Befehle3D.Ausführen(d, n, q) Then
+                    ElseIf IstVariable(d, n) AndAlso q.Übrig Then
                         d.Variablen.Schreiben(n, q.Nächstes())
                     Else
                         q.RestVerwerfen()
@@ -303,6 +315,7 @@ Namespace BricscadStandIn
                     Else
                         ks.Setzen(e.Hüllpunkte()(0), ks.X, ks.Y)
                     End If
+                Case "F", "FA" : Befehle3D.Fläche(d, q)
                 Case "3"
                     Dim o = q.Punkt("origin"), x = q.Punkt("X axis point"), y = q.Punkt("Y axis point")
                     ks.Setzen(o, Minus(x, o), Minus(y, o))

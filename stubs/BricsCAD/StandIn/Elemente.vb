@@ -824,7 +824,8 @@ Namespace BricscadStandIn
         Inherits Element
         Implements AcadDimension
 
-        ''' <summary>"AcDbRotatedDimension", "AcDb3PointAngularDimension" or "AcDbArcDimension".</summary>
+        ''' <summary>"AcDbRotatedDimension", "AcDbAlignedDimension", "AcDbRadialDimension", "AcDbDiametricDimension",
+        ''' "AcDb3PointAngularDimension", "AcDb2LineAngularDimension" or "AcDbArcDimension".</summary>
         Friend mArt As String
         Friend mPunkte As New List(Of Double())
         Friend mWinkel As Double
@@ -858,8 +859,10 @@ Namespace BricscadStandIn
                     Case "AcDbRotatedDimension"
                         Dim d = Minus(mPunkte(1), mPunkte(0))
                         Return Math.Abs(d(0) * Math.Cos(mWinkel) + d(1) * Math.Sin(mWinkel)) * LinearScaleFactor
-                    Case "AcDb3PointAngularDimension"
+                    Case "AcDb3PointAngularDimension", "AcDb2LineAngularDimension"
                         Return WinkelZwischen()
+                    Case "AcDbAlignedDimension", "AcDbRadialDimension", "AcDbDiametricDimension"
+                        Return Länge(Minus(mPunkte(1), mPunkte(0))) * LinearScaleFactor
                     Case Else
                         Dim a = Minus(mPunkte(1), mPunkte(0)), b = Minus(mPunkte(2), mPunkte(0))
                         Return Länge(a) * Normiert(Winkel(b(0), b(1)) - Winkel(a(0), a(1))) * LinearScaleFactor
@@ -901,6 +904,28 @@ Namespace BricscadStandIn
 
         Friend Overrides Function Hüllpunkte() As List(Of Double())
             Return mPunkte.ToList()
+        End Function
+
+        ''' <summary>The groups entget gives after 0 and 8, in DXF order; for a rotated or aligned dimension
+        ''' 10 is where the dimension line meets the second extension line, 13 and 14 the origins.</summary>
+        Friend Function Gruppen() As List(Of Object)
+            Dim r As New List(Of Object) From {New LispPaar With {.A = 100, .B = "AcDbEntity"}, New LispPaar With {.A = 100, .B = "AcDbDimension"}}
+            If mArt <> "AcDbRotatedDimension" AndAlso mArt <> "AcDbAlignedDimension" Then
+                r.Add(New LispPaar With {.A = 100, .B = mArt})
+                Return r
+            End If
+            Dim x = If(mArt = "AcDbRotatedDimension", {Math.Cos(mWinkel), Math.Sin(mWinkel), 0}, Einheit(Minus(mPunkte(1), mPunkte(0))))
+            Dim n = {-x(1), x(0), 0.0}
+            r.Add(Lisp.Gruppe(10, Plus(mPunkte(1), Mal(n, Skalar(Minus(mPunkte(2), mPunkte(1)), n)))))
+            r.Add(Lisp.Gruppe(210, {0, 0, 1}))
+            r.Add(New LispPaar With {.A = 100, .B = "AcDbAlignedDimension"})
+            r.Add(Lisp.Gruppe(13, mPunkte(0)))
+            r.Add(Lisp.Gruppe(14, mPunkte(1)))
+            If mArt = "AcDbRotatedDimension" Then
+                r.Add(New LispPaar With {.A = 50, .B = mWinkel})
+                r.Add(New LispPaar With {.A = 100, .B = "AcDbRotatedDimension"})
+            End If
+            Return r
         End Function
 
         Protected Overrides Sub Tiefenkopie()

@@ -1,6 +1,6 @@
 ' Stand-in for BricsCAD: a small LISP reader and evaluator for the expressions the program sends
-' (defun, setq, if, while, progn, command/vl-cmdf, getvar/setvar, getpoint, ssget and friends,
-' entlast, entget, strcat, list, vla-sendcommand).
+' (defun, lambda, setq, if, while, progn, command/vl-cmdf, getvar/setvar, getpoint, ssget and
+' friends, entlast, entget, entmod, strcat, list, point math, vl-sort, vla-sendcommand).
 Imports System.Globalization
 Imports System.Text
 
@@ -154,6 +154,7 @@ Namespace BricscadStandIn
                     Case "T" : Return True
                     Case "NIL" : Return Nothing
                     Case "PAUSE" : Return PauseMarke.Instanz
+                    Case "PI" : Return Math.PI
                 End Select
                 Dim w As Object = Nothing
                 If Rahmen IsNot Nothing AndAlso Rahmen.TryGetValue(sym.Name, w) Then Return w
@@ -167,6 +168,14 @@ Namespace BricscadStandIn
             If kopf Is Nothing Then Throw New LispFehler("bad function")
             Select Case kopf.Name
                 Case "QUOTE" : Return liste(1)
+                Case "FUNCTION" : Return Auswerten(d, liste(1), Rahmen)
+                Case "LAMBDA"
+                    Dim f As New LispFunktion
+                    For Each p In CType(If(liste(1), New List(Of Object)), List(Of Object))
+                        f.Parameter.Add(CType(p, LispSymbol).Name)
+                    Next
+                    f.Rumpf.AddRange(liste.Skip(2))
+                    Return f
                 Case "DEFUN"
                     Dim f As New LispFunktion
                     Dim lokal = False
@@ -219,18 +228,19 @@ Namespace BricscadStandIn
             End Select
             Dim args = liste.Skip(1).Select(Function(a) Auswerten(d, a, Rahmen)).ToList()
             Dim uf As Object = Nothing
-            If Sitzung.Lisp.TryGetValue(kopf.Name, uf) AndAlso TypeOf uf Is LispFunktion Then
-                Dim f = CType(uf, LispFunktion)
-                Dim neu As New Dictionary(Of String, Object)
-                For i = 0 To f.Parameter.Count - 1
-                    neu(f.Parameter(i)) = If(i < args.Count, args(i), Nothing)
-                Next
-                For Each n In f.Lokale
-                    neu(n) = Nothing
-                Next
-                Return Folge(d, f.Rumpf, neu)
-            End If
+            If Sitzung.Lisp.TryGetValue(kopf.Name, uf) AndAlso TypeOf uf Is LispFunktion Then Return Aufrufen(d, CType(uf, LispFunktion), args)
             Return Eingebaut(d, kopf.Name, args)
+        End Function
+
+        Private Function Aufrufen(d As Dokument, f As LispFunktion, args As List(Of Object)) As Object
+            Dim neu As New Dictionary(Of String, Object)
+            For i = 0 To f.Parameter.Count - 1
+                neu(f.Parameter(i)) = If(i < args.Count, args(i), Nothing)
+            Next
+            For Each n In f.Lokale
+                neu(n) = Nothing
+            Next
+            Return Folge(d, f.Rumpf, neu)
         End Function
 
         Private Function Folge(d As Dokument, Ausdrücke As IEnumerable(Of Object), Rahmen As Dictionary(Of String, Object)) As Object
@@ -274,6 +284,11 @@ Namespace BricscadStandIn
 
         Friend Function AlsListe(p As Double()) As List(Of Object)
             Return p.Select(Function(x) CObj(x)).ToList()
+        End Function
+
+        ''' <summary>A point group of entget: (code x y z).</summary>
+        Friend Function Gruppe(Code As Integer, p As Double()) As List(Of Object)
+            Return New List(Of Object) From {Code}.Concat(AlsListe(p)).ToList()
         End Function
 
         Private Function Gleich(a As Object, b As Object) As Boolean
@@ -368,6 +383,7 @@ Namespace BricscadStandIn
                     Return a(1)
                 Case "GETPOINT"
                     Dim p = Sitzung.Nehmen(String.Join(" ", a.Where(Function(x) TypeOf x Is String)))
+                    If p IsNot Nothing AndAlso p.Art = AntwortArt.Text AndAlso p.Text = "" Then Return Nothing
                     If p Is Nothing OrElse p.Art <> AntwortArt.Punkt Then Throw New AbbruchAusnahme()
                     d.Variablen.LetzterPunkt(p.Punkt)
                     Return AlsListe(p.Punkt)
@@ -393,7 +409,50 @@ Namespace BricscadStandIn
                         New LispPaar With {.A = 0, .B = e.DxfName},
                         New LispPaar With {.A = 8, .B = e.mLayer}}
                     If TypeOf e Is Blockreferenz Then r.Add(New LispPaar With {.A = 2, .B = CType(e, Blockreferenz).mBlock})
+                    If TypeOf e Is Kreis Then r.Add(Gruppe(10, CType(e, Kreis).mMitte))
+                    If TypeOf e Is Bemaßung Then r.AddRange(CType(e, Bemaßung).Gruppen())
                     Return r
+                Case "ENTMOD"
+                    ' Of a dimension, group 10 (a point of the dimension line) moves the line.
+                    Dim l = TryCast(a(0), List(Of Object))
+                    Dim e = TryCast(l?.OfType(Of LispPaar).FirstOrDefault(Function(g) Gleich(g.A, -1))?.B, Bemaßung)
+                    Dim g10 = l?.OfType(Of List(Of Object)).FirstOrDefault(Function(g) g.Count = 4 AndAlso Gleich(g(0), 10))
+                    If e Is Nothing OrElse g10 Is Nothing Then Return Nothing
+                    e.mPunkte(2) = CType(AlsWert(g10.Skip(1).ToList()), Double())
+                    Return a(0)
+                Case "REVERSE"
+                    Dim l = If(TryCast(a(0), List(Of Object)), New List(Of Object)).ToList()
+                    l.Reverse()
+                    Return l
+                Case "APPEND" : Return a.SelectMany(Function(x) If(TryCast(x, List(Of Object)), New List(Of Object))).ToList()
+                Case "DISTANCE" : Return Abstand(CType(AlsWert(a(0)), Double()), CType(AlsWert(a(1)), Double()))
+                Case "ANGLE"
+                    Dim p = CType(AlsWert(a(0)), Double()), q = CType(AlsWert(a(1)), Double())
+                    Return Winkel(q(0) - p(0), q(1) - p(1))
+                Case "POLAR"
+                    Dim p = CType(AlsWert(a(0)), Double()), w = Zahl(a(1)), l = Zahl(a(2))
+                    Return AlsListe({p(0) + l * Math.Cos(w), p(1) + l * Math.Sin(w), p(2)})
+                Case "INTERS"
+                    ' The lines through p1 p2 and p3 p4 (in XY); with onseg nil they are extended.
+                    Dim p = a.Take(4).Select(Function(x) CType(AlsWert(x), Double())).ToList()
+                    Dim r = Minus(p(1), p(0)), s = Minus(p(3), p(2))
+                    Dim n = r(0) * s(1) - r(1) * s(0)
+                    If Math.Abs(n) < Eps Then Return Nothing
+                    Dim t = ((p(2)(0) - p(0)(0)) * s(1) - (p(2)(1) - p(0)(1)) * s(0)) / n
+                    Dim u = ((p(2)(0) - p(0)(0)) * r(1) - (p(2)(1) - p(0)(1)) * r(0)) / n
+                    If (a.Count < 5 OrElse Wahr(a(4))) AndAlso (t < 0 OrElse t > 1 OrElse u < 0 OrElse u > 1) Then Return Nothing
+                    Return AlsListe(Plus(p(0), Mal(r, t)))
+                Case "VL-SORT"
+                    ' Each element goes before the first one the function does not put in front of it.
+                    Dim f = CType(a(1), LispFunktion), r As New List(Of Object)
+                    For Each x In If(TryCast(a(0), List(Of Object)), New List(Of Object))
+                        Dim i = r.FindIndex(Function(y) Not Wahr(Aufrufen(d, f, New List(Of Object) From {y, x})))
+                        r.Insert(If(i < 0, r.Count, i), x)
+                    Next
+                    Return r
+                Case "ALERT"
+                    Sitzung.Notieren("LISP alert: " & CStr(a(0)))
+                    Return Nothing
                 Case "TBLOBJNAME" : Return Nothing
                 Case "VLAX-GET-ACAD-OBJECT" : Return New LispSymbol("ACAD")
                 Case "VLA-GET-ACTIVEDOCUMENT" : Return d
@@ -407,7 +466,7 @@ Namespace BricscadStandIn
             Throw New LispFehler("no function definition: " & Name)
         End Function
 
-        ''' <summary>(ssget "X" filter) over model and paper space; without "X" the user picks (answer queue).</summary>
+        ''' <summary>(ssget "X" filter) over model and paper space, (ssget "_C"|"_W" p1 p2 filter) a crossing or window; otherwise the user picks (answer queue).</summary>
         Private Function Auswahl(d As Dokument, a As List(Of Object)) As Object
             Dim f As New Filter
             Dim filterListe = TryCast(a.LastOrDefault(), List(Of Object))
@@ -418,8 +477,14 @@ Namespace BricscadStandIn
                 Next
             End If
             Dim s As New LispAuswahl
-            If a.Count > 0 AndAlso TypeOf a(0) Is String AndAlso String.Equals(CStr(a(0)), "X", StringComparison.OrdinalIgnoreCase) Then
+            Dim modus = If(a.Count > 0 AndAlso TypeOf a(0) Is String, CStr(a(0)).Trim().TrimStart("_"c).ToUpperInvariant(), "")
+            If modus = "X" Then
                 s.Elemente.AddRange(d.mModell.Liste.Concat(d.mPapier.Liste).Where(Function(e) f.Passt(e)))
+            ElseIf (modus = "C" OrElse modus = "W") AndAlso a.Count >= 3 Then
+                ' A crossing or window between the two points: no pick of the user.
+                Dim fenster As New Auswahlsatz("", Nothing)
+                fenster.Select(If(modus = "C", BricscadDb.AcSelect.acSelectionSetCrossing, BricscadDb.AcSelect.acSelectionSetWindow), AlsWert(a(1)), AlsWert(a(2)), Nothing, Nothing)
+                s.Elemente.AddRange(fenster.Elemente.Where(Function(e) f.Passt(e)))
             Else
                 s.Elemente.AddRange(Sitzung.AuswahlAntwort(f))
             End If

@@ -126,6 +126,11 @@ Namespace BricscadStandIn
             Next
         End Sub
 
+        ''' <summary>The next queued answer without taking it; Nothing when none is queued.</summary>
+        Friend Function Vorschau() As String
+            Return If(Antworten.Count = 0, Nothing, Antworten.Peek())
+        End Function
+
         Public Sub AntwortenLeeren()
             Antworten.Clear()
         End Sub

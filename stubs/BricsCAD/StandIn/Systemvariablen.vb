@@ -26,6 +26,7 @@ Namespace BricscadStandIn
             Werte("VIEWSIZE") = 100.0
             Werte("VIEWCTR") = New Double() {0, 0, 0}
             Werte("LASTPOINT") = New Double() {0, 0, 0}
+            Werte("INSBASE") = New Double() {0, 0, 0}
             Werte("SNAPUNIT") = New Double() {10, 10}
             Werte("GRIDUNIT") = New Double() {10, 10}
             For Each n In {"MODEMACRO", "USERS1", "USERS2", "USERS3", "USERS4", "USERS5"}
