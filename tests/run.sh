@@ -1,25 +1,33 @@
 #!/usr/bin/env bash
-# Builds the program and its tests, starts the local SFTP server, runs xunit under Mono and Xvfb,
-# and ends with the line "N passed, N failed".
+# Builds the program and its tests, starts the local SFTP server, runs each test class in its own
+# Mono process under Xvfb (each with a fresh HOME, so a new registry and one drawing of the CAD
+# stand-in), and ends with the line "N passed, N failed".
 set -uo pipefail
 cd "$(dirname "$0")/.."
 dotnet build tests/Tests.vbproj -c Release -v q -clp:NoSummary || exit 1
 [ -f stubs/sftp/start.sh ] && bash stubs/sftp/start.sh
 runner="${NUGET_PACKAGES:-$HOME/.nuget/packages}/xunit.runner.console/2.9.3/tools/net48/xunit.console.exe"
-export MONO_IOMAP=all HOME="${TEST_HOME:-$(mktemp -d)}"
-mkdir -p "$HOME/.fonts"
-xml=$(mktemp)
-timeout 2400 xvfb-run -a mono "$runner" tests/bin/Release/net48/Tests.dll -noshadow -xml "$xml"
-rc=$?
+out=$(mktemp -d)
+classes=$(grep -h -oP '^Public Class \K[^\s(]+' tests/*.vb | sort -u)
+run_class() {
+  local home; home=$(mktemp -d); mkdir -p "$home/.fonts"
+  cd tests/bin/Release/net48 && HOME="$home" MONO_IOMAP=all timeout 900 xvfb-run -a \
+    mono "$1" Tests.dll -noshadow -class "$2" -xml "$3/$2.xml" > "$3/$2.log" 2>&1
+  echo "$2: exit $?"; grep -E '\[FAIL\]' "$3/$2.log"
+}
+export -f run_class
+printf '%s\n' $classes | xargs -P "${TEST_JOBS:-4}" -I{} bash -c 'run_class "$0" {} "$1"' "$runner" "$out"
 [ -f stubs/sftp/stop.sh ] && bash stubs/sftp/stop.sh
-python3 - "$xml" <<'PY'
-import sys, xml.etree.ElementTree as ET
-try:
-    a = ET.parse(sys.argv[1]).getroot().findall("assembly")
-    p = sum(int(x.get("passed", 0)) for x in a); f = sum(int(x.get("failed", 0)) + int(x.get("errors", 0) or 0) for x in a)
-except Exception:
-    p, f = 0, 1
+python3 - "$out" $classes <<'PY'
+import sys, os, xml.etree.ElementTree as ET
+p = f = 0
+for c in sys.argv[2:]:
+    x = os.path.join(sys.argv[1], c + ".xml")
+    try:
+        for a in ET.parse(x).getroot().findall("assembly"):
+            p += int(a.get("passed", 0)); f += int(a.get("failed", 0)) + int(a.get("errors", 0) or 0)
+    except Exception:
+        print(c + ": no result (crashed or timed out)"); f += 1
 print(f"{p} passed, {f} failed")
 sys.exit(1 if f or p == 0 else 0)
 PY
-[ $? -eq 0 ] && [ $rc -eq 0 ]
