@@ -566,6 +566,7 @@ Public Class Sicherungsringe
     Private Sub Erstellen(ByVal WieErstellen As Short)
 
         'WieErstellen: 0 = Block einfügen / 1 = Block immer wieder einfügen / 2 = Block erneuerun mit Pfeil
+        If L.SelectedNode.Tag IsNot Nothing Then Exit Sub
         If CAD.Start(True, True, Nothing) = False Then Exit Sub
 
         CAD.ZurückAnfang()

@@ -114,7 +114,7 @@ Partial Public Class Profile
                 Case "RO0501"
                     B = "11000011110110" : C = "Profile_Ro"
                 Case "RO0502"
-                    B = "11000011110101" : C = "Profile_Ro"
+                    B = "11000011110110" : C = "Profile_Ro"
                 Case "RO0503"
                     B = "11000011110011" : C = "Profile_Ro"
                 Case "RO06"

@@ -7,6 +7,7 @@ Partial Public Class Profile
 
     Private Sub Erstellen(WieErstellen As Int16)
         If mnuTsOK1.Enabled = False Then Exit Sub
+        If L.SelectedNode.Tag IsNot Nothing Then Exit Sub
         ' If the CAD connection fails, the method leaves before any state is saved or the form is
         ' disabled, so there is nothing to restore.
         If CAD.Start(True, True, Nothing) = False Then Exit Sub
@@ -339,9 +340,8 @@ Partial Public Class Profile
                     CAD.AltParameterSetzen() : CAD.BksSetzen()
                     Fenster.EinAus(Me, True, True) : Exit Sub
                 End If
-                ' The second argument is the outer diameter minus twice the wall. For example,
-                ' 48.3 and 3.2 give 41.9.
-                FU_Proflie.Rohr3D(N, GrößeX, (GrößeX - GrößeY - GrößeY), -GrößeZ, AbMlVoll, AbMlHalb, AbMlWinkelÖ)
+                ' Rohr3D takes the wall, as in RO0403, and works out the bore itself.
+                FU_Proflie.Rohr3D(N, GrößeX, GrößeY, -GrößeZ, AbMlVoll, AbMlHalb, AbMlWinkelÖ)
                 Drehung = 0
             Case "RO0401", "RO0501", "RO0601"
                 OFS = 0

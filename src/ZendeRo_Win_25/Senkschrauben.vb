@@ -1033,16 +1033,14 @@ Public Class Senkschrauben
                             Arr(30, 1) = Arr(24, 1)
                             Arr(30, 2) = Arr(0, 2)
 
-                            If vZ.Checked Then Layer.NummerSeiteErstellenSetzen(1, "ME", True, True, True) Else Layer.NummerSeiteErstellenSetzen(3, "ME", True, True, True)
+                            If Not vZ.Checked Then Layer.NummerSeiteErstellenSetzen(1, "ME", True, True, True) Else Layer.NummerSeiteErstellenSetzen(3, "ME", True, True, True)
                             CAD.AddLwPolyline(Arr, 3, 12, True)
                             CAD.AddLine(Arr, 9, 6, 0, 0)
                             CAD.AddLine(Arr, 4, 11, 0, 0)
 
-                            ' The vZ test here is the reverse of the front view for ISO2009 and
-                            ' ISO2010.
                             If mG.Checked Then CAD.AddLine(Arr, 29, 30, 0, 0)
 
-                            If vZ.Checked Then
+                            If Not vZ.Checked Then
                                 Layer.NummerSeiteErstellenSetzen(3, "ME", True, True, True)
                                 CAD.AddLwPolyline(Arr, 13, 16, False)
                                 CAD.AddLine(Arr, 17, 18, 0, 0)

@@ -31,7 +31,7 @@ Partial Public Class ZylinderUndFlachkopfschrauben
         MNr = "DIN6912"
         MNp = L.Nodes.Add(MNr & "_0", MNr, 4, 4)
         MNp.Nodes.Add(MNr & "_1", Sp.A(98), 4, 4)
-        MNp.Nodes.Add(MNr & "_2", Sp.A(98) & " " & Sp.A(46), 5, 5)
+        MNp.Nodes.Add(MNr & "_3", Sp.A(98) & " " & Sp.A(46), 5, 5)
         MNp.Nodes.Add(MNr & "_5", Sp.A(97), 6, 6)
         MNp.Nodes.Add(MNr & "_6", Sp.A(102), 7, 7)
         If Definitionen.Programm.ProgArtWahl = 0 Then

@@ -200,8 +200,8 @@ Partial Public Class ZylinderUndFlachkopfschrauben
                 ' included, must be created after this line.
                 Dim Zuletzt As Int32 = CAD.LetztesElementIndex()
                 ' Chooses the drawing by norm and view, e.g. "ISO4762_1". A combination without a
-                ' Case below, such as "ISO4762_5", draws nothing, but the block call still runs
-                ' over the empty range after Zuletzt.
+                ' Case below draws nothing, but the block call still runs over the empty range
+                ' after Zuletzt.
                 Dim AkDateiname As String = AkWahl.Daten(AkWahl.AKDatenSatz).Normnamen + "_" + AkWahl.Daten(AkWahl.AKDatenSatz).AnsichsNr
                 Select Case AkDateiname
                     Case "ISO4762_1", "DIN6912_1", "ISO14580_1"
@@ -451,7 +451,7 @@ Partial Public Class ZylinderUndFlachkopfschrauben
                             Layer.NummerSeiteErstellenSetzen(5, "ME", True, True, True)
                             CAD.AddLine(AKPunkte, 7, 8, 0, 0)
                         End If
-                    Case "DIN6912_5", "ISO14580_5"
+                    Case "ISO4762_5", "DIN6912_5", "ISO14580_5"
                         BKs = 0.0
                         Dim AKPunkte(6, 3) As Double
                         AKPunkte(0, 0) = Poly(0)
