@@ -102,6 +102,8 @@ Public Class Fenster
                     'continue
                 Else
                     .Item(ZählerL).Visible = False
+                    ' As in WennMöglichSchließen: no handler runs while Mono disposes the lists.
+                    Try : FensterObj.aktuall = False : Catch ex As Exception : End Try
                     .Item(ZählerL).Dispose()
                 End If
             Next
