@@ -21,18 +21,7 @@ Partial Friend Class Einstellungen
         Text = Sp.EiSt(0) & Programm.Überschrift
         Visible = False
 
-        If CBool(Reg.Lesen(Key, "mTT")) Then
-            ControlBox = True
-            TT.Active = True
-            mnuTsErw.ToolTipText = Sp.A(25)
-            mnuTsFix.ToolTipText = Sp.A(26)
-            mnuTsMin.ToolTipText = Sp.A(27)
-            mnuTsHilf.ToolTipText = Sp.A(28)
-            mnuTsAus.ToolTipText = Sp.A(29)
-        Else
-            ControlBox = False
-            TT.Active = False
-        End If
+        Tooltipps()
         mnuTS.Cursor = Cursors.Hand
 
         ' Sprache
@@ -86,6 +75,24 @@ Partial Friend Class Einstellungen
         Fenster.Anpassen(Me, Key, FensterArt)
     End Sub
 
+    ''' <summary>
+    ''' Tooltips nach O_EI\mTT: ein mit Hilfeknopf und Texten der Menüknöpfe, aus ohne beides.
+    ''' </summary>
+    Private Sub Tooltipps()
+        If CBool(Reg.Lesen(Key, "mTT")) Then
+            ControlBox = True
+            TT.Active = True
+            mnuTsErw.ToolTipText = Sp.A(25)
+            mnuTsFix.ToolTipText = Sp.A(26)
+            mnuTsMin.ToolTipText = Sp.A(27)
+            mnuTsHilf.ToolTipText = Sp.A(28)
+            mnuTsAus.ToolTipText = Sp.A(29)
+        Else
+            ControlBox = False
+            TT.Active = False
+        End If
+    End Sub
+
     Private Sub Einstellungen_Shown(sender As Object, e As EventArgs) Handles Me.Shown
         aktuall = True
     End Sub
@@ -136,5 +143,71 @@ Partial Friend Class Einstellungen
         Close()
     End Sub
 
+    ''' <summary>
+    ''' Tooltips ein/aus (O_EI\mTT, von jedem Fenster beim Laden gelesen), hier sofort wirksam.
+    ''' </summary>
+    Private Sub Sprache_TT_CheckedChanged(sender As Object, e As EventArgs) Handles Sprache_TT.CheckedChanged
+        If aktuall Then
+            Reg.Schreiben(Key, "mTT", Sprache_TT.Checked)
+            Tooltipps()
+        End If
+    End Sub
+
+    ''' <summary> Werkzeugkästen beim Einlesen des Menüs einschalten (O_EI\CAD_WKon). </summary>
+    Private Sub CAD_EinstellungenMenüWerkzeug_CheckedChanged(sender As Object, e As EventArgs) Handles CAD_EinstellungenMenüWerkzeug.CheckedChanged
+        If aktuall Then Reg.Schreiben(Key, "CAD_WKon", CAD_EinstellungenMenüWerkzeug.Checked)
+    End Sub
+
+    ''' <summary> Vordergrund und Magnet; der Schalter heißt wie sein Wert (O_EI\FensterIO, FensterMagnet). </summary>
+    Private Sub Fenster_CheckedChanged(sender As Object, e As EventArgs) Handles FensterIO.CheckedChanged, FensterMagnet.CheckedChanged
+        If aktuall Then Reg.Schreiben(Key, sender.Name, sender.Checked)
+    End Sub
+
+    ''' <summary> Schriftdatei des Textstils (O_EI\FileFont). </summary>
+    Private Sub CAD_FontfileListe_TextChanged(sender As Object, e As EventArgs) Handles CAD_FontfileListe.TextChanged
+        If aktuall Then Reg.Schreiben(Key, "FileFont", CAD_FontfileListe.Text)
+    End Sub
+
+    ''' <summary> Layerseite je Gruppe: CAD_LSN_NZ_L schreibt O_LS\NZ usw. </summary>
+    Private Sub CAD_LSN_TextChanged(sender As Object, e As EventArgs) Handles CAD_LSN_NZ_L.TextChanged, CAD_LSN_ZE_L.TextChanged,
+            CAD_LSN_ME_L.TextChanged, CAD_LSN_RS_L.TextChanged, CAD_LSN_PN_L.TextChanged, CAD_LSN_SY_L.TextChanged, CAD_LSN_3E_L.TextChanged
+        If aktuall Then Reg.Schreiben("O_LS", sender.Name.Split("_"c)(2), sender.Text)
+    End Sub
+
+    ''' <summary> Schrifthöhe des Textstils (O_EI\FontHeight). </summary>
+    Private Sub CAD_TS_H_ValueChanged(sender As Object, e As EventArgs) Handles CAD_TS_H.ValueChanged
+        If aktuall Then Reg.Schreiben(Key, "FontHeight", CAD_TS_H.Value)
+    End Sub
+
+    ''' <summary> Variablen: VaMlÜs schreibt O_EI\MlÜs, VaAbBemBem AbBemBem, VaAbVollBem AbVollBem. </summary>
+    Private Sub Va_ValueChanged(sender As Object, e As EventArgs) Handles VaMlÜs.ValueChanged, VaAbBemBem.ValueChanged, VaAbVollBem.ValueChanged
+        If aktuall Then Reg.Schreiben(Key, sender.Name.Substring(2), sender.Value)
+    End Sub
+
+    ''' <summary>
+    ''' Fenstervorgabe 0 bis 2 (Tag) nach O_EI\FensterVorgabe; Fenster.Vorgabe setzt Position,
+    ''' Vordergrund und Magnet der Vorgabe und sperrt oder gibt sie frei.
+    ''' </summary>
+    Private Sub FensterVorgabe_CheckedChanged(sender As Object, e As EventArgs) Handles FensterVorgabe_0.CheckedChanged, FensterVorgabe_1.CheckedChanged, FensterVorgabe_2.CheckedChanged
+        If aktuall And sender.Checked Then
+            Reg.Schreiben(Key, "FensterVorgabe", CShort(sender.Tag))
+            Fenster.Vorgabe(CShort(sender.Tag))
+        End If
+    End Sub
+
+    ''' <summary>
+    ''' Fensterposition 0 bis 10 (Tag; FensterP_0 ohne Tag = 0) nach O_EI\FensterPos; Fenster.Anpassen
+    ''' setzt dieses Fenster gleich dorthin, die übrigen beim nächsten Öffnen.
+    ''' </summary>
+    Private Sub FensterP_CheckedChanged(sender As Object, e As EventArgs) Handles FensterP_0.CheckedChanged, FensterP_1.CheckedChanged,
+            FensterP_2.CheckedChanged, FensterP_3.CheckedChanged, FensterP_4.CheckedChanged, FensterP_5.CheckedChanged, FensterP_6.CheckedChanged,
+            FensterP_7.CheckedChanged, FensterP_8.CheckedChanged, FensterP_9.CheckedChanged, FensterP_10.CheckedChanged
+        If aktuall And sender.Checked Then
+            Reg.Schreiben(Key, "FensterPos", CShort(Val(CStr(sender.Tag))))
+            Fenster.Anpassen(Me, Key, FensterArt)
+        End If
+    End Sub
+
 End Class
 End Namespace
+

@@ -340,17 +340,20 @@ Partial Public Class Pos
         Fenster.InVordergrund(Me, Me.ContainsFocus)
     End Sub
 
-    Private Sub DatenVonAnzeigeInPosNr(sender As Object, e As EventArgs)
+    Private Sub DatenVonAnzeigeInPosNr(sender As Object, e As EventArgs) Handles E_Positionsnummer.TextChanged, E_ZeichnungNr.TextChanged,
+            E_Bezeichnung1.TextChanged, E_Bezeichnung2.TextChanged, E_Stückzahl.ValueChanged, E_Länge.ValueChanged, E_Breite.ValueChanged,
+            E_Höhe.ValueChanged, E_LängenEinheit.SelectedIndexChanged, E_Gewicht.ValueChanged, E_GewichtsEinheit.SelectedIndexChanged, E_Preis.ValueChanged,
+            E_PreisEinheit.SelectedIndexChanged, E_Volumen.ValueChanged, E_VolumenEinheit.SelectedIndexChanged, E_Material.TextChanged, E_Bemerkung.TextChanged
         If aktuall Then
-            ' sender is Object, so Name is resolved at run time. Senders named anything other than
-            ' E_9 or E_16 skip straight to writing.
+            ' sender is Object, so Name is resolved at run time. Senders other than the length unit or
+            ' the remark skip straight to writing.
             Select Case sender.name
-                Case "E_9"
+                Case "E_LängenEinheit"
                     ' Both extra unit labels mirror the length unit, so all three dimensions show
                     ' the same unit.
                     E_aLängenEinheit.Text = E_LängenEinheit.Text
                     E_bLängenEinheit.Text = E_LängenEinheit.Text
-                Case "E_16"
+                Case "E_Bemerkung"
                     ' Only CR LF pairs are removed, which keeps the remark on one line. A lone CR
                     ' or LF stays in the text.
                     E_Bemerkung.Text = E_Bemerkung.Text.Replace(vbCrLf, "")

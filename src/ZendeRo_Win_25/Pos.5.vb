@@ -100,5 +100,40 @@ Partial Public Class Pos
         Close()
     End Sub
 
+    ''' <summary>
+    ''' Wahl1 bis Wahl3 (Tag 1 bis 3): 2D-Position, 3D-Position, alle 3D-Positionen eines
+    ''' Ansichtsfensters. Die Wahl wird gespeichert, Aktuallisieren schaltet die Knöpfe dazu.
+    ''' </summary>
+    Private Sub Wahl_Click(sender As Object, e As EventArgs) Handles Wahl1.Click, Wahl2.Click, Wahl3.Click
+        Reg.Schreiben(Key, "Wahl", CShort(sender.Tag))
+        For Each Knopf As ToolStripItem In Wahl.Items
+            If TypeOf Knopf Is ToolStripButton Then CType(Knopf, ToolStripButton).Checked = Knopf Is sender
+        Next
+        Aktuallisieren(False)
+    End Sub
+
+    Private Sub Wahl_DoubleClick(sender As Object, e As EventArgs) Handles Wahl1.DoubleClick, Wahl2.DoubleClick, Wahl3.DoubleClick
+        mnuTsOK0.PerformClick()
+    End Sub
+
+    ''' <summary>
+    ''' OK0 setzt eine Position, OK1 wiederholt bis nichts gewählt wird (in Wahl 3 gesperrt).
+    ''' </summary>
+    Private Sub mnuTsOK_Click(sender As Object, e As EventArgs) Handles mnuTsOK0.Click, mnuTsOK1.Click
+        Select Case CInt(Reg.Lesen(Key, "Wahl"))
+            Case 1 : PosEinfügen2D(sender Is mnuTsOK1)
+            Case 2 : PosEinfügen3D(sender Is mnuTsOK1)
+            Case 3 : PosEinfügen3Dalle()
+        End Select
+    End Sub
+
+    Private Sub PosPlusAutomatisch_CheckedChanged(sender As Object, e As EventArgs) Handles PosPlusAutomatisch.CheckedChanged
+        If aktuall Then Reg.Schreiben(Key, "PosAuto", PosPlusAutomatisch.Checked)
+    End Sub
+
+    Private Sub mnuTMassStab_Click(sender As Object, e As EventArgs) Handles mnuTMassStab.Click
+        Fenster.Starten("O_MA", Key)
+    End Sub
+
 End Class
 End Namespace

@@ -128,6 +128,11 @@ Partial Public Class ProjektVerwaltung
         Fu.HilfeDateiStart("projektverwaltung.html")
     End Sub
 
+    ' Für dieses Fenster gibt es keine eigenen Videos: die der Übersicht.
+    Private Sub mnuStVideo_Click(sender As Object, e As EventArgs) Handles mnuStVideo.Click
+        Übersicht.mnuStVideo.PerformClick()
+    End Sub
+
     Private Sub mnuTsAus_Click(sender As Object, e As EventArgs) Handles mnuTsAus.Click
         Close()
     End Sub
@@ -418,6 +423,156 @@ Partial Public Class ProjektVerwaltung
         L1_ListeAK()
     End Sub
 
+    Private Sub L1_Ts_Anlegen_Click(sender As Object, e As EventArgs) Handles L1_Ts_Anlegen.Click
+        NeueZeichnung("")
+    End Sub
+
+    ''' <summary>
+    ''' Neue Zeichnung aus einer Zeichnungsvorlage (*.dwt), zu wählen im Vorlagenordner (Pfad\Vorlagen).
+    ''' </summary>
+    Private Sub L1_Ts_DWT_Click(sender As Object, e As EventArgs) Handles L1_Ts_DWT.Click
+        Using Wahl As New OpenFileDialog With {.InitialDirectory = CStr(Reg.Lesen("Pfad", "Vorlagen")), .Filter = "*.dwt|*.dwt"}
+            If Wahl.ShowDialog(Me) = DialogResult.OK Then NeueZeichnung(Wahl.FileName)
+        End Using
+    End Sub
+
+    ''' <summary>
+    ''' Legt im Projektverzeichnis die Zeichnung "Neu" (bei Bedarf "Neu 2", ...) an, leer oder aus der
+    ''' Vorlage, schließt sie in BricsCAD wieder und lässt sie gleich umbenennen.
+    ''' </summary>
+    Private Sub NeueZeichnung(Vorlage As String)
+        Dim Pfad As String = L0_GewähltesProjektVerzeichnis()
+        If Pfad = "" OrElse Not Directory.Exists(Pfad) OrElse Not CAD.Start(True, False, Me) Then Exit Sub
+        Dim Namen As String = FreierNamen(Pfad, "Neu")
+        If CAD.DocNew(Vorlage) AndAlso CAD.DocSaveAs(Pfad & Namen & ".dwg") Then
+            BCadObj.ActiveDocument.Close(False)
+            ZeichnungBenennen(Namen)
+        End If
+    End Sub
+
+    ''' <summary>
+    ''' Kopiert die gewählte Zeichnung mit ihrer Vorschau als "Name 2" (bei Bedarf "Name 3", ...) und
+    ''' lässt die Kopie gleich umbenennen.
+    ''' </summary>
+    Private Sub L1_Ts_Kopieren_Click(sender As Object, e As EventArgs) Handles L1_Ts_Kopieren.Click
+        Dim Datei As String = GewählteZeichnung()
+        If Datei = "" Then Exit Sub
+        Dim Kopie As String = FreierNamen(L0_GewähltesProjektVerzeichnis(), Path.GetFileName(Datei))
+        Try
+            File.Copy(Datei & ".dwg", L0_GewähltesProjektVerzeichnis() & Kopie & ".dwg")
+            If File.Exists(Datei & ".wmf") Then File.Copy(Datei & ".wmf", L0_GewähltesProjektVerzeichnis() & Kopie & ".wmf", True)
+        Catch ex As Exception
+            MsgBox(ex.Message, MsgBoxStyle.Information, Text)
+            Exit Sub
+        End Try
+        ZeichnungBenennen(Kopie)
+    End Sub
+
+    ''' <summary>
+    ''' Namen, wenn es Pfad &amp; Namen &amp; ".dwg" noch nicht gibt, sonst "Namen 2", "Namen 3", ...
+    ''' </summary>
+    Private Function FreierNamen(Pfad As String, Namen As String) As String
+        Dim Frei As String = Namen
+        Dim Nr As Integer = 1
+        Do While File.Exists(Pfad & Frei & ".dwg")
+            Nr += 1
+            Frei = Namen & " " & Nr.ToString
+        Loop
+        Return Frei
+    End Function
+
+    ''' <summary>
+    ''' Wählt die Zeichnung Namen in L1 und öffnet den Dialog zum Umbenennen (UM1 "D").
+    ''' </summary>
+    Private Sub ZeichnungBenennen(Namen As String)
+        L1_ListeAK()
+        For Each Zeile As DataGridViewRow In L1.Rows
+            Zeile.Selected = CStr(Zeile.Cells("L1_DateiNamen").Value) = Namen
+        Next
+        If GewählteZeichnung() = "" Then Exit Sub
+        Reg.Schreiben(Key, "UM1", "D")
+        ProjektVerwaltungUmbenennen.ShowDialog(Me)
+        L1_ListeAK()
+    End Sub
+
+    ''' <summary>
+    ''' Die gewählten Objekte der aktuellen Zeichnung werden zur Baugruppe (BricsCAD-Komponente um
+    ''' einen gewählten Basispunkt, extern als Projektverzeichnis &amp; Name &amp; ".dwg"). Den Namen
+    ''' prüft der Dialog (V_OE\BGN).
+    ''' </summary>
+    Private Sub L1_Ts_BaugruppeAnlegen_Click(sender As Object, e As EventArgs) Handles L1_Ts_BaugruppeAnlegen.Click
+        Dim Pfad As String = L0_GewähltesProjektVerzeichnis()
+        If Pfad = "" OrElse Not CAD.Start(True, True, Me) Then Exit Sub
+        Reg.Schreiben(Key, "BaugruppeNamen", 1)
+        If ProjektVerwaltungBaugruppeNamen.ShowDialog(Me) <> DialogResult.Yes Then Exit Sub
+        Fenster.EinAus(Me, False, True)
+        CAD.ZurückAnfang()
+        CAD.LispCodeStart("(defun PM_PV_BAUGRUPPE()(command ""_BMFORM"" (ssget) """" ""_E"" PAUSE """ & (Pfad & CStr(Reg.Lesen(Key, "BGN"))).Replace("\", "/") & """)(princ))",
+                          "(PM_PV_BAUGRUPPE)", True, True, False, False)
+        CAD.ZurückEnde()
+        Fenster.EinAus(Me, True, True)
+        L1_ListeAK()
+    End Sub
+
+    ' Konstruktionselemente: die gewählte Zeichnung als externe Referenz der aktuellen Zeichnung
+    ' anhängen (Einfügepunkt wählen), neu laden oder lösen.
+    Private Sub L1_Ts_KonstruktionsElementHinzu_Click(sender As Object, e As EventArgs) Handles L1_Ts_KonstruktionsElementHinzu.Click
+        KonstruktionsElement("""_A"" """ & GewählteZeichnung().Replace("\", "/") & ".dwg"" PAUSE """" """" """"")
+    End Sub
+    Private Sub L1_Ts_KonstruktionsElementAktualisieren_Click(sender As Object, e As EventArgs) Handles L1_Ts_KonstruktionsElementAktualisieren.Click
+        KonstruktionsElement("""_R"" """ & Path.GetFileName(GewählteZeichnung()) & """")
+    End Sub
+    Private Sub L1_Ts_Lösen_Click(sender As Object, e As EventArgs) Handles L1_Ts_Lösen.Click
+        KonstruktionsElement("""_D"" """ & Path.GetFileName(GewählteZeichnung()) & """")
+    End Sub
+
+    ''' <summary>
+    ''' -XREF mit Argumente (LISP) in der aktuellen Zeichnung, mit der Überblendung des Reglers.
+    ''' </summary>
+    Private Sub KonstruktionsElement(Argumente As String)
+        If GewählteZeichnung() = "" OrElse Not CAD.Start(True, True, Me) Then Exit Sub
+        Fenster.EinAus(Me, False, True)
+        CAD.ZurückAnfang()
+        CAD.ParameterSet("XDWGFADECTL", XDWGFADECTL.Value)
+        CAD.LispCodeStart("(defun PM_PV_XREF()(command ""_-XREF"" " & Argumente & ")(princ))", "(PM_PV_XREF)", True, True, False, False)
+        CAD.ZurückEnde()
+        Fenster.EinAus(Me, True, True)
+    End Sub
+
+    ''' <summary>
+    ''' Die Volumenkörper der gewählten Zeichnung als Name.stl neben ihr; das Programm des 3D-Druckers
+    ''' (V_OE\3dDruckerPfad) wird direkt mit der Datei gestartet.
+    ''' </summary>
+    Private Sub L1_Ts_3dDruck_Click(sender As Object, e As EventArgs) Handles L1_Ts_3dDruck.Click
+        Dim Datei As String = ZeichnungAusgeben("(command ""_STLOUT"" (ssget ""_X"" '((0 . ""3DSOLID""))) """" ""_N"" ""{0}"")", ".stl")
+        If File.Exists(Datei) AndAlso File.Exists(OP_Programm_3dDruckerPfad.Text) Then
+            Process.Start(New ProcessStartInfo(OP_Programm_3dDruckerPfad.Text, """" & Datei & """") With {.UseShellExecute = False})
+        End If
+    End Sub
+
+    ''' <summary>
+    ''' Führt Befehl (LISP; {0} = Ausgabedatei Name &amp; Endung neben der Zeichnung, vorher gelöscht)
+    ''' in der gewählten Zeichnung aus. Ist sie in BricsCAD nicht offen, wird sie dafür geöffnet und
+    ''' danach ohne Speichern geschlossen. Gibt die Ausgabedatei zurück, leer ohne Zeichnung.
+    ''' </summary>
+    Private Function ZeichnungAusgeben(Befehl As String, Endung As String) As String
+        Dim Datei As String = GewählteZeichnung()
+        Dim Offen As Object = Nothing
+        If Datei = "" OrElse Not CAD.Start(True, False, Me) Then Return ""
+        For Each Dokument As Object In BCadObj.Documents
+            If String.Equals(CStr(Dokument.FullName).Replace("\", "/"), (Datei & ".dwg").Replace("\", "/"), StringComparison.OrdinalIgnoreCase) Then Offen = Dokument
+        Next
+        If Offen IsNot Nothing Then
+            Offen.Activate()
+        ElseIf Not CAD.DocOpen(Datei & ".dwg") Then
+            Return ""
+        End If
+        If File.Exists(Datei & Endung) Then File.Delete(Datei & Endung)
+        CAD.LispCodeStart("(defun PM_PV_AUS()" & String.Format(Befehl, (Datei & Endung).Replace("\", "/")) & "(princ))", "(PM_PV_AUS)", True, False, False, False)
+        If Offen Is Nothing Then BCadObj.ActiveDocument.Close(False)
+        Return Datei & Endung
+    End Function
+
     ' Suchen: die nächste Zeile ab (bzw. vor) der gewählten, in der eine Zelle den Suchtext enthält.
     Private Sub L1_SuchListe_TextChanged(sender As Object, e As EventArgs) Handles L1_SuchListe.TextChanged
         If aktuall Then Suchen(1, True)
@@ -448,6 +603,14 @@ Partial Public Class ProjektVerwaltung
 
     Private Sub VorSchauBild_Click(sender As Object, e As EventArgs) Handles VorSchauBild.Click
         Fu.ZoomBildAnzeigen(CStr(VorSchauBild.Tag), VorSchauBild.BackColor, Nothing)
+    End Sub
+
+    ''' <summary>
+    ''' Das Vorschaubild Name.wmf aus der ganzen gewählten Zeichnung.
+    ''' </summary>
+    Private Sub TS_VSB_Erstellen_Click(sender As Object, e As EventArgs) Handles TS_VSB_Erstellen.Click
+        ZeichnungAusgeben("(command ""_ZOOM"" ""_E"")(command ""_WMFOUT"" ""{0}"" (ssget ""_X"") """")", ".wmf")
+        VorschauAnzeigen()
     End Sub
 
     Private Sub TS_VSB_Löschen_Click(sender As Object, e As EventArgs) Handles TS_VSB_Löschen.Click

@@ -17,6 +17,7 @@ Partial Class Toleranzen
         Reg.Vorgabe(Key, "Wahl", 1)
         Reg.Vorgabe(Key, "LW", 0)
         Reg.Vorgabe(Key, "LNK", "0.000")
+        Reg.Vorgabe(Key, "Farbe", 1)
         Reg.Vorgabe(Key, "TsErw", False)
         Reg.Vorgabe(Key, "TsFix", False)
 
@@ -58,6 +59,9 @@ Partial Class Toleranzen
             If TypeOf Knopf Is ToolStripButton Then
                 CType(Knopf, ToolStripButton).Checked = (CStr(Knopf.Tag) = CStr(Reg.Lesen(Key, "Wahl")))
             End If
+        Next
+        For Each Knopf As ToolStripItem In WahlC.Items
+            If TypeOf Knopf Is ToolStripButton Then CType(Knopf, ToolStripButton).Checked = (Knopf.Name = "WahlC" & CStr(Reg.Lesen(Key, "Farbe")))
         Next
 
         mnuTsErw.Checked = CBool(Reg.Lesen(Key, "TsErw"))
@@ -110,6 +114,60 @@ Partial Class Toleranzen
 
     Private Sub mnuTsAus_Click(sender As Object, e As EventArgs) Handles mnuTsAus.Click
         Close()
+    End Sub
+
+    ' Wahl 1 bis 8 wie Load und HilfeStarten sie lesen (Tag der Knöpfe); die Liste (7) zeigt
+    ' die Toleranzen der Zeichnung.
+    Private Sub Wahl_Click(sender As Object, e As EventArgs) Handles Wahl1.Click, Wahl2.Click, Wahl3.Click, Wahl4.Click, Wahl5.Click, Wahl6.Click, Wahl7.Click, Wahl8.Click
+        Reg.Schreiben(Key, "Wahl", sender.Tag)
+        For Each Knopf As ToolStripButton In Wahl.Items
+            Knopf.Checked = (Knopf Is sender)
+        Next
+        If CStr(sender.Tag) = "7" Then ListeAK()
+    End Sub
+
+    Private Sub mnuTsOK_Click(sender As Object, e As EventArgs) Handles mnuTsOK0.Click, Wahl1.DoubleClick, Wahl2.DoubleClick,
+            Wahl3.DoubleClick, Wahl4.DoubleClick, Wahl5.DoubleClick, Wahl6.DoubleClick, Wahl7.DoubleClick, Wahl8.DoubleClick
+        ' Wahl 1 bis 4 (oben-unten, nur oben, nur Mitte, nur unten): die Eingaben oben (Eingabe_0),
+        ' Mitte (Eingabe_1) und unten (Eingabe_2) gestapelt wie die Toleranzen in Gewinde (\S oben^unten;),
+        ' in der Farbe aus WahlC; so liest ListeAK die Toleranz im fünften Feld wieder.
+        ' 5 entfernt die Toleranz, 7 schreibt die Liste als Tabelle in die Zeichnung.
+        Dim Kopf As String = "\A1;{\H0.3x;\H2.367x;\C" & CStr(Reg.Lesen(Key, "Farbe")) & ";"
+        Select Case CInt(Reg.Lesen(Key, "Wahl"))
+            Case 1 : TextÄndern(Kopf & "\S" & Eingabe_0.Text & "^" & Eingabe_2.Text & ";}")
+            Case 2 : TextÄndern(Kopf & "\S" & Eingabe_0.Text & "^;}")
+            Case 3 : TextÄndern(Kopf & Eingabe_1.Text & "}")
+            Case 4 : TextÄndern(Kopf & "\S^" & Eingabe_2.Text & ";}")
+            Case 5 : TextÄndern("")
+            Case 7 : ListeInDWG()
+        End Select
+    End Sub
+
+    ' Listenart, Nachkommastellen und "nur ISO" ins Register, wie ListeAK sie liest, dann neu listen.
+    Private Sub Liste_CheckedChanged(sender As Object, e As EventArgs) Handles LW1.CheckedChanged, LW2.CheckedChanged, nurIso.CheckedChanged,
+            Liste_NK_1.CheckedChanged, Liste_NK_2.CheckedChanged, Liste_NK_3.CheckedChanged, Liste_NK_4.CheckedChanged, Liste_NK_5.CheckedChanged
+        If Not aktuall OrElse (TypeOf sender Is RadioButton AndAlso Not CType(sender, RadioButton).Checked) Then Exit Sub
+        If sender Is LW1 Or sender Is LW2 Then
+            Reg.Schreiben(Key, "LW", If(LW2.Checked, 1, 0))
+            SP3.HeaderText = Sp.Tol(If(LW2.Checked, 14, 12))
+            SP4.HeaderText = Sp.Tol(If(LW2.Checked, 15, 13))
+        ElseIf sender IsNot nurIso Then
+            Reg.Schreiben(Key, "LNK", "0." & New String("0"c, CInt(CType(sender, RadioButton).Text)))
+        End If
+        ListeAK()
+    End Sub
+
+    ' Farbe 1 bis 8 der Toleranz (Bild Layer_F1 bis F8), nur ein Knopf gewählt.
+    Private Sub WahlC_Click(sender As Object, e As EventArgs) Handles WahlC1.Click, WahlC2.Click, WahlC3.Click, WahlC4.Click,
+            WahlC5.Click, WahlC6.Click, WahlC7.Click, WahlC8.Click
+        Reg.Schreiben(Key, "Farbe", CInt(CStr(sender.Name).Substring(5)))
+        For Each Knopf As ToolStripItem In WahlC.Items
+            If TypeOf Knopf Is ToolStripButton Then CType(Knopf, ToolStripButton).Checked = (Knopf Is sender)
+        Next
+    End Sub
+
+    Private Sub L1_SelectedIndexChanged(sender As Object, e As EventArgs) Handles L1.SelectedIndexChanged
+        Bem.ToleranzListErstellen(L1, L2)
     End Sub
 
 End Class

@@ -235,7 +235,7 @@ Namespace BricscadStandIn
         End Sub
 
         ''' <summary>PNGOUT file: the model seen from above (outlines of every entity) as a PNG image.</summary>
-        Private Sub Bildausgabe(d As Dokument, Datei As String)
+        Friend Sub Bildausgabe(d As Dokument, Datei As String)
             Dim elemente = d.mModell.Liste.ToList()
             Using bild As New Bitmap(400, 300)
                 Using g = Graphics.FromImage(bild)

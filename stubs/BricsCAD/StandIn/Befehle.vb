@@ -1,6 +1,6 @@
 ' Stand-in for BricsCAD: the command line. Every string sent is logged; LISP in it is evaluated;
 ' the commands whose results the program reads back are carried out plainly (UCS, -INSERT/INSERT,
-' BMINSERT, ROTATE, MOVE, ERASE, EXPLODE, HELIX, MLEADER, MLEADEREDITEXT, the dimension commands of
+' BMINSERT, ROTATE, MOVE, ERASE, EXPLODE, HELIX, MLEADER, MLEADEREDITEXT, TABLE, the dimension commands of
 ' Bemaszen.vb, a system variable as command, a command defined in LISP as C:name), every other
 ' command is only logged. BeginCommand/EndCommand are raised around each
 ' command, EndLisp after each LISP expression. An input PAUSE with no queued answer cancels like
@@ -253,13 +253,14 @@ Namespace BricscadStandIn
                 Case "EXPLODE" : Auflösen(d, q)
                 Case "HELIX" : Wendel(d, q)
                 Case "MLEADER" : Führung(d, q)
+                Case "TABLE", "-TABLE" : d.AktuellerRaum.Anhängen(New TabellenElement(CInt(q.Zahl("columns")), CInt(q.Zahl("rows"))) With {.mEinfüge = q.Punkt("insertion point")})
                 Case "DIMLINEAR", "DIMALIGNED", "DIMRADIUS", "DIMDIAMETER", "DIMANGULAR", "DIMARC", "DIMBASELINE", "DIMCONTINUE"
                     Bemaßen.Befehl(d, n, q)
                 Case "MLEADEREDITEXT"
                     Do While q.KommtStichwort() : q.Nächstes() : Loop
                     Do While q.Übrig : q.Punkt("Specify point") : Loop
                 Case Else
-                    If Befehle3D.Ausführen(d, n, q) Then
+                    If Befehle3D.Ausführen(d, n, q) OrElse BefehleProjekt.Ausführen(d, n, q) Then
                     ElseIf IstVariable(d, n) AndAlso q.Übrig Then
                         d.Variablen.Schreiben(n, q.Nächstes())
                     Else

@@ -1,0 +1,48 @@
+''' <summary>
+''' Toleranzen (B_TO): OK schreibt die gewählte Toleranz in die gewählten Maße, die Liste der
+''' Toleranzen einer Zeichnung geht als Tabelle in die Zeichnung.
+''' </summary>
+Partial Public Class EventTests
+
+    <Fact>
+    Public Sub Toleranzen_OK_SchreibtToleranzInsGewählteMaß()
+        ZeichnenVorbereiten()
+        Dim Maß = CreateObject("BricscadApp.AcadApplication.25.0").ActiveDocument.ModelSpace.AddDimRotated(New Double() {0, 0, 0}, New Double() {20, 0, 0}, New Double() {10, 10, 0}, 0)
+        Dim Toleranzen As Toleranzen = Öffnen("B_TO")
+        Toleranzen.Wahl1.PerformClick()
+        Toleranzen.WahlC3.PerformClick()
+        Toleranzen.Eingabe_0.Text = "H7"
+        Toleranzen.Eingabe_2.Text = "g6"
+
+        BricscadStandIn.Sitzung.Antwort("S:*")
+        Toleranzen.mnuTsOK0.PerformClick()
+
+        Assert.Equal("<>\A1;{\H0.3x;\H2.367x;\C3;\SH7^g6;}", CStr(Maß.TextOverride))
+        ' Die Liste der Zeichnung liest die geschriebene Passung wieder.
+        Toleranzen.Wahl7.PerformClick()
+        Assert.Equal({"H7", "g6"}, Toleranzen.L3.Rows.Cast(Of DataGridViewRow).Select(Function(z) CStr(z.Cells(1).Value)))
+        OhneFehler()
+    End Sub
+
+    <Fact>
+    Public Sub Toleranzen_Liste_ListetPassungenDerZeichnung_OKSchreibtTabelle()
+        ZeichnenVorbereiten()
+        Dim Maß = CreateObject("BricscadApp.AcadApplication.25.0").ActiveDocument.ModelSpace.AddDimRotated(New Double() {0, 0, 0}, New Double() {20, 0, 0}, New Double() {10, 10, 0}, 0)
+        Maß.TextOverride = "<>\A1;{\H0.3x;\H2.367x;\C1;\SH7^g6;}"
+        Reg.Schreiben("B_TO", "LW", 0)
+        Dim Toleranzen As Toleranzen = Öffnen("B_TO")
+        Toleranzen.Wahl7.PerformClick()
+        Assert.Equal({"H7", "g6"}, Toleranzen.L3.Rows.Cast(Of DataGridViewRow).Select(Function(z) CStr(z.Cells(1).Value)))
+
+        ' Die Tabelle kommt als Block an den Basispunkt.
+        BricscadStandIn.Sitzung.Antwort("50,50")
+        Toleranzen.mnuTsOK0.PerformClick()
+
+        Assert.Contains(vbTab & "AcDbBlockReference" & vbTab, BricscadStandIn.Sitzung.DumpText())
+        Dim Tabelle = BricscadStandIn.Sitzung.DumpText().Split({vbCrLf, vbLf}, StringSplitOptions.None).Single(Function(z) z.Contains("AcDbTable"))
+        ' Abmaße nach ISO 286 für 20 mm: H7 +0,021/0, g6 -0,007/-0,020.
+        Assert.Contains("20;H7;0,021;0 | 20;g6;-0,007;-0,02", Tabelle)
+        OhneFehler()
+    End Sub
+
+End Class
