@@ -72,6 +72,65 @@ Public Class BuSEventTests
         Assert.Empty(Fehler.Select(Function(f) f.ToString))
     End Sub
 
+    <Fact>
+    Public Sub P_BS_Seite_neu_umbenennen_löschen_ändert_die_Seitenordner()
+        Dim Serie As String = Path.Combine(Path.GetTempPath, Path.GetRandomFileName, "Normteile")
+        Directory.CreateDirectory(Path.Combine(Serie, "Scheiben"))
+        File.WriteAllText(Path.Combine(Serie, "Scheiben", "Scheibe-M6_0001.dwg"), "")
+        Dim B = SerieÖffnen(Serie)
+        Assert.Equal({"Scheiben"}, B.mnuTsSNL.Items.Cast(Of String))
+
+        ' Neue Seite: Ordner "Neu", gleich zum Umbenennen offen; "?" kann kein Ordnername tragen.
+        B.mSNL_NeueSeite.PerformClick()
+        Assert.Equal("Neu", B.mnuTsSNL.Text)
+        Assert.True(B.SNL.IsCurrentCellInEditMode)
+        B.SNL.EditingControl.Text = "Schrauben?"
+        B.SNL.EndEdit()
+        Warten(Function() B.mnuTsSNL.Text = "Schrauben")
+        Assert.Equal({"Scheiben", "Schrauben"}, B.mnuTsSNL.Items.Cast(Of String))
+        Assert.True(Directory.Exists(Path.Combine(Serie, "Schrauben")))
+        Assert.False(Directory.Exists(Path.Combine(Serie, "Neu")))
+        Assert.EndsWith("|Schrauben", CStr(Reg.Lesen("P_BS", "SVL")))
+
+        ' Löschen nach Rückfrage: der Ordner geht, die Serie zeigt ihre erste Seite.
+        Dim Ja As New Windows.Forms.Timer With {.Interval = 200}
+        AddHandler Ja.Tick, Sub()
+                                For Each M In Application.OpenForms.OfType(Of Meldung).ToList
+                                    M.Ja.PerformClick()
+                                Next
+                            End Sub
+        Ja.Start()
+        B.mSNL_Löschen.PerformClick()
+        Ja.Dispose()
+        Assert.False(Directory.Exists(Path.Combine(Serie, "Schrauben")))
+        Assert.Equal({"Scheiben"}, B.mnuTsSNL.Items.Cast(Of String))
+        Assert.Equal("Scheiben", B.mnuTsSNL.Text)
+        Application.DoEvents()
+        Assert.Empty(Fehler.Select(Function(f) f.ToString))
+    End Sub
+
+    <Fact>
+    Public Sub P_BS_Listenoptionen_zeigen_die_Seitenspalten_und_bleiben_gespeichert()
+        Dim Serie As String = Path.Combine(Path.GetTempPath, Path.GetRandomFileName, "Normteile")
+        Directory.CreateDirectory(Path.Combine(Serie, "Scheiben"))
+        Reg.Schreiben("P_BS", "SNLopt", False)
+        Dim B = SerieÖffnen(Serie)
+        Assert.False(B.SNL_SP4.Visible)
+
+        B.mSNL_Auf.PerformClick()
+        Assert.True(B.SNL_SP4.Visible)
+        Assert.True(CBool(Reg.Lesen("P_BS", "SNLopt")))
+    End Sub
+
+    Private Function SerieÖffnen(Serie As String) As BuS
+        Reg.Schreiben("P_BS", "SVL", "Normteile|" & Serie & "|")
+        Reg.Schreiben("P_BS", "SVLpos", 0)
+        Fenster.Starten("P_BS", "UE")
+        Dim B = CType(Fenster.ObjektSuchen("P_BS"), BuS)
+        Warten(Function() B.aktuall OrElse Fehler.Count > 0)
+        Return B
+    End Function
+
     ' Löst das Mausereignis aus, wie es die Bildbox bei einem Klick selbst tut.
     Private Shared Sub Auslösen(Bild As Control, Methode As String)
         GetType(Control).GetMethod(Methode, BindingFlags.Instance Or BindingFlags.NonPublic).Invoke(Bild, {EventArgs.Empty})

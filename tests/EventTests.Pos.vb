@@ -50,4 +50,24 @@ Partial Public Class EventTests
         OhneFehler()
     End Sub
 
+    <Fact>
+    Public Sub Pos_StückzahlUndKnopf1x_SchreibenInDieGesetztePosition()
+        ZeichnenVorbereiten()
+        Reg.Schreiben("V_PO", "Wahl", 1)
+        Dim Teil As Object = CreateObject(BcadSchlüsselNamen).ActiveDocument.ModelSpace.AddLine(New Double() {0, 0, 0}, New Double() {50, 0, 0})
+        CAD.ASK_TeileNrSchreiben(Teil, "ASK|002338A", "", 0, 0, 0)
+        Dim Pos As Pos = Öffnen("V_PO")
+        ' Die Eingaben sind erst mit einer gesetzten Position frei.
+        BricscadStandIn.Sitzung.Antwort("E:0@20,0", "40,30")
+        Pos.mnuTsOK0.PerformClick()
+        ' Die Stückzahl steht im Positionssatz nach der englischen Bezeichnung.
+        Pos.E_Stückzahl.Value = 3
+        Assert.Contains("1000=Parallel pin;1070=3;", BricscadStandIn.Sitzung.DumpText())
+
+        Pos.B_5.PerformClick()
+
+        Assert.Contains("1000=Parallel pin;1070=1;", BricscadStandIn.Sitzung.DumpText())
+        OhneFehler()
+    End Sub
+
 End Class

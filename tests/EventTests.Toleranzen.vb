@@ -1,3 +1,5 @@
+Imports System.IO
+
 ''' <summary>
 ''' Toleranzen (B_TO): OK schreibt die gewählte Toleranz in die gewählten Maße, die Liste der
 ''' Toleranzen einer Zeichnung geht als Tabelle in die Zeichnung.
@@ -42,6 +44,33 @@ Partial Public Class EventTests
         Dim Tabelle = BricscadStandIn.Sitzung.DumpText().Split({vbCrLf, vbLf}, StringSplitOptions.None).Single(Function(z) z.Contains("AcDbTable"))
         ' Abmaße nach ISO 286 für 20 mm: H7 +0,021/0, g6 -0,007/-0,020.
         Assert.Contains("20;H7;0,021;0 | 20;g6;-0,007;-0,02", Tabelle)
+        OhneFehler()
+    End Sub
+
+    <Fact>
+    Public Sub Toleranzen_MaßstabUndVideo_AusDerWerkzeugleiste()
+        Dim Toleranzen As Toleranzen = Öffnen("B_TO")
+        Toleranzen.mnuTMassStab.PerformClick()
+        Dim Maßstab As Form = Fenster.ObjektSuchen("O_MA")
+        Assert.True(Fenster.IstOffen(Maßstab))
+        Assert.Equal("B_TO", Maßstab.Tag)
+
+        ' Die Videos der Übersicht: die Seite entsteht aus der Vorlage im Temp-Ordner.
+        Dim Datei As String = Reg.Lesen("Pfad", "Temp") & "Video.html"
+        Dim Seite As String = Nothing
+        Dim Uhr As New Timer With {.Interval = 200}
+        AddHandler Uhr.Tick, Sub()
+                                 If File.Exists(Datei) Then Seite = File.ReadAllText(Datei) : Uhr.Stop()
+                             End Sub
+        Uhr.Start()
+        Try
+            Toleranzen.mnuStVideo.PerformClick()
+        Catch ex As ComponentModel.Win32Exception
+            ' Hier öffnet kein Browser die Seite; sie ist schon geschrieben.
+            Seite = File.ReadAllText(Datei)
+        End Try
+        Uhr.Dispose()
+        Assert.Contains("Applikation trifft BricsCAD", Seite)
         OhneFehler()
     End Sub
 

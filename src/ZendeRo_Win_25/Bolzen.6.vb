@@ -35,6 +35,7 @@ Partial Public Class Bolzen
 
         mM.Checked = CBool(Reg.Lesen("O_EI", "mM"))
         vZ.Checked = CBool(Reg.Lesen("O_EI", "vZ"))
+        If CInt(Reg.Lesen(Key, "ME_F")) = 1 Then ME_F45.Checked = True Else ME_F30.Checked = True
 
         aktuall = False
         ListeEinlesen()
@@ -119,6 +120,16 @@ Partial Public Class Bolzen
 
     Private Sub vZ_CheckedChanged(sender As Object, e As EventArgs) Handles vZ.CheckedChanged
         If aktuall Then Reg.Schreiben("O_EI", "vZ", vZ.Checked)
+    End Sub
+
+    ''' <summary>
+    ''' Fase der Kerbstifte mit Fase (ISO2340ME, ISO2341ME): ME_F 0 nimmt die Fase der Tabelle, die
+    ''' mit 15° zur Achse läuft (30°), 1 die Fase 0,1 x 0,1 (45°). Zeichnen und L2 lesen ME_F.
+    ''' </summary>
+    Private Sub ME_F_CheckedChanged(sender As Object, e As EventArgs) Handles ME_F30.CheckedChanged, ME_F45.CheckedChanged
+        If Not aktuall OrElse Not CType(sender, RadioButton).Checked Then Exit Sub
+        Reg.Schreiben(Key, "ME_F", If(ME_F45.Checked, 1, 0))
+        AnzeigeL1AK()
     End Sub
 
     Private Sub L_AfterSelect(sender As Object, e As TreeViewEventArgs) Handles L.AfterSelect

@@ -134,8 +134,12 @@ Partial Friend Class BuS
         WindowState = FormWindowState.Minimized
         aktuall = True
     End Sub
-    Private Sub Hilfe_Click(sender As Object, e As EventArgs) Handles mnuTsHilf.Click, mDIA_Hilfe.Click, mSVL_Hilfe.Click
+    Private Sub Hilfe_Click(sender As Object, e As EventArgs) Handles mnuTsHilf.Click, mDIA_Hilfe.Click, mSVL_Hilfe.Click, mSNL_Hilfe.Click, mnuTeHilfe.Click
         HilfeDateiStart(HilfeDatei)
+    End Sub
+    Private Sub mnuStVideo_Click(sender As Object, e As EventArgs) Handles mnuStVideo.Click
+        ' This window has no videos of its own; the overview's videos are shown.
+        Übersicht.mnuStVideo.PerformClick()
     End Sub
     Private Sub mnuTsAus_Click(sender As Object, e As EventArgs) Handles mnuTsAus.Click
         Close()
@@ -359,6 +363,118 @@ Partial Friend Class BuS
         End If
         Return Zeilen
     End Function
+
+    '--------------------------------------------- Seiten bearbeiten ---------------------------------------------
+    Private Sub mSNL_Auf_Click(sender As Object, e As EventArgs) Handles mSNL_Auf.Click
+        snlOptionenEA(True)
+    End Sub
+
+    ''' <summary>
+    ''' Folder of the series selected in SVL with a closing ""; "" without a series.
+    ''' </summary>
+    Private Function SerienPfad() As String
+        If SVL.SelectedRows.Count = 0 Then Return ""
+        Return CStr(SVL.SelectedRows(0).Cells("SVL_Pfad").Value).TrimEnd("\"c, "/"c) & "\"
+    End Function
+
+    ''' <summary>
+    ''' The row of the page shown when it is a subfolder of the series. The series folder itself,
+    ''' listed as a page when it holds drawings, is neither renamed nor deleted from the page list.
+    ''' </summary>
+    Private Function UnterSeite() As DataGridViewRow
+        If mnuTsSNL.SelectedIndex < 0 Then Return Nothing
+        Dim Seite As DataGridViewRow = SNL.Rows(mnuTsSNL.SelectedIndex)
+        If String.Equals(CStr(Seite.Cells("SNL_SP5").Value), SerienPfad(), StringComparison.OrdinalIgnoreCase) Then Return Nothing
+        Return Seite
+    End Function
+
+    ''' <summary>
+    ''' Stores Namen as the chosen page of the series and lists the series again; "" shows the first
+    ''' page.
+    ''' </summary>
+    Private Sub SeiteWählen(Namen As String)
+        If SVL.SelectedRows.Count = 0 Then Exit Sub
+        SVL.SelectedRows(0).Cells("SVL_SNgewählt").Value = Namen
+        SVL_EinträgeSichern()
+        SerieAnzeigen()
+    End Sub
+
+    ''' <summary>
+    ''' As for a new project folder: a folder "Neu" (else "Neu 2", ...) in the series folder becomes
+    ''' the page shown, with its name open for renaming.
+    ''' </summary>
+    Private Sub mSNL_NeueSeite_Click(sender As Object, e As EventArgs) Handles mSNL_NeueSeite.Click
+        Dim Pfad As String = SerienPfad()
+        If Pfad = "" OrElse Not IO.Directory.Exists(Pfad) Then Exit Sub
+        Dim Namen As String = "Neu"
+        Dim Nr As Integer = 1
+        Do While IO.Directory.Exists(Pfad & Namen)
+            Nr += 1
+            Namen = "Neu " & Nr.ToString
+        Loop
+        IO.Directory.CreateDirectory(Pfad & Namen)
+        SeiteWählen(Namen)
+        SeiteUmbenennen()
+    End Sub
+
+    Private Sub mSNL_Umbenennen_Click(sender As Object, e As EventArgs) Handles mSNL_Umbenennen.Click
+        SeiteUmbenennen()
+    End Sub
+
+    ''' <summary>
+    ''' Opens the name of the page shown for editing in SNL; SNL_CellEndEdit renames its folder.
+    ''' </summary>
+    Private Sub SeiteUmbenennen()
+        Dim Seite As DataGridViewRow = UnterSeite()
+        If Seite Is Nothing Then Exit Sub
+        SNL.CurrentCell = Seite.Cells("SNL_SP1")
+        SNL.BeginEdit(True)
+    End Sub
+
+    ''' <summary>
+    ''' A page name edited in SNL renames the page folder, without the characters a file name cannot
+    ''' hold, and the page stays chosen. An empty name, one already taken in the series or the series
+    ''' folder's own page keep the old name.
+    ''' </summary>
+    Private Sub SNL_CellEndEdit(sender As Object, e As DataGridViewCellEventArgs) Handles SNL.CellEndEdit
+        If e.ColumnIndex <> SNL_SP1.Index Then Exit Sub
+        Dim Zeile As DataGridViewRow = SNL.Rows(e.RowIndex)
+        Dim Alt As String = CStr(Zeile.Cells("SNL_SP5").Value)
+        Dim Neu As String = SonderZeichenEntfernenErsetzen(CStr(Zeile.Cells("SNL_SP1").Value), "")
+        Dim Gewählt As String = If(e.RowIndex = mnuTsSNL.SelectedIndex, Neu, mnuTsSNL.Text)
+        If Neu = "" OrElse Neu = NurNamen(Alt) OrElse String.Equals(Alt, SerienPfad(), StringComparison.OrdinalIgnoreCase) OrElse
+           IO.Directory.Exists(SerienPfad() & Neu) Then
+            Zeile.Cells("SNL_SP1").Value = NurNamen(Alt)
+            Exit Sub
+        End If
+        Try
+            IO.Directory.Move(Alt, SerienPfad() & Neu)
+        Catch ex As Exception
+            Zeile.Cells("SNL_SP1").Value = NurNamen(Alt)
+            Meldung.FehlerAnzeige(ex.Message, "I", "", Me, 410, 170, ContentAlignment.MiddleCenter)
+            Exit Sub
+        End Try
+        ' The list is built again once the grid has left the edit.
+        BeginInvoke(New Action(Sub() SeiteWählen(Gewählt)))
+    End Sub
+
+    ''' <summary>
+    ''' Deletes the folder of the page shown with all its drawings, after asking, as a project
+    ''' folder is deleted; the series then shows its first page.
+    ''' </summary>
+    Private Sub mSNL_Löschen_Click(sender As Object, e As EventArgs) Handles mSNL_Löschen.Click
+        Dim Seite As DataGridViewRow = UnterSeite()
+        If Seite Is Nothing Then Exit Sub
+        Dim Pfad As String = CStr(Seite.Cells("SNL_SP5").Value)
+        If Meldung.FehlerAnzeige("Möchten Sie die Seite mit allen Blöcken löschen?" & vbNewLine & vbNewLine & NurNamen(Pfad),
+                                 "FJN", "", Me, 410, 170, ContentAlignment.MiddleCenter) <> DialogResult.Yes Then Exit Sub
+        Try
+            IO.Directory.Delete(Pfad, True)
+        Catch ex As Exception
+            Meldung.FehlerAnzeige(ex.Message, "I", "", Me, 410, 170, ContentAlignment.MiddleCenter)
+        End Try
+        SeiteWählen("")
+    End Sub
 
     '--------------------------------------------- Bilder ---------------------------------------------
     ''' <summary>

@@ -5,7 +5,8 @@ Partial Friend Class Einstellungen
     ''' Füllt die Karten aus dem Register (die Vorgaben schreibt Fu.Init): Sprache und Tooltips,
     ''' CAD-Werkzeugkästen, Textstil und Layer-Seitennamen (O_LS), Variablen MlÜs/AbBemBem/AbVollBem,
     ''' Fensterverhalten (Vorgabe FensterVorgabe 0 bis 2 über Fenster.Vorgabe, die auch Position,
-    ''' Vordergrund und Magnet anzeigt) und die installierte Version; dann Fenster.Anpassen.
+    ''' Vordergrund und Magnet anzeigt), die installierte und die zuletzt geprüfte verfügbare Version;
+    ''' dann Fenster.Anpassen.
     ''' </summary>
     Private Sub Einstellungen_Load(sender As Object, e As EventArgs) Handles MyBase.Load
         Reg.Vorgabe(Key, "L", 0)
@@ -69,6 +70,8 @@ Partial Friend Class Einstellungen
 
         ' Update
         UpdateIV.Text = My.Application.Info.Version.ToString
+        UpdateVV.Text = CStr(Reg.Lesen(Key, "UpdateVV"))
+        UpdateBeschreibung.Text = CStr(Reg.Lesen(Key, "UpdateBeschreibung"))
 
         mnuTsErw.Checked = CBool(Reg.Lesen(Key, "TsErw"))
         mnuTsFix.Checked = CBool(Reg.Lesen(Key, "TsFix"))
@@ -208,6 +211,28 @@ Partial Friend Class Einstellungen
         End If
     End Sub
 
+    ''' <summary> Alle Programm-Einstellungen löschen (fragt vorher; die Lizenz bleibt auf Wunsch). </summary>
+    Private Sub VaRegZurück_Click(sender As Object, e As EventArgs) Handles VaRegZurück.Click
+        Reg.RegLösAll()
+    End Sub
+
+    ''' <summary>
+    ''' Wie beim Start (PmStart): prüft im Hintergrund, meldet eine neuere Version und schreibt
+    ''' UpdateVV/UpdateBeschreibung, die diese Seite beim nächsten Öffnen zeigt.
+    ''' </summary>
+    Private Sub UpdatePrüfenEinmal_Click(sender As Object, e As EventArgs) Handles UpdatePrüfenEinmal.Click
+        Updaten.Prüfen()
+    End Sub
+
+    ''' <summary> Menü in BricsCAD neu einlesen, etwa nach geänderten Werkzeugkästen (O_EI\CAD_WKon). </summary>
+    Private Sub CAD_EinstellungenMenüEinlesen_Click(sender As Object, e As EventArgs) Handles CAD_EinstellungenMenüEinlesen.Click
+        If CAD.Start(False, False, Me) Then CAD.MenüGruppeVorhanden(True) : CAD.MenüErstellen()
+    End Sub
+
+    ''' <summary> Die Standard-Einstellungen von BricsCAD setzen (braucht eine offene Zeichnung). </summary>
+    Private Sub CAD_StandardEinstellungenSetzen_Click(sender As Object, e As EventArgs) Handles CAD_StandardEinstellungenSetzen.Click
+        If CAD.Start(False, True, Me) Then CAD.StandardEinstellungenSetzen()
+    End Sub
+
 End Class
 End Namespace
-

@@ -341,7 +341,7 @@ Partial Public Class Pos
     End Sub
 
     Private Sub DatenVonAnzeigeInPosNr(sender As Object, e As EventArgs) Handles E_Positionsnummer.TextChanged, E_ZeichnungNr.TextChanged,
-            E_Bezeichnung1.TextChanged, E_Bezeichnung2.TextChanged, E_Stückzahl.ValueChanged, E_Länge.ValueChanged, E_Breite.ValueChanged,
+            E_Bezeichnung1.TextChanged, E_Bezeichnung2.TextChanged, E_Stückzahl.TextChanged, E_Länge.ValueChanged, E_Breite.ValueChanged,
             E_Höhe.ValueChanged, E_LängenEinheit.SelectedIndexChanged, E_Gewicht.ValueChanged, E_GewichtsEinheit.SelectedIndexChanged, E_Preis.ValueChanged,
             E_PreisEinheit.SelectedIndexChanged, E_Volumen.ValueChanged, E_VolumenEinheit.SelectedIndexChanged, E_Material.TextChanged, E_Bemerkung.TextChanged
         If aktuall Then

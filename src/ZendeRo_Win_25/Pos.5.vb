@@ -135,5 +135,10 @@ Partial Public Class Pos
         Fenster.Starten("O_MA", Key)
     End Sub
 
+    ' "<< 1x": Stückzahl 1.
+    Private Sub B_5_Click(sender As Object, e As EventArgs) Handles B_5.Click
+        E_Stückzahl.Value = 1
+    End Sub
+
 End Class
 End Namespace

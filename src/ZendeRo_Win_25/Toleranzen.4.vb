@@ -170,5 +170,14 @@ Partial Class Toleranzen
         Bem.ToleranzListErstellen(L1, L2)
     End Sub
 
+    Private Sub mnuTMassStab_Click(sender As Object, e As EventArgs) Handles mnuTMassStab.Click
+        Fenster.Starten("O_MA", Key)
+    End Sub
+
+    ' Für dieses Fenster gibt es keine eigenen Videos: die der Übersicht.
+    Private Sub mnuStVideo_Click(sender As Object, e As EventArgs) Handles mnuStVideo.Click
+        Übersicht.mnuStVideo.PerformClick()
+    End Sub
+
 End Class
 End Namespace

@@ -135,6 +135,55 @@ Partial Public Class Wälzlager
     End Sub
 
     ''' <summary>
+    ''' Filter ein/aus und "Nur ganze Spalte": ListeEinlesen liest FilterEin und NGZ (1 = nur ganze
+    ''' Felder) aus dem Register, daher wird die Tabelle nach dem Speichern neu eingelesen.
+    ''' </summary>
+    Private Sub FilterEin_CheckedChanged(sender As Object, e As EventArgs) Handles FilterEin.CheckedChanged
+        If Not aktuall Then Exit Sub
+        Reg.Schreiben(Key, "FilterEin", FilterEin.Checked)
+        FilterAnzeigeAK()
+        TabelleNeuEinlesen()
+    End Sub
+
+    Private Sub NurGanzeSpalte_CheckedChanged(sender As Object, e As EventArgs) Handles NurGanzeSpalte.CheckedChanged
+        If Not aktuall Then Exit Sub
+        Reg.Schreiben(Key, "NGZ", If(NurGanzeSpalte.Checked, 1, 0))
+        TabelleNeuEinlesen()
+    End Sub
+
+    ''' <summary>
+    ''' Jeder Tastendruck startet die Verzögerung neu; erst wenn das Tippen ruht, wird gefiltert.
+    ''' </summary>
+    Private Sub SuchEingabe_TextChanged(sender As Object, e As EventArgs) Handles SuchEingabe.TextChanged
+        If Not aktuall Then Exit Sub
+        TimerEingabe.Stop()
+        If FilterEin.Checked Then TimerEingabe.Start()
+    End Sub
+
+    Private Sub TimerEingabe_Tick(sender As Object, e As EventArgs) Handles TimerEingabe.Tick
+        TimerEingabe.Stop()
+        TabelleNeuEinlesen()
+    End Sub
+
+    ''' <summary>
+    ''' Wie beim Wechsel der Norm: beim Neuaufbau wird keine Zeile in den Datensatz übernommen.
+    ''' </summary>
+    Private Sub TabelleNeuEinlesen()
+        aktuall = False
+        ListeEinlesen()
+        aktuall = True
+        AnzeigeAK()
+    End Sub
+
+    ''' <summary>
+    ''' Mit Lagerspiel: das Spiel LS ist nur einstellbar, solange mLS frei und gewählt ist (wie in
+    ''' AnzeigeAK); die Zeichenroutinen lesen LS dann beim Erstellen.
+    ''' </summary>
+    Private Sub mLS_CheckedChanged(sender As Object, e As EventArgs) Handles mLS.CheckedChanged
+        LS.Enabled = mLS.Enabled And mLS.Checked
+    End Sub
+
+    ''' <summary>
     ''' Normknoten tragen den Normnamen als Schlüssel, Ansichtsknoten Normnamen_AnsichsNr; die
     ''' Nummern sind die Ansichten der Zeichenroutinen (Seitenansicht, Draufsicht, Halbschnitt bzw.
     ''' Schnitt, 3D-Körper). Bildnummern nach ImagelistFürListe (Norm, dann je Ansicht eins).
