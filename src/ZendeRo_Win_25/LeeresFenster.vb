@@ -2,13 +2,16 @@ Namespace ZendeRo_Win_25
 ''' <summary>
 ''' The frame of the windows whose own work the program does not hold yet (Bohrungen, Senkungen,
 ''' ...): each opens with its Fenster key, is placed and closes like the other windows and does
-''' no more. A window passes its key and its caption, a text of the language file.
+''' no more. A window passes its key and its caption, a text of the language file. Windows with
+''' their own content (Referenzliste, TaEm, Profil_Gehrung) also pass their size, add their
+''' controls to SC1.Panel1 and their buttons to mnuTS, and fill them in Füllen.
 ''' </summary>
 Public Class LeeresFenster
     Inherits System.Windows.Forms.Form
 
     Private ReadOnly FensterKey As String
     Private ReadOnly Titel As Func(Of String)
+    Private ReadOnly Größe As Size
     ''' <summary>
     ''' Set at the end of Load. Fenster.Anpassen clears it while it places the window, so the Move
     ''' handler stores no interim position.
@@ -28,9 +31,10 @@ Public Class LeeresFenster
     Friend WithEvents ESC As Button
     Friend WithEvents TT As ToolTip
 
-    Protected Sub New(Key As String, Titel As Func(Of String))
+    Protected Sub New(Key As String, Titel As Func(Of String), Optional Breite As Integer = 300, Optional Höhe As Integer = 120)
         FensterKey = Key
         Me.Titel = Titel
+        Größe = New Size(Breite, Höhe)
         InitializeComponent()
     End Sub
 
@@ -74,7 +78,7 @@ Public Class LeeresFenster
         mnuTS.Name = "mnuTS"
         mnuTS.Padding = New Padding(2)
         mnuTS.RenderMode = ToolStripRenderMode.Professional
-        mnuTS.Size = New Size(300, 42)
+        mnuTS.Size = New Size(Größe.Width, 42)
 
         mnuTsAus.Alignment = ToolStripItemAlignment.Right
         mnuTsAus.DisplayStyle = ToolStripItemDisplayStyle.Image
@@ -104,7 +108,7 @@ Public Class LeeresFenster
 
         AutoScaleMode = AutoScaleMode.Font
         CancelButton = ESC
-        ClientSize = New Size(300, 120)
+        ClientSize = Größe
         Controls.Add(ESC)
         Controls.Add(SC1)
         Controls.Add(mnuTS)
@@ -122,11 +126,12 @@ Public Class LeeresFenster
     Private Sub Form_Load(sender As Object, e As EventArgs) Handles MyBase.Load
         Reg.Vorgabe(FensterKey, "L", 0)
         Reg.Vorgabe(FensterKey, "T", 0)
-        Reg.Vorgabe(FensterKey, "Wmin", 308)
-        Reg.Vorgabe(FensterKey, "Hmin", 150)
+        Reg.Vorgabe(FensterKey, "Wmin", Größe.Width + 8)
+        Reg.Vorgabe(FensterKey, "Hmin", Größe.Height + 30)
         Reg.Vorgabe(FensterKey, "TsFix", False)
 
         Text = Titel() & Programm.Überschrift
+        Füllen()
 
         If Reg.Lesen("O_EI", "mTT") Then
             ControlBox = True
@@ -146,8 +151,15 @@ Public Class LeeresFenster
         aktuall = True
     End Sub
 
+    ''' <summary>
+    ''' Fills the window's own content while Load runs, before the window is placed.
+    ''' </summary>
+    Protected Overridable Sub Füllen()
+    End Sub
+
     Private Sub Form_Closed(sender As Object, e As FormClosedEventArgs) Handles Me.FormClosed
-        Fenster.WennMöglichSchließen(Me)
+        ' Shown with ShowDialog (Profil_Gehrung) it returns to its caller, which stays open.
+        If Not Modal Then Fenster.WennMöglichSchließen(Me)
     End Sub
 
     ''' <summary>
