@@ -9,14 +9,16 @@ dotnet build tests/Tests.vbproj -c Release -v q -clp:NoSummary || exit 1
 runner="${NUGET_PACKAGES:-$HOME/.nuget/packages}/xunit.runner.console/2.9.3/tools/net48/xunit.console.exe"
 out=$(mktemp -d)
 classes=$(grep -h -oP '^Public Class \K[^\s(]+' tests/*.vb | sort -u)
+# $1: the class's own X display number (parallel xvfb-run -a calls could pick the same one), $2: the class.
 run_class() {
   local home; home=$(mktemp -d); mkdir -p "$home/.fonts"
-  cd tests/bin/Release/net48 && HOME="$home" MONO_IOMAP=all timeout 900 xvfb-run -a \
-    mono "$1" Tests.dll -noshadow -class "$2" -xml "$3/$2.xml" > "$3/$2.log" 2>&1
-  echo "$2: exit $?"; grep -E '\[FAIL\]' "$3/$2.log"
+  cd tests/bin/Release/net48 && HOME="$home" MONO_IOMAP=all timeout 900 xvfb-run -a -n "$1" \
+    mono "$runner" Tests.dll -noshadow -class "$2" -xml "$out/$2.xml" > "$out/$2.log" 2>&1
+  echo "$2: exit $?"; grep -E '\[FAIL\]' "$out/$2.log"
 }
 export -f run_class
-printf '%s\n' $classes | xargs -P "${TEST_JOBS:-4}" -I{} bash -c 'run_class "$0" {} "$1"' "$runner" "$out"
+export runner out
+printf '%s\n' $classes | nl -v 200 -w1 -s' ' | xargs -P "${TEST_JOBS:-4}" -L1 bash -c 'run_class "$0" "$1"'
 [ -f stubs/sftp/stop.sh ] && bash stubs/sftp/stop.sh
 python3 - "$out" $classes <<'PY'
 import sys, os, xml.etree.ElementTree as ET
