@@ -406,12 +406,7 @@ Partial Friend Class BuS
     Private Sub mSNL_NeueSeite_Click(sender As Object, e As EventArgs) Handles mSNL_NeueSeite.Click
         Dim Pfad As String = SerienPfad()
         If Pfad = "" OrElse Not IO.Directory.Exists(Pfad) Then Exit Sub
-        Dim Namen As String = "Neu"
-        Dim Nr As Integer = 1
-        Do While IO.Directory.Exists(Pfad & Namen)
-            Nr += 1
-            Namen = "Neu " & Nr.ToString
-        Loop
+        Dim Namen As String = Fu.FreierNamen("Neu", Function(N) IO.Directory.Exists(Pfad & N))
         IO.Directory.CreateDirectory(Pfad & Namen)
         SeiteWählen(Namen)
         SeiteUmbenennen()

@@ -133,6 +133,20 @@ Partial Module Fu
         Return SB.ToString
     End Function
 
+    ''' <summary>
+    ''' Namen, wenn es ihn noch nicht gibt (Vorhanden), sonst "Namen 2", "Namen 3", ... : für neue
+    ''' Ordner und Zeichnungen, die der Benutzer danach umbenennt.
+    ''' </summary>
+    Public Function FreierNamen(ByVal Namen As String, ByVal Vorhanden As Func(Of String, Boolean)) As String
+        Dim Frei As String = Namen
+        Dim Nr As Integer = 1
+        Do While Vorhanden(Frei)
+            Nr += 1
+            Frei = Namen & " " & Nr.ToString
+        Loop
+        Return Frei
+    End Function
+
 #End Region
 
 #Region "Warten und Meldungen"

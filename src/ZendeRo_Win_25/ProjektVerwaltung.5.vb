@@ -222,12 +222,7 @@ Partial Public Class ProjektVerwaltung
     ''' </summary>
     Private Sub NeuesVerzeichnis(Elternverzeichnis As String, Art As String)
         If Elternverzeichnis = "" OrElse Not Directory.Exists(Elternverzeichnis) Then Exit Sub
-        Dim Namen As String = "Neu"
-        Dim Nr As Integer = 1
-        Do While Directory.Exists(Elternverzeichnis & Namen)
-            Nr += 1
-            Namen = "Neu " & Nr.ToString
-        Loop
+        Dim Namen As String = Fu.FreierNamen("Neu", Function(N) Directory.Exists(Elternverzeichnis & N))
         Directory.CreateDirectory(Elternverzeichnis & Namen)
         Reg.Schreiben(Key, "ProjektVerzeichnisAK", Elternverzeichnis & Namen & "\")
         L0_ProjektVerzeichnisAK(True, False, False, "")
@@ -368,15 +363,23 @@ Partial Public Class ProjektVerwaltung
     ''' </summary>
     Private Sub L1_Ts_Schließen_Click(sender As Object, e As EventArgs) Handles L1_Ts_Schließen.Click
         If GewählteZeichnung() = "" OrElse CAD.ObjektSuchen(True) <> 2 Then Exit Sub
-        Dim Datei As String = Path.GetFullPath(GewählteZeichnung() & ".dwg")
         Try
-            For i As Integer = BCadObj.Documents.Count - 1 To 0 Step -1
-                Dim Dokument As Object = BCadObj.Documents.Item(i)
-                If String.Equals(Path.GetFullPath(CStr(Dokument.FullName)), Datei, StringComparison.OrdinalIgnoreCase) Then Dokument.Close(True)
-            Next
+            Dim Dokument As Object = OffeneZeichnung()
+            If Dokument IsNot Nothing Then Dokument.Close(True)
         Catch ex As Exception
         End Try
     End Sub
+
+    ''' <summary>
+    ''' Das Dokument der gewählten Zeichnung, wenn sie in BricsCAD offen ist, sonst Nothing.
+    ''' </summary>
+    Private Function OffeneZeichnung() As Object
+        Dim Datei As String = (GewählteZeichnung() & ".dwg").Replace("\", "/")
+        For Each Dokument As Object In BCadObj.Documents
+            If String.Equals(CStr(Dokument.FullName).Replace("\", "/"), Datei, StringComparison.OrdinalIgnoreCase) Then Return Dokument
+        Next
+        Return Nothing
+    End Function
 
     ''' <summary>
     ''' Die Daten der gewählten Zeichnung im Daten-Editor bearbeiten.
@@ -443,7 +446,7 @@ Partial Public Class ProjektVerwaltung
     Private Sub NeueZeichnung(Vorlage As String)
         Dim Pfad As String = L0_GewähltesProjektVerzeichnis()
         If Pfad = "" OrElse Not Directory.Exists(Pfad) OrElse Not CAD.Start(True, False, Me) Then Exit Sub
-        Dim Namen As String = FreierNamen(Pfad, "Neu")
+        Dim Namen As String = Fu.FreierNamen("Neu", Function(N) File.Exists(Pfad & N & ".dwg"))
         If CAD.DocNew(Vorlage) AndAlso CAD.DocSaveAs(Pfad & Namen & ".dwg") Then
             BCadObj.ActiveDocument.Close(False)
             ZeichnungBenennen(Namen)
@@ -457,7 +460,7 @@ Partial Public Class ProjektVerwaltung
     Private Sub L1_Ts_Kopieren_Click(sender As Object, e As EventArgs) Handles L1_Ts_Kopieren.Click
         Dim Datei As String = GewählteZeichnung()
         If Datei = "" Then Exit Sub
-        Dim Kopie As String = FreierNamen(L0_GewähltesProjektVerzeichnis(), Path.GetFileName(Datei))
+        Dim Kopie As String = Fu.FreierNamen(Path.GetFileName(Datei), Function(N) File.Exists(L0_GewähltesProjektVerzeichnis() & N & ".dwg"))
         Try
             File.Copy(Datei & ".dwg", L0_GewähltesProjektVerzeichnis() & Kopie & ".dwg")
             If File.Exists(Datei & ".wmf") Then File.Copy(Datei & ".wmf", L0_GewähltesProjektVerzeichnis() & Kopie & ".wmf", True)
@@ -467,19 +470,6 @@ Partial Public Class ProjektVerwaltung
         End Try
         ZeichnungBenennen(Kopie)
     End Sub
-
-    ''' <summary>
-    ''' Namen, wenn es Pfad &amp; Namen &amp; ".dwg" noch nicht gibt, sonst "Namen 2", "Namen 3", ...
-    ''' </summary>
-    Private Function FreierNamen(Pfad As String, Namen As String) As String
-        Dim Frei As String = Namen
-        Dim Nr As Integer = 1
-        Do While File.Exists(Pfad & Frei & ".dwg")
-            Nr += 1
-            Frei = Namen & " " & Nr.ToString
-        Loop
-        Return Frei
-    End Function
 
     ''' <summary>
     ''' Wählt die Zeichnung Namen in L1 und öffnet den Dialog zum Umbenennen (UM1 "D").
@@ -557,11 +547,8 @@ Partial Public Class ProjektVerwaltung
     ''' </summary>
     Private Function ZeichnungAusgeben(Befehl As String, Endung As String) As String
         Dim Datei As String = GewählteZeichnung()
-        Dim Offen As Object = Nothing
         If Datei = "" OrElse Not CAD.Start(True, False, Me) Then Return ""
-        For Each Dokument As Object In BCadObj.Documents
-            If String.Equals(CStr(Dokument.FullName).Replace("\", "/"), (Datei & ".dwg").Replace("\", "/"), StringComparison.OrdinalIgnoreCase) Then Offen = Dokument
-        Next
+        Dim Offen As Object = OffeneZeichnung()
         If Offen IsNot Nothing Then
             Offen.Activate()
         ElseIf Not CAD.DocOpen(Datei & ".dwg") Then
