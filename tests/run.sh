@@ -6,14 +6,17 @@ set -uo pipefail
 cd "$(dirname "$0")/.."
 dotnet build tests/Tests.vbproj -c Release -v q -clp:NoSummary || exit 1
 [ -f stubs/sftp/start.sh ] && bash stubs/sftp/start.sh
-runner="${NUGET_PACKAGES:-$HOME/.nuget/packages}/xunit.runner.console/2.9.3/tools/net48/xunit.console.exe"
+# The runner sits beside Tests.dll and runs it without an app domain of its own: unloading that
+# domain could catch Mono's timer thread (the registry's delayed save) and hang at the end.
+cp -n "${NUGET_PACKAGES:-$HOME/.nuget/packages}"/xunit.runner.console/2.9.3/tools/net48/* tests/bin/Release/net48/
+runner=xunit.console.exe
 out=$(mktemp -d)
 classes=$(grep -h -oP '^Public Class \K[^\s(]+' tests/*.vb | sort -u)
 # $1: the class's own X display number (parallel xvfb-run -a calls could pick the same one), $2: the class.
 run_class() {
   local home; home=$(mktemp -d); mkdir -p "$home/.fonts"
   cd tests/bin/Release/net48 && HOME="$home" MONO_IOMAP=all timeout 900 xvfb-run -a -n "$1" \
-    mono "$runner" Tests.dll -noshadow -class "$2" -xml "$out/$2.xml" > "$out/$2.log" 2>&1
+    mono "$runner" Tests.dll -noshadow -noappdomain -class "$2" -xml "$out/$2.xml" > "$out/$2.log" 2>&1
   echo "$2: exit $?"; grep -E '\[FAIL\]' "$out/$2.log"
 }
 export -f run_class
