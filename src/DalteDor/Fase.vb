@@ -310,8 +310,8 @@ Public Class Fase
 			' "2.5" in quotes.
 			Abst1 = Chr(34) & Abst1.Replace(",", ".") & Chr(34)
 			Abst2 = Chr(34) & Abst2.Replace(",", ".") & Chr(34)
-			LgStr = Chr(34) & Lg.Value & Chr(34)
-			W = Chr(34) & Wi.Value & Chr(34)
+			LgStr = Chr(34) & Lg.Value.ToString.Replace(",", ".") & Chr(34)
+			W = Chr(34) & Wi.Value.ToString.Replace(",", ".") & Chr(34)
 
 			' TRIMMODE 1 trims the picked objects to the chamfer, 0 keeps them; Wahl 7 and 8 keep
 			' the current value.

@@ -419,8 +419,8 @@ Friend Class Linien
         Try
             If CAD.Start(True, True, Nothing) Then
 
-                ' Only the centre-line overshoot is multiplied by SC; the break gap AbstandB and
-                ' the section text height are used as entered.
+                ' Only the centre-line overshoot is multiplied by SC; the light-edge gap L7B, the
+                ' break gap AbstandB and the section text height are used as entered.
                 Abstand = CDbl(Reg.Lesen("O_EI", "MlÜs")) * SC 'AbstandMittLinie
                 L7B = Reg.Lesen(Key, "Abstand")               'AbstandLichtKante
                 AbstandB = Reg.Lesen(Key, "AbstandB")          'AbstandSprünge und Knick
@@ -565,10 +565,10 @@ Friend Class Linien
                                         Case 3
                                             TP(0) = 0
                                             TP(1) = 0
-                                            TP(2) = Abstand
+                                            TP(2) = L7B
                                             NP(0) = 0
                                             NP(1) = 0
-                                            NP(2) = Linie.length - Abstand
+                                            NP(2) = Linie.length - L7B
                                     End Select
                                     ' verlauf
                                     TP = CAD.Trans(TP, 1, 0, False)

@@ -284,11 +284,11 @@ Public Class Radius
                         Else : LISP_ABBRUCH = True
                         End If
                     Case 5   'Sektor
-                        Lisp = "(defun PM_ABRUNDEN()(setvar " & Chr(34) & "SELECTIONMODES" & Chr(34) & " 1)(Command" & Chr(34) & "_dmSelectEdges" & Chr(34) & " PAUSE " & Chr(34) & Chr(34) & ")(Command" & Chr(34) & "_DMFILLET" & Chr(34) & " " & Chr(34) & "_P" & Chr(34) & " " & Chr(34) & Chr(34) & RadiusW.Value.ToString & "))"
+                        Lisp = "(defun PM_ABRUNDEN()(setvar " & Chr(34) & "SELECTIONMODES" & Chr(34) & " 1)(Command" & Chr(34) & "_dmSelectEdges" & Chr(34) & " PAUSE " & Chr(34) & Chr(34) & ")(Command" & Chr(34) & "_DMFILLET" & Chr(34) & " " & Chr(34) & "_P" & Chr(34) & " " & Chr(34) & Chr(34) & RadiusW.Value.ToString.Replace(",", ".") & "))"
                         CAD.Prompt(Sp.EG(12), True, False)
                         CAD.LispCodeStart(Lisp, "(PM_ABRUNDEN)", True, True, True, False)
                     Case 6   ' abschnitt
-                        Lisp = "(defun PM_ABRUNDEN()(setvar " & Chr(34) & "SELECTIONMODES" & Chr(34) & " 2)(Command" & Chr(34) & "_dmSelectEdges" & Chr(34) & " PAUSE " & Chr(34) & Chr(34) & ")(Command" & Chr(34) & "_DMFILLET" & Chr(34) & " " & Chr(34) & "_P" & Chr(34) & " " & RadiusW.Value.ToString & "))"
+                        Lisp = "(defun PM_ABRUNDEN()(setvar " & Chr(34) & "SELECTIONMODES" & Chr(34) & " 2)(Command" & Chr(34) & "_dmSelectEdges" & Chr(34) & " PAUSE " & Chr(34) & Chr(34) & ")(Command" & Chr(34) & "_DMFILLET" & Chr(34) & " " & Chr(34) & "_P" & Chr(34) & " " & RadiusW.Value.ToString.Replace(",", ".") & "))"
                         CAD.Prompt(Sp.A(96), True, False)
                         CAD.LispCodeStart(Lisp, "(PM_ABRUNDEN)", True, True, True, False)
                 End Select

@@ -426,7 +426,7 @@ Partial Public Class Bohrung3D
         End If
     End Sub
 
-    Private Sub B2_F1_ValueChanged(sender As Object, e As EventArgs) Handles B2_F1.Click
+    Private Sub B2_F1_ValueChanged(sender As Object, e As EventArgs) Handles B2_F1.ValueChanged
         If aktuall Then
             Reg.Schreiben(Key, "B2_F1", B2_F1.Value)
         End If
@@ -553,7 +553,7 @@ Partial Public Class Bohrung3D
         ' The cone starts from the circle at depth L1 (row 1).
         If A0 < (Pi / 2) Then
             Dim Körper1 As Object
-            Körper1 = CAD.AddExtruded(CAD.AddRegion(PktK, 1, 1), -L2, A0)
+            Körper1 = CAD.AddExtruded(CAD.AddRegion(PktK, 1, 1), -L2 + L1, A0)
             Körper = CAD.Union3D(Körper, Körper1)
         End If
         If F1 <> 0 Then

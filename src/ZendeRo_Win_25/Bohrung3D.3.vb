@@ -202,7 +202,7 @@ Partial Public Class Bohrung3D
         ' A 180° point angle gives a flat bottom, so no cone is added. The taper is half the angle
         ' in radians, e.g. 118° gives 59°, about 1.03.
         If SW1 < 180 Then
-            C1 = CAD.AddExtruded(CAD.AddRegion(Punkte, 2, 2), -L2, Wu)
+            C1 = CAD.AddExtruded(CAD.AddRegion(Punkte, 2, 2), -L2 + L1, Wu)
             Box = CAD.Union3D(Box, C1)
         End If
         ' A zero chamfer would be a zero-height extrusion, so it is skipped. The chamfer is a 45°
@@ -482,12 +482,12 @@ Partial Public Class Bohrung3D
         Dim C1 = CAD.AddExtruded(CAD.AddRegion(Punkte, 1, 1), -L3 + L1, 0)
         Box = CAD.Union3D(Box, C1)
         If SW1 < 180 Then
-            C1 = CAD.AddExtruded(CAD.AddRegion(Punkte, 2, 2), -L2, WU)
+            C1 = CAD.AddExtruded(CAD.AddRegion(Punkte, 2, 2), -L2 + L1, WU)
             Box = CAD.Union3D(Box, C1)
         End If
 
         If SW2 < 180 Then
-            C1 = CAD.AddExtruded(CAD.AddRegion(Punkte, 3, 3), -L2, WU2)
+            C1 = CAD.AddExtruded(CAD.AddRegion(Punkte, 3, 3), -L4 + L3, WU2)
             Box = CAD.Union3D(Box, C1)
         End If
         If F1 <> 0 Then

@@ -156,9 +156,9 @@ Namespace ZendeRo_Win_25
             ' too.
             AnfangIndex = CAD.LetztesElementIndex()
 
-            ' The block name is the diameter with '0' characters trimmed from both ends, then "x",
-            ' then the length. For example, w = 6 and zLd = 20 give "6x20".
-            Dim BolzenName As String = w.ToString.Trim("0"c) + "x" + zLd.ToString
+            ' The block name is the diameter, then "x", then the length. For example, w = 10 and
+            ' zLd = 20 give "10x20".
+            Dim BolzenName As String = w.ToString + "x" + zLd.ToString
             ' This stays Nothing for any standard name not listed. The same name list must be kept
             ' in step with the reading switch above and the view switch below.
             Dim ZeichnungsName As String

@@ -180,106 +180,106 @@ Friend Partial Class CAD
 					  "ID_ASK_3BB   " & SB1 & Sp.BB3(0) & SB2 & "ZENDERO_3_BB.BMP" & SB2 & "ZENDERO_3_BB.BMP" & SB3 & "3_BB" & SE &
 					  "ID_ASK_3GC   " & SB1 & Sp.GC3(0) & SB2 & "ZENDERO_3_GC.BMP" & SB2 & "ZENDERO_3_GC.BMP" & SB3 & "3_GC" & SE & vbNewLine
 			End If
-			' From TB3 on, each button closes its bitmap list with a literal ")" followed by SA,
+			' From TB3 on, each button closes its bitmap list with a quote and ")" followed by SA,
 			' where TB1A, TB1B and TB13 use SB3. Keep both forms producing the same button text
 			' when SA or SB3 change.
 			S1 &= "**TB3" & vbNewLine &
 				  "ID_ASK_S     [_Toolbar(""PM " & Sp.CADmenu(1) & """, _Floating, _show, 0, 300, 1)]" & vbNewLine &
-				  "ID_ASK_SOF   " & SB1 & Sp.OFZ(0) & SB2 & "ZENDERO_SOF.bmp" & SB2 & "ZENDERO_SOF.bmp)" & SA & "S_OF" & SE &
-				  "ID_ASK_STE   " & SB1 & Sp.Text(0) & SB2 & "ZENDERO_STE.bmp" & SB2 & "ZENDERO_STE.bmp)" & SA & "S_TE" & SE &
-				  "ID_ASK_SFL   " & SB1 & Sp.FLT(0) & SB2 & "ZENDERO_SFL.bmp" & SB2 & "ZENDERO_SFL.bmp)" & SA & "S_FL" & SE &
-				  "ID_ASK_SSC   " & SB1 & Sp.Schw(0) & SB2 & "ZENDERO_SSC.bmp" & SB2 & "ZENDERO_SSC.bmp)" & SA & "S_SC" & SE &
-				  "ID_ASK_SKS   " & SB1 & Sp.Ka(0) & SB2 & "ZENDERO_SKS.bmp" & SB2 & "ZENDERO_SKS.bmp)" & SA & "S_KS" & SE &
-				  "ID_ASK_SFS   " & SB1 & Sp.Fre(0) & SB2 & "ZENDERO_SFS.bmp" & SB2 & "ZENDERO_SFS.bmp)" & SA & "S_FS" & SE &
-				  "ID_ASK_SRA   " & SB1 & Sp.Rae(0) & SB2 & "ZENDERO_SRA.bmp" & SB2 & "ZENDERO_SRA.bmp)" & SA & "S_RA" & SE &
-				  "ID_ASK_SZB   " & SB1 & Sp.Zen(0) & SB2 & "ZENDERO_SZB.bmp" & SB2 & "ZENDERO_SZB.bmp)" & SA & "S_ZB" & SE
+				  "ID_ASK_SOF   " & SB1 & Sp.OFZ(0) & SB2 & "ZENDERO_SOF.bmp" & SB2 & "ZENDERO_SOF.bmp"")" & SA & "S_OF" & SE &
+				  "ID_ASK_STE   " & SB1 & Sp.Text(0) & SB2 & "ZENDERO_STE.bmp" & SB2 & "ZENDERO_STE.bmp"")" & SA & "S_TE" & SE &
+				  "ID_ASK_SFL   " & SB1 & Sp.FLT(0) & SB2 & "ZENDERO_SFL.bmp" & SB2 & "ZENDERO_SFL.bmp"")" & SA & "S_FL" & SE &
+				  "ID_ASK_SSC   " & SB1 & Sp.Schw(0) & SB2 & "ZENDERO_SSC.bmp" & SB2 & "ZENDERO_SSC.bmp"")" & SA & "S_SC" & SE &
+				  "ID_ASK_SKS   " & SB1 & Sp.Ka(0) & SB2 & "ZENDERO_SKS.bmp" & SB2 & "ZENDERO_SKS.bmp"")" & SA & "S_KS" & SE &
+				  "ID_ASK_SFS   " & SB1 & Sp.Fre(0) & SB2 & "ZENDERO_SFS.bmp" & SB2 & "ZENDERO_SFS.bmp"")" & SA & "S_FS" & SE &
+				  "ID_ASK_SRA   " & SB1 & Sp.Rae(0) & SB2 & "ZENDERO_SRA.bmp" & SB2 & "ZENDERO_SRA.bmp"")" & SA & "S_RA" & SE &
+				  "ID_ASK_SZB   " & SB1 & Sp.Zen(0) & SB2 & "ZENDERO_SZB.bmp" & SB2 & "ZENDERO_SZB.bmp"")" & SA & "S_ZB" & SE
 			S1 &= "**TB4" & vbNewLine &
 				  "ID_ASK_B     [_Toolbar(""PM " & Sp.Bem(0) & """, _Floating, _show, 0, 375, 1)]" & vbNewLine &
-				  "ID_ASK_BLI   " & SB1 & Sp.Bem(1) & SB2 & "ZENDERO_BLI.bmp" & SB2 & "ZENDERO_BLI.bmp)" & SA & "B_LI" & SE &
-				  "ID_ASK_BGE   " & SB1 & Sp.Bem(2) & SB2 & "ZENDERO_BGE.bmp" & SB2 & "ZENDERO_BGE.bmp)" & SA & "B_GE" & SE &
-				  "ID_ASK_BRA   " & SB1 & Sp.Bem(3) & SB2 & "ZENDERO_BRA.bmp" & SB2 & "ZENDERO_BRA.bmp)" & SA & "B_RA" & SE &
-				  "ID_ASK_BDU   " & SB1 & Sp.Bem(4) & SB2 & "ZENDERO_BDU.bmp" & SB2 & "ZENDERO_BDU.bmp)" & SA & "B_DU" & SE &
-				  "ID_ASK_BWI   " & SB1 & Sp.Bem(5) & SB2 & "ZENDERO_BWI.bmp" & SB2 & "ZENDERO_BWI.bmp)" & SA & "B_WI" & SE &
-				  "ID_ASK_BWP   " & SB1 & Sp.Bem(21) & SB2 & "ZENDERO_BWP.bmp" & SB2 & "ZENDERO_BWP.bmp)" & SA & "B_WP" & SE &
-				  "ID_ASK_BBO   " & SB1 & Sp.Bem(6) & SB2 & "ZENDERO_BBO.bmp" & SB2 & "ZENDERO_BBO.bmp)" & SA & "B_BO" & SE &
-				  "ID_ASK_BBA   " & SB1 & Sp.Bem(7) & SB2 & "ZENDERO_BBA.bmp" & SB2 & "ZENDERO_BBA.bmp)" & SA & "B_BA" & SE &
-				  "ID_ASK_BWE   " & SB1 & Sp.Bem(8) & SB2 & "ZENDERO_BWE.bmp" & SB2 & "ZENDERO_BWE.bmp)" & SA & "B_WE" & SE &
-				  "ID_ASK_BHS   " & SB1 & Sp.Bem(9) & SB2 & "ZENDERO_BHS.bmp" & SB2 & "ZENDERO_BHS.bmp)" & SA & "B_HS" & SE
+				  "ID_ASK_BLI   " & SB1 & Sp.Bem(1) & SB2 & "ZENDERO_BLI.bmp" & SB2 & "ZENDERO_BLI.bmp"")" & SA & "B_LI" & SE &
+				  "ID_ASK_BGE   " & SB1 & Sp.Bem(2) & SB2 & "ZENDERO_BGE.bmp" & SB2 & "ZENDERO_BGE.bmp"")" & SA & "B_GE" & SE &
+				  "ID_ASK_BRA   " & SB1 & Sp.Bem(3) & SB2 & "ZENDERO_BRA.bmp" & SB2 & "ZENDERO_BRA.bmp"")" & SA & "B_RA" & SE &
+				  "ID_ASK_BDU   " & SB1 & Sp.Bem(4) & SB2 & "ZENDERO_BDU.bmp" & SB2 & "ZENDERO_BDU.bmp"")" & SA & "B_DU" & SE &
+				  "ID_ASK_BWI   " & SB1 & Sp.Bem(5) & SB2 & "ZENDERO_BWI.bmp" & SB2 & "ZENDERO_BWI.bmp"")" & SA & "B_WI" & SE &
+				  "ID_ASK_BWP   " & SB1 & Sp.Bem(21) & SB2 & "ZENDERO_BWP.bmp" & SB2 & "ZENDERO_BWP.bmp"")" & SA & "B_WP" & SE &
+				  "ID_ASK_BBO   " & SB1 & Sp.Bem(6) & SB2 & "ZENDERO_BBO.bmp" & SB2 & "ZENDERO_BBO.bmp"")" & SA & "B_BO" & SE &
+				  "ID_ASK_BBA   " & SB1 & Sp.Bem(7) & SB2 & "ZENDERO_BBA.bmp" & SB2 & "ZENDERO_BBA.bmp"")" & SA & "B_BA" & SE &
+				  "ID_ASK_BWE   " & SB1 & Sp.Bem(8) & SB2 & "ZENDERO_BWE.bmp" & SB2 & "ZENDERO_BWE.bmp"")" & SA & "B_WE" & SE &
+				  "ID_ASK_BHS   " & SB1 & Sp.Bem(9) & SB2 & "ZENDERO_BHS.bmp" & SB2 & "ZENDERO_BHS.bmp"")" & SA & "B_HS" & SE
 			' These are the same Inventor-only rows as in the B submenu, placed between the same
 			' separators.
 			If Programm.ProgArtWahl = ArtDesProgramms.ProgOpenInventor9 Then S1 &= "ID_ASK_L1    [--]" & vbNewLine &
-					   "ID_ASK_BL3   " & SB1 & Sp.Bem(11) & SB2 & "ZENDERO_BL3.bmp" & SB2 & "ZENDERO_BL3.bmp)" & SA & "B_L3" & SE &
-				  "ID_ASK_BR3   " & SB1 & Sp.Bem(12) & SB2 & "ZENDERO_BR3.bmp" & SB2 & "ZENDERO_BR3.bmp)" & SA & "B_R3" & SE &
-				  "ID_ASK_BD3   " & SB1 & Sp.Bem(13) & SB2 & "ZENDERO_BD3.bmp" & SB2 & "ZENDERO_BD3.bmp)" & SA & "B_D3" & SE &
-				  "ID_ASK_BW3   " & SB1 & Sp.Bem(14) & SB2 & "ZENDERO_BW3.bmp" & SB2 & "ZENDERO_BW3.bmp)" & SA & "B_W3" & SE
+					   "ID_ASK_BL3   " & SB1 & Sp.Bem(11) & SB2 & "ZENDERO_BL3.bmp" & SB2 & "ZENDERO_BL3.bmp"")" & SA & "B_L3" & SE &
+				  "ID_ASK_BR3   " & SB1 & Sp.Bem(12) & SB2 & "ZENDERO_BR3.bmp" & SB2 & "ZENDERO_BR3.bmp"")" & SA & "B_R3" & SE &
+				  "ID_ASK_BD3   " & SB1 & Sp.Bem(13) & SB2 & "ZENDERO_BD3.bmp" & SB2 & "ZENDERO_BD3.bmp"")" & SA & "B_D3" & SE &
+				  "ID_ASK_BW3   " & SB1 & Sp.Bem(14) & SB2 & "ZENDERO_BW3.bmp" & SB2 & "ZENDERO_BW3.bmp"")" & SA & "B_W3" & SE
 
 			S1 &= "ID_ASK_L1    [--]" & vbNewLine &
-				  "ID_ASK_BSO   " & SB1 & Sp.Bem(15) & SB2 & "ZENDERO_BSO.bmp" & SB2 & "ZENDERO_BSO.bmp)" & SA & "B_SO" & SE &
-				  "ID_ASK_BBS   " & SB1 & Sp.Bem(36) & SB2 & "ZENDERO_BAS.bmp" & SB2 & "ZENDERO_BAS.bmp)" & SA & "B_BS" & SE &
+				  "ID_ASK_BSO   " & SB1 & Sp.Bem(15) & SB2 & "ZENDERO_BSO.bmp" & SB2 & "ZENDERO_BSO.bmp"")" & SA & "B_SO" & SE &
+				  "ID_ASK_BBS   " & SB1 & Sp.Bem(36) & SB2 & "ZENDERO_BAS.bmp" & SB2 & "ZENDERO_BAS.bmp"")" & SA & "B_BS" & SE &
 				  "ID_ASK_L1    [--]" & vbNewLine &
-				  "ID_ASK_BBR   " & SB1 & Sp.Bem(38) & SB2 & "ZENDERO_BBR.bmp" & SB2 & "ZENDERO_BBR.bmp)" & SA & "B_BR" & SE &
-				  "ID_ASK_BBE   " & SB1 & Sp.Bem(39) & SB2 & "ZENDERO_BBE.bmp" & SB2 & "ZENDERO_BBE.bmp)" & SA & "B_BE" & SE &
+				  "ID_ASK_BBR   " & SB1 & Sp.Bem(38) & SB2 & "ZENDERO_BBR.bmp" & SB2 & "ZENDERO_BBR.bmp"")" & SA & "B_BR" & SE &
+				  "ID_ASK_BBE   " & SB1 & Sp.Bem(39) & SB2 & "ZENDERO_BBE.bmp" & SB2 & "ZENDERO_BBE.bmp"")" & SA & "B_BE" & SE &
 				  "ID_ASK_L1    [--]" & vbNewLine &
-				  "ID_ASK_BTB   " & SB1 & Sp.BT(0) & SB2 & "ZENDERO_BTB.bmp" & SB2 & "ZENDERO_BTB.bmp)" & SA & "B_TB" & SE &
-				  "ID_ASK_BTO   " & SB1 & Sp.Tol(0) & SB2 & "ZENDERO_BTO.bmp" & SB2 & "ZENDERO_BTO.bmp)" & SA & "B_TO" & SE &
-				  "ID_ASK_BTO   " & SB1 & Sp.Tol(22) & SB2 & "ZENDERO_BTL.bmp" & SB2 & "ZENDERO_BTL.bmp)" & SA & "B_TL" & SE
+				  "ID_ASK_BTB   " & SB1 & Sp.BT(0) & SB2 & "ZENDERO_BTB.bmp" & SB2 & "ZENDERO_BTB.bmp"")" & SA & "B_TB" & SE &
+				  "ID_ASK_BTO   " & SB1 & Sp.Tol(0) & SB2 & "ZENDERO_BTO.bmp" & SB2 & "ZENDERO_BTO.bmp"")" & SA & "B_TO" & SE &
+				  "ID_ASK_BTO   " & SB1 & Sp.Tol(22) & SB2 & "ZENDERO_BTL.bmp" & SB2 & "ZENDERO_BTL.bmp"")" & SA & "B_TL" & SE
 
 			' Only the toolbar label swaps "/" for "-", so "A/B" becomes "A-B" while the pop-menu
 			' entry keeps the slash. If Sp.Pro(0) is Nothing, this call throws and the whole menu
 			' comes back empty, whereas other Nothing labels just concatenate as empty text.
 			S1 &= "**TB5" & vbNewLine &
 				  "ID_ASK_M     [_Toolbar(""PM " & Sp.CADmenu(2) & """, _Floating, _show, 0, 450, 1)]" & vbNewLine &
-				  "ID_ASK_MSC   " & SB1 & Sp.Sch(0) & SB2 & "ZENDERO_MSC.bmp" & SB2 & "ZENDERO_MSC.bmp)" & SA & "M_SC" & SE &
-				  "ID_ASK_MSSI  " & SB1 & Sp.SSI(0) & SB2 & "ZENDERO_MSSI.bmp" & SB2 & "ZENDERO_MSSI.bmp)" & SA & "M_SSI" & SE &
-				  "ID_ASK_MMU   " & SB1 & Sp.Mu(0) & SB2 & "ZENDERO_MMU.bmp" & SB2 & "ZENDERO_MMU.bmp)" & SA & "M_MU" & SE &
-				  "ID_ASK_MSI   " & SB1 & Sp.SI(0) & SB2 & "ZENDERO_MSI.bmp" & SB2 & "ZENDERO_MSI.bmp)" & SA & "M_SI" & SE &
-				  "ID_ASK_MSA   " & SB1 & Sp.SA(0) & SB2 & "ZENDERO_MSA.bmp" & SB2 & "ZENDERO_MSA.bmp)" & SA & "M_SA" & SE &
-				  "ID_ASK_MSS   " & SB1 & Sp.SS(0) & SB2 & "ZENDERO_MSS.bmp" & SB2 & "ZENDERO_MSS.bmp)" & SA & "M_SS" & SE &
-				  "ID_ASK_MGS   " & SB1 & Sp.GS(0) & SB2 & "ZENDERO_MGS.bmp" & SB2 & "ZENDERO_MGS.bmp)" & SA & "M_GS" & SE &
-				  "ID_ASK_MSR   " & SB1 & Sp.SiRi(0) & SB2 & "ZENDERO_MSR.bmp" & SB2 & "ZENDERO_MSR.bmp)" & SA & "M_SR" & SE &
-				  "ID_ASK_MFE   " & SB1 & Sp.Fed(0) & SB2 & "ZENDERO_MFE.bmp" & SB2 & "ZENDERO_MFE.bmp)" & SA & "M_FE" & SE &
-				  "ID_ASK_MPR   " & SB1 & Sp.Pro(0).Replace("/", "-") & SB2 & "ZENDERO_MPR.bmp" & SB2 & "ZENDERO_MPR.bmp)" & SA & "M_PR" & SE &
-				  "ID_ASK_MKU   " & SB1 & Sp.Wälz(0) & SB2 & "ZENDERO_MKU.bmp" & SB2 & "ZENDERO_MKU.bmp)" & SA & "M_KU" & SE &
-				  "ID_ASK_MBZ   " & SB1 & Sp.BZ(0) & SB2 & "ZENDERO_MBZ.bmp" & SB2 & "ZENDERO_MBZ.bmp)" & SA & "M_BZ" & SE &
-				  "ID_ASK_MZA   " & SB1 & Sp.ZA(0) & SB2 & "ZENDERO_MZA.bmp" & SB2 & "ZENDERO_MZA.bmp)" & SA & "M_ZA" & SE
+				  "ID_ASK_MSC   " & SB1 & Sp.Sch(0) & SB2 & "ZENDERO_MSC.bmp" & SB2 & "ZENDERO_MSC.bmp"")" & SA & "M_SC" & SE &
+				  "ID_ASK_MSSI  " & SB1 & Sp.SSI(0) & SB2 & "ZENDERO_MSSI.bmp" & SB2 & "ZENDERO_MSSI.bmp"")" & SA & "M_SSI" & SE &
+				  "ID_ASK_MMU   " & SB1 & Sp.Mu(0) & SB2 & "ZENDERO_MMU.bmp" & SB2 & "ZENDERO_MMU.bmp"")" & SA & "M_MU" & SE &
+				  "ID_ASK_MSI   " & SB1 & Sp.SI(0) & SB2 & "ZENDERO_MSI.bmp" & SB2 & "ZENDERO_MSI.bmp"")" & SA & "M_SI" & SE &
+				  "ID_ASK_MSA   " & SB1 & Sp.SA(0) & SB2 & "ZENDERO_MSA.bmp" & SB2 & "ZENDERO_MSA.bmp"")" & SA & "M_SA" & SE &
+				  "ID_ASK_MSS   " & SB1 & Sp.SS(0) & SB2 & "ZENDERO_MSS.bmp" & SB2 & "ZENDERO_MSS.bmp"")" & SA & "M_SS" & SE &
+				  "ID_ASK_MGS   " & SB1 & Sp.GS(0) & SB2 & "ZENDERO_MGS.bmp" & SB2 & "ZENDERO_MGS.bmp"")" & SA & "M_GS" & SE &
+				  "ID_ASK_MSR   " & SB1 & Sp.SiRi(0) & SB2 & "ZENDERO_MSR.bmp" & SB2 & "ZENDERO_MSR.bmp"")" & SA & "M_SR" & SE &
+				  "ID_ASK_MFE   " & SB1 & Sp.Fed(0) & SB2 & "ZENDERO_MFE.bmp" & SB2 & "ZENDERO_MFE.bmp"")" & SA & "M_FE" & SE &
+				  "ID_ASK_MPR   " & SB1 & Sp.Pro(0).Replace("/", "-") & SB2 & "ZENDERO_MPR.bmp" & SB2 & "ZENDERO_MPR.bmp"")" & SA & "M_PR" & SE &
+				  "ID_ASK_MKU   " & SB1 & Sp.Wälz(0) & SB2 & "ZENDERO_MKU.bmp" & SB2 & "ZENDERO_MKU.bmp"")" & SA & "M_KU" & SE &
+				  "ID_ASK_MBZ   " & SB1 & Sp.BZ(0) & SB2 & "ZENDERO_MBZ.bmp" & SB2 & "ZENDERO_MBZ.bmp"")" & SA & "M_BZ" & SE &
+				  "ID_ASK_MZA   " & SB1 & Sp.ZA(0) & SB2 & "ZENDERO_MZA.bmp" & SB2 & "ZENDERO_MZA.bmp"")" & SA & "M_ZA" & SE
 			S1 &= "**TB6" & vbNewLine &
 				  "ID_ASK_V     [_Toolbar(""PM " & Sp.CADmenu(18) & """, _Floating, _show, 0, 525, 1)]" & vbNewLine &
-				  "ID_ASK_VNE   " & SB1 & Sp.ND(0) & SB2 & "ZENDERO_VNE.bmp" & SB2 & "ZENDERO_VNE.bmp)" & SA & "V_NE" & SE
+				  "ID_ASK_VNE   " & SB1 & Sp.ND(0) & SB2 & "ZENDERO_VNE.bmp" & SB2 & "ZENDERO_VNE.bmp"")" & SA & "V_NE" & SE
 			' This is the same test as for the V_AN pop-menu entry, so menu and toolbar always
 			' list it together.
-			If Programm.ProgArtWahl <> 0 Then S1 &= "ID_ASK_VAS   " & SB1 & Sp.An(0) & SB2 & "ZENDERO_VAS.bmp" & SB2 & "ZENDERO_VAS.bmp)" & SA & "V_AN" & SE
-			S1 &= "ID_ASK_VRA   " & SB1 & Sp.Ra(0) & SB2 & "ZENDERO_VRA.bmp" & SB2 & "ZENDERO_VRA.bmp)" & SA & "V_RA" & SE &
-				  "ID_ASK_VOE   " & SB1 & Sp.ZPv(0) & SB2 & "ZENDERO_VOE.bmp" & SB2 & "ZENDERO_VOE.bmp)" & SA & "V_OE" & SE &
-				  "ID_ASK_VDE   " & SB1 & Sp.DE(0) & SB2 & "ZENDERO_VDE.bmp" & SB2 & "ZENDERO_VDE.bmp)" & SA & "V_DE" & SE &
-				  "ID_ASK_VPO   " & SB1 & Sp.PosER(0) & SB2 & "ZENDERO_SPO.bmp" & SB2 & "ZENDERO_SPO.bmp)" & SA & "V_PO" & SE &
-				  "ID_ASK_VST   " & SB1 & Sp.PosSt(0) & SB2 & "ZENDERO_VST.bmp" & SB2 & "ZENDERO_VST.bmp)" & SA & "V_ST" & SE
+			If Programm.ProgArtWahl <> 0 Then S1 &= "ID_ASK_VAS   " & SB1 & Sp.An(0) & SB2 & "ZENDERO_VAS.bmp" & SB2 & "ZENDERO_VAS.bmp"")" & SA & "V_AN" & SE
+			S1 &= "ID_ASK_VRA   " & SB1 & Sp.Ra(0) & SB2 & "ZENDERO_VRA.bmp" & SB2 & "ZENDERO_VRA.bmp"")" & SA & "V_RA" & SE &
+				  "ID_ASK_VOE   " & SB1 & Sp.ZPv(0) & SB2 & "ZENDERO_VOE.bmp" & SB2 & "ZENDERO_VOE.bmp"")" & SA & "V_OE" & SE &
+				  "ID_ASK_VDE   " & SB1 & Sp.DE(0) & SB2 & "ZENDERO_VDE.bmp" & SB2 & "ZENDERO_VDE.bmp"")" & SA & "V_DE" & SE &
+				  "ID_ASK_VPO   " & SB1 & Sp.PosER(0) & SB2 & "ZENDERO_SPO.bmp" & SB2 & "ZENDERO_SPO.bmp"")" & SA & "V_PO" & SE &
+				  "ID_ASK_VST   " & SB1 & Sp.PosSt(0) & SB2 & "ZENDERO_VST.bmp" & SB2 & "ZENDERO_VST.bmp"")" & SA & "V_ST" & SE
 
 			S1 &= "**TB7" & vbNewLine &
 				  "ID_ASK_P     [_Toolbar(""PM " & Sp.CADmenu(8) & """, _Floating, _show, 0, 600, 1)]" & vbNewLine &
-				  "ID_ASK_PBV   " & SB1 & Sp.BuS(0) & SB2 & "ZENDERO_PBV.bmp" & SB2 & "ZENDERO_PBV.bmp)" & SA & "P_BS" & SE &
-				  "ID_ASK_PTE   " & SB1 & Sp.Te(0) & SB2 & "ZENDERO_PTE.bmp" & SB2 & "ZENDERO_PTE.bmp)" & SA & "P_TE" & SE &
-				  "ID_ASK_PER   " & SB1 & Sp.ER(0) & SB2 & "ZENDERO_PER.bmp" & SB2 & "ZENDERO_PER.bmp)" & SA & "P_ER" & SE &
-				  "ID_ASK_PSV   " & SB1 & Sp.SV(0) & SB2 & "ZENDERO_PSV.bmp" & SB2 & "ZENDERO_PSV.bmp)" & SA & "P_SV" & SE &
-				  "ID_ASK_PBL   " & SB1 & Sp.CNC(0) & SB2 & "ZENDERO_PBL.bmp" & SB2 & "ZENDERO_PBL.bmp)" & SA & "P_CN" & SE &
-				  "ID_ASK_PAL   " & SB1 & Sp.ATT(0) & SB2 & "ZENDERO_PAL.bmp" & SB2 & "ZENDERO_PAL.bmp)" & SA & "P_AL" & SE &
-				  "ID_ASK_PDE   " & SB1 & Sp.Des(0) & SB2 & "ZENDERO_PDE.bmp" & SB2 & "ZENDERO_PDE.bmp)" & SA & "P_DE" & SE
+				  "ID_ASK_PBV   " & SB1 & Sp.BuS(0) & SB2 & "ZENDERO_PBV.bmp" & SB2 & "ZENDERO_PBV.bmp"")" & SA & "P_BS" & SE &
+				  "ID_ASK_PTE   " & SB1 & Sp.Te(0) & SB2 & "ZENDERO_PTE.bmp" & SB2 & "ZENDERO_PTE.bmp"")" & SA & "P_TE" & SE &
+				  "ID_ASK_PER   " & SB1 & Sp.ER(0) & SB2 & "ZENDERO_PER.bmp" & SB2 & "ZENDERO_PER.bmp"")" & SA & "P_ER" & SE &
+				  "ID_ASK_PSV   " & SB1 & Sp.SV(0) & SB2 & "ZENDERO_PSV.bmp" & SB2 & "ZENDERO_PSV.bmp"")" & SA & "P_SV" & SE &
+				  "ID_ASK_PBL   " & SB1 & Sp.CNC(0) & SB2 & "ZENDERO_PBL.bmp" & SB2 & "ZENDERO_PBL.bmp"")" & SA & "P_CN" & SE &
+				  "ID_ASK_PAL   " & SB1 & Sp.ATT(0) & SB2 & "ZENDERO_PAL.bmp" & SB2 & "ZENDERO_PAL.bmp"")" & SA & "P_AL" & SE &
+				  "ID_ASK_PDE   " & SB1 & Sp.Des(0) & SB2 & "ZENDERO_PDE.bmp" & SB2 & "ZENDERO_PDE.bmp"")" & SA & "P_DE" & SE
 			S1 &= "**TB8" & vbNewLine &
 				  "ID_ASK_O     [_Toolbar(""PM " & Sp.CADmenu(3) & """, _Floating, _show, 0, 675, 1)]" & vbNewLine &
-				  "ID_ASK_OLA   " & SB1 & Sp.La(0) & SB2 & "ZENDERO_OLA.bmp" & SB2 & "ZENDERO_OLA.bmp)" & SA & "O_LA" & SE &
-				  "ID_ASK_OLS   " & SB1 & Sp.LS(0) & SB2 & "ZENDERO_OLS.bmp" & SB2 & "ZENDERO_OLS.bmp)" & SA & "O_LS" & SE &
-				  "ID_ASK_OEI   " & SB1 & Sp.EiSt(0) & SB2 & "ZENDERO_OEI.bmp" & SB2 & "ZENDERO_OEI.bmp)" & SA & "O_EI" & SE &
-				  "ID_ASK_OMA   " & SB1 & Sp.Mass(0) & SB2 & "ZENDERO_OMA.bmp" & SB2 & "ZENDERO_OMA.bmp)" & SA & "O_MA" & SE &
-				  "ID_ASK_ORE   " & SB1 & Sp.Ref(0) & SB2 & "ZENDERO_ORE.bmp" & SB2 & "ZENDERO_ORE.bmp)" & SA & "O_RE" & SE &
-				  "ID_ASK_OPE   " & SB1 & Sp.PosEi(0) & SB2 & "ZENDERO_OPE.bmp" & SB2 & "ZENDERO_OPE.bmp)" & SA & "O_PE" & SE
+				  "ID_ASK_OLA   " & SB1 & Sp.La(0) & SB2 & "ZENDERO_OLA.bmp" & SB2 & "ZENDERO_OLA.bmp"")" & SA & "O_LA" & SE &
+				  "ID_ASK_OLS   " & SB1 & Sp.LS(0) & SB2 & "ZENDERO_OLS.bmp" & SB2 & "ZENDERO_OLS.bmp"")" & SA & "O_LS" & SE &
+				  "ID_ASK_OEI   " & SB1 & Sp.EiSt(0) & SB2 & "ZENDERO_OEI.bmp" & SB2 & "ZENDERO_OEI.bmp"")" & SA & "O_EI" & SE &
+				  "ID_ASK_OMA   " & SB1 & Sp.Mass(0) & SB2 & "ZENDERO_OMA.bmp" & SB2 & "ZENDERO_OMA.bmp"")" & SA & "O_MA" & SE &
+				  "ID_ASK_ORE   " & SB1 & Sp.Ref(0) & SB2 & "ZENDERO_ORE.bmp" & SB2 & "ZENDERO_ORE.bmp"")" & SA & "O_RE" & SE &
+				  "ID_ASK_OPE   " & SB1 & Sp.PosEi(0) & SB2 & "ZENDERO_OPE.bmp" & SB2 & "ZENDERO_OPE.bmp"")" & SA & "O_PE" & SE
 			' The help buttons write ")]^C^C^P..." themselves instead of using SA, because they
 			' open a browser rather than pass a tag.
 			S1 &= "**TB9" & vbNewLine &
 				  "ID_ASK_S     [_Toolbar(""PM " & Sp.CADmenu(13) & """, _Floating, _show, 0, 650, 1)]" & vbNewLine &
-				  "ID_ASK_U     " & SB1 & Sp.Ues(0) & SB2 & "ZENDERO_UE.bmp" & SB2 & "ZENDERO_UE.bmp)" & SA & "UE" & SE &
+				  "ID_ASK_U     " & SB1 & Sp.Ues(0) & SB2 & "ZENDERO_UE.bmp" & SB2 & "ZENDERO_UE.bmp"")" & SA & "UE" & SE &
 				  "ID_ASK_L1    [--]" & vbNewLine &
-				  "ID_ASK_HP    " & SB1 & Sp.CADmenu(4) & SB2 & "ZENDERO_HP.bmp" & SB2 & "ZENDERO_HP.bmp)]^C^C^P(command""browser" & """""" & UrlHomepage & SE &
-				  "ID_ASK_HH    " & SB1 & Sp.CADmenu(5) & SB2 & "ZENDERO_HB.bmp" & SB2 & "ZENDERO_HB.bmp)]^C^C^P(command""browser" & """""" & UrlHilfe & "pm_mechanical_beschreibung.html" & SE &
-				  "ID_ASK_HD    " & SB1 & Sp.CADmenu(6) & SB2 & "ZENDERO_HD.bmp" & SB2 & "ZENDERO_HD.bmp)]^C^C^P(command""browser" & """""" & UrlHomepage & "/downloads.html" & SE
+				  "ID_ASK_HP    " & SB1 & Sp.CADmenu(4) & SB2 & "ZENDERO_HP.bmp" & SB2 & "ZENDERO_HP.bmp"")]^C^C^P(command""browser" & """""" & UrlHomepage & SE &
+				  "ID_ASK_HH    " & SB1 & Sp.CADmenu(5) & SB2 & "ZENDERO_HB.bmp" & SB2 & "ZENDERO_HB.bmp"")]^C^C^P(command""browser" & """""" & UrlHilfe & "pm_mechanical_beschreibung.html" & SE &
+				  "ID_ASK_HD    " & SB1 & Sp.CADmenu(6) & SB2 & "ZENDERO_HD.bmp" & SB2 & "ZENDERO_HD.bmp"")]^C^C^P(command""browser" & """""" & UrlHomepage & "/downloads.html" & SE
 			' Help strings are matched by ID, so ID_ASK_U and the three help IDs get their text in
 			' both the pop menu and the toolbars. All other entries have none.
 			S1 &= "***HELPSTRINGS" & vbNewLine &

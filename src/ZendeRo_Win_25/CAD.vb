@@ -212,10 +212,9 @@ Optional PrüfenZeichnungVorhanden As Boolean = True,
         Select Case BefehlKurzNamen
 
             Case "F_LS"
-                Start(False, True)
                 ' Int(Parameter) needs a numeric string; the default empty Parameter makes this
                 ' call throw.
-                Layer.NummerSeiteErstellenSetzen(Int(Parameter), "NZ", False, True, True)
+                If Start(False, True) Then Layer.NummerSeiteErstellenSetzen(Int(Parameter), "NZ", False, True, True)
             Case "T_BR" : Tool.Bereinig()
             Case "T_K3" : Tool.Kappen_3P()
             Case "T_KF" : Tool.Kappen_FL()

@@ -1232,12 +1232,12 @@ Public Class Scheiben
                                 Call Tauschen2d(Nothing, AnfangElement, EndElement, blockname, bemaßung, "", Nothing, Nothing)
                         End Select
                     End If
+                    '----------------------------------------------------------------------------------------
+                    CAD.StatusAnzeige("", False, True)
+                    CAD.AltParameterSetzen()
+                    CAD.BksSetzen()
+                    CAD.ZurückEnde()
                 End If
-                '----------------------------------------------------------------------------------------
-                CAD.StatusAnzeige("", False, True)
-                CAD.AltParameterSetzen()
-                CAD.BksSetzen()
-                CAD.ZurückEnde()
                 Fenster.EinAus(Me, True, True)
             End If
         End If

@@ -231,9 +231,9 @@ Partial Public Class Wälzlager
                         If Reg.Lesen(Key, "RiKuAusf").ToString <> "" Then
                             Bez &= "-" & Reg.Lesen(Key, "RiKuAusf")
                         End If
-                        ' Trailing zeros and then a trailing point are cut from cell 3, so "12.50"
-                        ' shows as "12.5" and "12.00" as "12".
-                        Bez &= "   " & .Item(1).Value.ToString.Trim & " x " & .Item(2).Value.ToString.Trim & " x " & .Item(3).Value.ToString.TrimEnd("0").TrimEnd(".").Trim
+                        ' Only a decimal tail is cut from cell 3, so "12.50" shows as "12.5", "12.00"
+                        ' as "12" and "10" stays "10".
+                        Bez &= "   " & .Item(1).Value.ToString.Trim & " x " & .Item(2).Value.ToString.Trim & " x " & Fu.NachKommaNullEntfernen(.Item(3).Value)
                     End With
                 Catch ex As Exception
                     Bez = ""
@@ -244,7 +244,7 @@ Partial Public Class Wälzlager
                 Text_0.Text = "KZ"
                 Try
                     With L2.SelectedRows(0).Cells
-                        Bez = .Item(0).Value.ToString.Trim & "   " & .Item(1).Value.ToString.Trim & " x " & .Item(2).Value.ToString.Trim & " x " & .Item(3).Value.ToString.TrimEnd("0").TrimEnd(".").Trim
+                        Bez = .Item(0).Value.ToString.Trim & "   " & .Item(1).Value.ToString.Trim & " x " & .Item(2).Value.ToString.Trim & " x " & Fu.NachKommaNullEntfernen(.Item(3).Value)
                     End With
                 Catch ex As Exception
                     Bez = ""
@@ -254,7 +254,7 @@ Partial Public Class Wälzlager
                 Text_0.Text = "KZ"
                 Try
                     With L2.SelectedRows(0).Cells
-                        Bez = .Item(0).Value.ToString.Trim & "   " & .Item(1).Value.ToString.Trim & " x " & .Item(2).Value.ToString.Trim & " x " & .Item(3).Value.ToString.TrimEnd("0").TrimEnd(".").Trim
+                        Bez = .Item(0).Value.ToString.Trim & "   " & .Item(1).Value.ToString.Trim & " x " & .Item(2).Value.ToString.Trim & " x " & Fu.NachKommaNullEntfernen(.Item(3).Value)
                     End With
                 Catch ex As Exception
                     Bez = ""
@@ -265,7 +265,7 @@ Partial Public Class Wälzlager
                 Try
                     With L2.SelectedRows(0).Cells
                         ' The dimensions start at column 0 here, behind the fixed text "Form J".
-                        Bez = "Form J" & "   " & .Item(0).Value.ToString.Trim & " x " & .Item(1).Value.ToString.Trim & " x " & .Item(2).Value.ToString.TrimEnd("0").TrimEnd(".").Trim
+                        Bez = "Form J" & "   " & .Item(0).Value.ToString.Trim & " x " & .Item(1).Value.ToString.Trim & " x " & Fu.NachKommaNullEntfernen(.Item(2).Value)
                     End With
                 Catch ex As Exception
                     Bez = ""
@@ -276,7 +276,7 @@ Partial Public Class Wälzlager
                 Try
                     With L2.SelectedRows(0).Cells
                         ' Column 2 is skipped, and the third dimension comes from column 3.
-                        Bez = "Form V" & "   " & .Item(0).Value.ToString.Trim & " x " & .Item(1).Value.ToString.Trim & " x " & .Item(3).Value.ToString.TrimEnd("0").TrimEnd(".").Trim
+                        Bez = "Form V" & "   " & .Item(0).Value.ToString.Trim & " x " & .Item(1).Value.ToString.Trim & " x " & Fu.NachKommaNullEntfernen(.Item(3).Value)
                     End With
                 Catch ex As Exception
                     Bez = ""
