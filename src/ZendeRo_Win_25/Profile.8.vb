@@ -1018,6 +1018,8 @@ Partial Public Class Profile
                             End If
                             CAD.Rotate(I, E, N, "X"c, -Fu.GradInBogenmass(WiUn))
                     End Select
+                    ' The tilted part is cut at the XY plane, which makes the mitre; what lies below goes.
+                    If Reg.Lesen("M_PG", "WiRi") <> 0 Then CObj(ProfilObjekt).SliceSolid(N, New Double() {1, 0, 0}, New Double() {0, 1, 0}, False)
                     Block.Einfügen("", Nothing, I, E, TP.TeileNr, TP.Maß, CShort(OFS), 1, False, "", Nothing, Nothing, True)
                 Else
                     CAD.MoveDistance(I, E, N, 0, 0, GrößeZ)

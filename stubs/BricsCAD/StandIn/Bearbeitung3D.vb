@@ -1,7 +1,8 @@
 ' Stand-in for BricsCAD: what the 3D machining features and the tools use beyond plain drawing.
 ' Commands: EXTRUDE (height or _P path) and SWEEP (the profile is deleted, the path stays); UNION;
 ' -LAYER/LAYER (_S, _M, _ON, _OFF); TEXT; TXTEXP (the outlines of the glyphs of the style's font
-' become closed polylines); REGION (closed curves become regions); WBLOCK and DXFOUT (files that
+' become closed polylines); REGION (closed curves, 3D faces and closed loops of open curves become
+' regions); OFFSET (of polylines); 3DFACE; DMSTITCH (regions joined into one); WBLOCK and DXFOUT (files that
 ' Documents.Open reads back); PURGE (as PurgeAll); BMFORM (the selection becomes a component, with
 ' _E also written to a drawing file); PNGOUT (a top view of the model as PNG); UCS _F (the box face
 ' of a solid nearest to the picked point). Members: Acad3DSolid.SliceSolid and
@@ -24,6 +25,9 @@ Namespace BricscadStandIn
                 Case "TEXT" : TextSetzen(d, q)
                 Case "TXTEXP" : TextAuflösen(q)
                 Case "REGION" : Regionen(q)
+                Case "OFFSET" : Versetzen(q)
+                Case "3DFACE" : Fläche3DZeichnen(d, q)
+                Case "DMSTITCH" : Nähen(q)
                 Case "BMFORM" : Formen(d, q)
                 Case "PNGOUT" : Bildausgabe(d, q.Text("File name"))
                 Case "WBLOCK", "-WBLOCK" : Schreiben(d, q)
@@ -156,18 +160,111 @@ Namespace BricscadStandIn
             zug.Clear()
         End Sub
 
-        ''' <summary>REGION objects "": every closed curve becomes a region on its layer and is deleted.</summary>
+        ''' <summary>
+        ''' OFFSET distance, then polyline and side point pairs up to "": a copy of each polyline at
+        ''' the distance on the side of the point (vertices on the bisectors of their segments, bulges
+        ''' kept), appended after the last entity.
+        ''' </summary>
+        Private Sub Versetzen(q As Eingaben)
+            Dim abst = q.Zahl("Offset distance")
+            Do While q.Übrig
+                Dim w = q.Nächstes()
+                Dim p = TryCast(w, LwPolylinie)
+                If p Is Nothing Then Exit Do
+                Dim seite = WeltNachOcs(q.Punkt("Specify point on side to offset"), p.mNormale)
+                Dim n = p.mPunkte.Count, offen = Not p.mGeschlossen
+                ' Direction of each segment at its start and its end (an arc turns by its angle).
+                Dim anf As New List(Of Double()), ende As New List(Of Double()), nah = 0, best = Double.MaxValue
+                For i = 0 To If(offen, n - 2, n - 1)
+                    Dim a = p.mPunkte(i), b = p.mPunkte((i + 1) Mod n)
+                    Dim sehne = Winkel(b(0) - a(0), b(1) - a(1)), halb = 2 * Math.Atan(p.mBulges(i))
+                    anf.Add({Math.Cos(sehne - halb), Math.Sin(sehne - halb)})
+                    ende.Add({Math.Cos(sehne + halb), Math.Sin(sehne + halb)})
+                    Dim l2 = (b(0) - a(0)) ^ 2 + (b(1) - a(1)) ^ 2
+                    Dim t = If(l2 < Eps, 0, Math.Max(0, Math.Min(1, ((seite(0) - a(0)) * (b(0) - a(0)) + (seite(1) - a(1)) * (b(1) - a(1))) / l2)))
+                    Dim dd = (seite(0) - a(0) - t * (b(0) - a(0))) ^ 2 + (seite(1) - a(1) - t * (b(1) - a(1))) ^ 2
+                    If dd < best Then best = dd : nah = i
+                Next
+                Dim c = p.mPunkte(nah), e = p.mPunkte((nah + 1) Mod n)
+                Dim f = If((e(0) - c(0)) * (seite(1) - c(1)) - (e(1) - c(1)) * (seite(0) - c(0)) >= 0, abst, -abst)
+                Dim neu = CType(p.Duplikat(), LwPolylinie)
+                For i = 0 To n - 1
+                    Dim t1 = If(i > 0 OrElse Not offen, ende((i + anf.Count - 1) Mod anf.Count), Nothing)
+                    Dim t2 = If(i < anf.Count, anf(i), Nothing)
+                    If t1 Is Nothing Then t1 = t2
+                    If t2 Is Nothing Then t2 = t1
+                    Dim n1 = {-t1(1), t1(0)}, n2 = {-t2(1), t2(0)}
+                    Dim k = f / (1 + n1(0) * n2(0) + n1(1) * n2(1))
+                    neu.mPunkte(i) = {p.mPunkte(i)(0) + k * (n1(0) + n2(0)), p.mPunkte(i)(1) + k * (n1(1) + n2(1))}
+                Next
+                p.Raum.Anhängen(neu)
+            Loop
+        End Sub
+
+        ''' <summary>3DFACE corner points up to "" (three or four): a 3D face.</summary>
+        Private Sub Fläche3DZeichnen(d As Dokument, q As Eingaben)
+            Dim f As New Fläche3D
+            Do While q.Übrig AndAlso f.mPunkte.Count < 4
+                If TypeOf q.Anschauen() Is String AndAlso CStr(q.Anschauen()) = "" Then Exit Do
+                f.mPunkte.Add(q.Punkt("Specify corner"))
+            Loop
+            q.RestVerwerfen()
+            d.AktuellerRaum.Anhängen(f)
+        End Sub
+
+        ''' <summary>DMSTITCH regions "": the regions become one (the first takes the edges of the others).</summary>
+        Private Sub Nähen(q As Eingaben)
+            Dim regionen = q.Auswahl().OfType(Of Region)().ToList()
+            For Each r In regionen.Skip(1)
+                regionen(0).Boolean(AcBooleanType.acUnion, r)
+            Next
+        End Sub
+
+        ''' <summary>
+        ''' REGION objects "": every closed curve or 3D face becomes a region on its layer and is
+        ''' deleted; open curves (lines, arcs, splines, open polylines) joined end to end into a closed
+        ''' loop become one region; curves of no closed loop stay.
+        ''' </summary>
         Private Sub Regionen(q As Eingaben)
+            Dim offen As New List(Of Element)
             For Each e In q.Auswahl()
                 Dim zu = (TypeOf e Is Kreis AndAlso Not CType(e, Kreis).IstBogen) OrElse
                          (TypeOf e Is LwPolylinie AndAlso CType(e, LwPolylinie).mGeschlossen) OrElse
-                         (TypeOf e Is Polylinie3D AndAlso CType(e, Polylinie3D).mGeschlossen)
+                         (TypeOf e Is Polylinie3D AndAlso CType(e, Polylinie3D).mGeschlossen) OrElse TypeOf e Is Fläche3D
                 If zu Then
                     Dim r = e.Raum.Anhängen(New Region({e}))
                     r.mLayer = e.mLayer
                     e.Delete()
+                ElseIf TypeOf e Is Linie OrElse TypeOf e Is Kreis OrElse TypeOf e Is Spline OrElse TypeOf e Is LwPolylinie Then
+                    offen.Add(e)
                 End If
             Next
+            Dim enden = offen.ToDictionary(Function(e) e, Function(e)
+                                                               Dim s = Region.Abtasten(e)
+                                                               Return {s(0), s(s.Count - 1)}
+                                                           End Function)
+            Do While offen.Count > 0
+                Dim schleife As New List(Of Element) From {offen(0)}
+                Dim anfang = enden(offen(0))(0), ende = enden(offen(0))(1)
+                offen.RemoveAt(0)
+                Do While Abstand(anfang, ende) > 0.0001
+                    ' A copy lying on the last curve (same two ends) is no next edge.
+                    Dim letzte = enden(schleife(schleife.Count - 1))
+                    Dim i = offen.FindIndex(Function(x) (Abstand(enden(x)(0), ende) <= 0.0001 OrElse Abstand(enden(x)(1), ende) <= 0.0001) AndAlso
+                                                Abstand(enden(x)(0), letzte(0)) + Abstand(enden(x)(1), letzte(1)) > 0.0001 AndAlso Abstand(enden(x)(0), letzte(1)) + Abstand(enden(x)(1), letzte(0)) > 0.0001)
+                    If i < 0 Then Exit Do
+                    ende = If(Abstand(enden(offen(i))(0), ende) <= 0.0001, enden(offen(i))(1), enden(offen(i))(0))
+                    schleife.Add(offen(i))
+                    offen.RemoveAt(i)
+                Loop
+                If Abstand(anfang, ende) > 0.0001 OrElse schleife.Count < 2 Then Continue Do
+                Dim r As New Region(schleife)
+                If r.mFläche < Eps Then Continue Do
+                schleife(0).Raum.Anhängen(r).mLayer = schleife(0).mLayer
+                For Each e In schleife
+                    e.Delete()
+                Next
+            Loop
         End Sub
 
         ''' <summary>

@@ -308,6 +308,12 @@ Namespace BricscadStandIn
                     ElseIf TypeOf e Is Linie Then
                         Dim l = CType(e, Linie)
                         ks.Setzen(l.mStart, Minus(l.mEnde, l.mStart), Kreuz({0, 0, 1}, Minus(l.mEnde, l.mStart)))
+                    ElseIf TypeOf e Is LwPolylinie Then
+                        ' Origin at the first vertex, X toward the second, Z along the normal.
+                        Dim pl = CType(e, LwPolylinie)
+                        Dim a = OcsNachWelt({pl.mPunkte(0)(0), pl.mPunkte(0)(1), pl.mErhebung}, pl.mNormale)
+                        Dim x = Minus(OcsNachWelt({pl.mPunkte(1)(0), pl.mPunkte(1)(1), pl.mErhebung}, pl.mNormale), a)
+                        ks.Setzen(a, x, Kreuz(pl.mNormale, x))
                     ElseIf TypeOf e Is Kreis Then
                         Dim k = CType(e, Kreis)
                         Dim ax As Double() = Nothing, ay As Double() = Nothing

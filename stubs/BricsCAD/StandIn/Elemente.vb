@@ -452,6 +452,23 @@ Namespace BricscadStandIn
         End Property
     End Class
 
+    ''' <summary>3D face: three or four corner points.</summary>
+    Public Class Fläche3D
+        Inherits PunktElement
+
+        Public Overrides ReadOnly Property ObjectName As String
+            Get
+                Return "AcDbFace"
+            End Get
+        End Property
+
+        Friend Overrides ReadOnly Property DxfName As String
+            Get
+                Return "3DFACE"
+            End Get
+        End Property
+    End Class
+
     Public Class Spline
         Inherits PunktElement
         Implements AcadSpline

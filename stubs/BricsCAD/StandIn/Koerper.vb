@@ -69,7 +69,7 @@ Namespace BricscadStandIn
             Return r
         End Function
 
-        Private Shared Function Abtasten(e As Element) As List(Of Double())
+        Friend Shared Function Abtasten(e As Element) As List(Of Double())
             Dim r As New List(Of Double())
             Dim k = TryCast(e, Kreis)
             If k IsNot Nothing Then
