@@ -162,9 +162,9 @@ Partial Public Class Pos
                             Dim pt1 As String
                             Dim pt2 As String
                             CAD.Prompt("Vorhandene 3D-Positionen werden gelöscht...", False, False)
-                            ' This erases every multileader on layer 06-SYMBOLE_________98 in the
-                            ' whole drawing, not only those in the chosen viewport.
-                            Dim cmds As String = "(setq as(ssadd))(setq as(ssget""X""'((-4 . ""<and"")(0 . ""MULTILEADER"")(8 . ""06-SYMBOLE_________98"")(-4 . ""AND>""))))" &
+                            ' This erases every multileader on the balloon layer (layer 6 of the PN page,
+                            ' where the balloons are made) in the whole drawing, not only in this viewport.
+                            Dim cmds As String = "(setq as(ssadd))(setq as(ssget""X""'((-4 . ""<and"")(0 . ""MULTILEADER"")(8 . """ & Layer.RegLesen(6, Layer.SeitenNamenVorgabeSuchen("PN")).AKNamen & """)(-4 . ""AND>""))))" &
                                                 "(if( < 0 (sslength as))(command""_ERASE""as""""))"
                             CAD.CommandSend(cmds, True, False)
                             CAD.CommandSend("(setvar""OSMODE""0)(setvar""SNAPTYPE""0)(setvar""3DOSMODE""0)(setvar""SNAPMODE""1)(setvar""DYNMODE""0)", True, False)
@@ -183,7 +183,7 @@ Partial Public Class Pos
                             CAD.Prompt("Erzeuge Positionen...", False, False)
                             CAD.CommandSend("(command""_bmBALLOON""""_A"" " & pt1 & " " & pt2 & """"")", True, False)
                             'Positionsnummer generieren
-                            cmds = "(defun PM_POS_NR_LISTE ( / L AS Z EN DEF)(setq L """")(setq as(ssadd))(setq as(ssget""X""'((-4 . ""<and"")(0 . ""MULTILEADER"")(8 . ""06-SYMBOLE_________98"")(-4 . ""AND>""))))(setq Z 0)" &
+                            cmds = "(defun PM_POS_NR_LISTE ( / L AS Z EN DEF)(setq L """")(setq as(ssadd))(setq as(ssget""X""'((-4 . ""<and"")(0 . ""MULTILEADER"")(8 . """ & Layer.RegLesen(6, Layer.SeitenNamenVorgabeSuchen("PN")).AKNamen & """)(-4 . ""AND>""))))(setq Z 0)" &
                                 "(while (/= (sslength as) z)" &
                                     " (setq en (ssname as z))" &
                                     " (setq def(entget en))" &

@@ -1,6 +1,6 @@
 ' Stand-in for BricsCAD: the command line. Every string sent is logged; LISP in it is evaluated;
 ' the commands whose results the program reads back are carried out plainly (UCS, -INSERT/INSERT,
-' BMINSERT, ROTATE, MOVE, ERASE, EXPLODE, HELIX, MLEADER, MLEADEREDITEXT, TABLE, the dimension commands of
+' BMINSERT (keeping the component name), ROTATE, MOVE, ERASE, EXPLODE, HELIX, MLEADER, MLEADEREDITEXT, TABLE, the dimension commands of
 ' Bemaszen.vb, a system variable as command, a command defined in LISP as C:name), every other
 ' command is only logged. BeginCommand/EndCommand are raised around each
 ' command, EndLisp after each LISP expression. An input PAUSE with no queued answer cancels like
@@ -260,7 +260,7 @@ Namespace BricscadStandIn
                     Do While q.KommtStichwort() : q.Nächstes() : Loop
                     Do While q.Übrig : q.Punkt("Specify point") : Loop
                 Case Else
-                    If Befehle3D.Ausführen(d, n, q) OrElse BefehleProjekt.Ausführen(d, n, q) Then
+                    If Befehle3D.Ausführen(d, n, q) OrElse BefehleProjekt.Ausführen(d, n, q) OrElse BefehleAnsicht.Ausführen(d, n, q) Then
                     ElseIf IstVariable(d, n) AndAlso q.Übrig Then
                         d.Variablen.Schreiben(n, q.Nächstes())
                     Else
@@ -335,11 +335,12 @@ Namespace BricscadStandIn
         ''' <summary>-INSERT name [keywords] point xscale yscale rotation; BMINSERT "path" [_N name] [_R degrees] point.</summary>
         Private Sub Einfügen(d As Dokument, q As Eingaben, Mechanik As Boolean)
             Dim name = q.Text("block name")
-            Dim drehung As Double = 0
+            Dim drehung As Double = 0, komponente = ""
             Do While q.KommtStichwort()
                 Dim opt = CStr(q.Nächstes()).TrimStart("_"c).ToUpperInvariant()
                 If Mechanik AndAlso opt = "N" Then
-                    Sitzung.Notieren("  component name " & q.Text("name"))
+                    komponente = q.Text("name")
+                    Sitzung.Notieren("  component name " & komponente)
                 ElseIf Mechanik AndAlso opt = "R" Then
                     drehung = q.Zahl("rotation")
                 End If
@@ -355,7 +356,7 @@ Namespace BricscadStandIn
             End If
             Dim xo = WeltNachOcs(d.KS.X, d.KS.Z)
             Dim b As New Blockreferenz With {.mBlock = def.mName, .mEinfüge = p, .mNormale = d.KS.Z, .mSx = sx, .mSy = sy, .mSz = sx,
-                                              .mDrehung = Winkel(xo(0), xo(1)) + drehung * Math.PI / 180}
+                                              .mDrehung = Winkel(xo(0), xo(1)) + drehung * Math.PI / 180, .mKomponente = komponente}
             d.AktuellerRaum.Anhängen(b)
         End Sub
 

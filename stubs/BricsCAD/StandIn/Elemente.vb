@@ -1029,7 +1029,8 @@ Namespace BricscadStandIn
 
         Friend Overrides Function Geometrie() As String
             Dim t = "vertices=" & String.Join(" ", mPunkte.Select(Function(p) PktText(p)))
-            If ContentType = AcMLeaderContentType.acBlockContent Then t &= " block=""" & mBlockName & """" Else t &= " text=""" & TextString & """"
+            If ContentType = AcMLeaderContentType.acBlockContent Then t &= " block=""" & mBlockName & """"
+            t &= " text=""" & TextString & """"
             Return t
         End Function
 

@@ -394,7 +394,8 @@ Namespace BricscadStandIn
                     Return s
                 Case "SSLENGTH"
                     Dim s = TryCast(a(0), LispAuswahl)
-                    Return If(s Is Nothing, Nothing, CObj(s.Elemente.Count))
+                    If s Is Nothing Then Throw New LispFehler("bad argument type: lselsetp nil")
+                    Return s.Elemente.Count
                 Case "SSNAME"
                     Dim s = TryCast(a(0), LispAuswahl), i = CInt(a(1))
                     Return If(s Is Nothing OrElse i < 0 OrElse i >= s.Elemente.Count, Nothing, s.Elemente(i))
@@ -411,6 +412,8 @@ Namespace BricscadStandIn
                     If TypeOf e Is Blockreferenz Then r.Add(New LispPaar With {.A = 2, .B = CType(e, Blockreferenz).mBlock})
                     If TypeOf e Is Kreis Then r.Add(Gruppe(10, CType(e, Kreis).mMitte))
                     If TypeOf e Is Bemaßung Then r.AddRange(CType(e, Bemaßung).Gruppen())
+                    ' A balloon: the leader context (302 "LEADER{"), then its block's attribute text (302).
+                    If TypeOf e Is MFührung AndAlso CType(e, MFührung).ContentType = BricscadDb.AcMLeaderContentType.acBlockContent Then r.Add(New LispPaar With {.A = 302, .B = "LEADER{"}) : r.Add(New LispPaar With {.A = 302, .B = CType(e, MFührung).TextString})
                     Return r
                 Case "ENTMOD"
                     ' Of a dimension, group 10 (a point of the dimension line) moves the line.
