@@ -117,6 +117,7 @@ Public Class StandIn17bTests
         Assert.Contains("text=""1""", Ballon)
         Assert.Contains("ZENDERO_POS_NR[1000=1;1000= DIN 934 M10 ;1000=Sechskantmutter ;", Ballon)
         Assert.Equal("1", P.E_Positionsnummer.Text)
+        Assert.Equal(1288.66D, P.E_Volumen.Value)
         Assert.Contains("""1"";""Sechskantmutter ¦ DIN 934 M10 ¦  ¦"";""1"";", IO.File.ReadAllText(Reg.Lesen("Pfad", "Temp") & "STKDATEN.CSV"))
         Assert.Empty(Meldungen)
     End Sub

@@ -2,11 +2,12 @@
 ' the model point mSicht at its centre, at CustomScale paper units per model unit, seen from above.
 ' Members: PaperSpace.AddPViewport. Commands: VIEWSECTION and VIEWDETAIL (a viewport of the parent view
 ' at the given location, with the section line or detail boundary and a label); BMBOM (a parts list
-' table of the mechanical components of the model: number, component name, quantity, volume of one;
-' the columns the model holds no data for stay empty); TABLEEXPORT (the cells of a table as CSV, ";"
-' between quoted cells); BMBALLOON (a balloon: a multileader whose block content holds the parts list
-' number of the component under the picked point, "?" when none; _A: one for each component seen in
-' the picked viewport, set out along the given polyline).
+' table of the mechanical components of the model: number, component name, quantity, volume of one
+' in the number format of the user's settings; the columns the model holds no data for stay empty);
+' TABLEEXPORT (the cells of a table as CSV, ";" between quoted cells); BMBALLOON (a balloon: a
+' multileader whose block content holds the parts list number of the component under the picked
+' point, "?" when none; _A: one for each component seen in the picked viewport, set out along the
+' given polyline).
 Imports BricscadDb
 
 Namespace BricscadStandIn
@@ -229,7 +230,7 @@ Namespace BricscadStandIn
                 t.mZellen(i + 2)(0) = CStr(i + 1)
                 t.mZellen(i + 2)(1) = teile(i).Key
                 t.mZellen(i + 2)(2) = CStr(teile(i).Count())
-                t.mZellen(i + 2)(3) = Zahl(volumen)
+                t.mZellen(i + 2)(3) = Math.Round(volumen, 2).ToString(Globalization.CultureInfo.CurrentCulture)
             Next
             d.AktuellerRaum.Anhängen(t)
         End Sub

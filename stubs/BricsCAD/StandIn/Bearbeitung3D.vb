@@ -2,7 +2,8 @@
 ' Commands: EXTRUDE (height or _P path) and SWEEP (the profile is deleted, the path stays); UNION;
 ' -LAYER/LAYER (_S, _M, _ON, _OFF); TEXT; TXTEXP (the outlines of the glyphs of the style's font
 ' become closed polylines); REGION (closed curves, 3D faces and closed loops of open curves become
-' regions); OFFSET (of polylines); 3DFACE; DMSTITCH (regions joined into one); WBLOCK and DXFOUT (files that
+' regions); OFFSET (of polylines); 3DFACE; DMSTITCH (regions joined into one);
+' WBLOCK and DXFOUT (files that
 ' Documents.Open reads back); PURGE (as PurgeAll); BMFORM (the selection becomes a component, with
 ' _E also written to a drawing file); PNGOUT (a top view of the model as PNG); UCS _F (the box face
 ' of a solid nearest to the picked point). Members: Acad3DSolid.SliceSolid and

@@ -1,6 +1,6 @@
 ' Stand-in for BricsCAD: the command line. Every string sent is logged; LISP in it is evaluated;
 ' the commands whose results the program reads back are carried out plainly (UCS, -INSERT/INSERT,
-' BMINSERT (keeping the component name), ROTATE, MOVE, ERASE, EXPLODE, HELIX, MLEADER, MLEADEREDITEXT, TABLE, the dimension commands of
+' BMINSERT, ROTATE, MOVE, ERASE, EXPLODE, HELIX, MLEADER, MLEADEREDITEXT, TABLE, the dimension commands of
 ' Bemaszen.vb, a system variable as command, a command defined in LISP as C:name), every other
 ' command is only logged. BeginCommand/EndCommand are raised around each
 ' command, EndLisp after each LISP expression. An input PAUSE with no queued answer cancels like
