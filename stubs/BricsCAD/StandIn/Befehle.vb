@@ -260,7 +260,7 @@ Namespace BricscadStandIn
                     Do While q.KommtStichwort() : q.Nächstes() : Loop
                     Do While q.Übrig : q.Punkt("Specify point") : Loop
                 Case Else
-                    If Befehle3D.Ausführen(d, n, q) OrElse BefehleProjekt.Ausführen(d, n, q) Then
+                    If Befehle3D.Ausführen(d, n, q) OrElse BefehleProjekt.Ausführen(d, n, q) OrElse BefehleAnsicht.Ausführen(d, n, q) Then
                     ElseIf IstVariable(d, n) AndAlso q.Übrig Then
                         d.Variablen.Schreiben(n, q.Nächstes())
                     Else
@@ -308,6 +308,12 @@ Namespace BricscadStandIn
                     ElseIf TypeOf e Is Linie Then
                         Dim l = CType(e, Linie)
                         ks.Setzen(l.mStart, Minus(l.mEnde, l.mStart), Kreuz({0, 0, 1}, Minus(l.mEnde, l.mStart)))
+                    ElseIf TypeOf e Is LwPolylinie Then
+                        ' Origin at the first vertex, X toward the second, Z along the normal.
+                        Dim pl = CType(e, LwPolylinie)
+                        Dim a = OcsNachWelt({pl.mPunkte(0)(0), pl.mPunkte(0)(1), pl.mErhebung}, pl.mNormale)
+                        Dim x = Minus(OcsNachWelt({pl.mPunkte(1)(0), pl.mPunkte(1)(1), pl.mErhebung}, pl.mNormale), a)
+                        ks.Setzen(a, x, Kreuz(pl.mNormale, x))
                     ElseIf TypeOf e Is Kreis Then
                         Dim k = CType(e, Kreis)
                         Dim ax As Double() = Nothing, ay As Double() = Nothing
@@ -329,11 +335,12 @@ Namespace BricscadStandIn
         ''' <summary>-INSERT name [keywords] point xscale yscale rotation; BMINSERT "path" [_N name] [_R degrees] point.</summary>
         Private Sub Einfügen(d As Dokument, q As Eingaben, Mechanik As Boolean)
             Dim name = q.Text("block name")
-            Dim drehung As Double = 0
+            Dim drehung As Double = 0, komponente = ""
             Do While q.KommtStichwort()
                 Dim opt = CStr(q.Nächstes()).TrimStart("_"c).ToUpperInvariant()
                 If Mechanik AndAlso opt = "N" Then
-                    Sitzung.Notieren("  component name " & q.Text("name"))
+                    komponente = q.Text("name")
+                    Sitzung.Notieren("  component name " & komponente)
                 ElseIf Mechanik AndAlso opt = "R" Then
                     drehung = q.Zahl("rotation")
                 End If
@@ -349,7 +356,7 @@ Namespace BricscadStandIn
             End If
             Dim xo = WeltNachOcs(d.KS.X, d.KS.Z)
             Dim b As New Blockreferenz With {.mBlock = def.mName, .mEinfüge = p, .mNormale = d.KS.Z, .mSx = sx, .mSy = sy, .mSz = sx,
-                                              .mDrehung = Winkel(xo(0), xo(1)) + drehung * Math.PI / 180}
+                                              .mDrehung = Winkel(xo(0), xo(1)) + drehung * Math.PI / 180, .mKomponente = komponente}
             d.AktuellerRaum.Anhängen(b)
         End Sub
 

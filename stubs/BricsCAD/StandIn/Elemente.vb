@@ -452,6 +452,23 @@ Namespace BricscadStandIn
         End Property
     End Class
 
+    ''' <summary>3D face: three or four corner points.</summary>
+    Public Class Fläche3D
+        Inherits PunktElement
+
+        Public Overrides ReadOnly Property ObjectName As String
+            Get
+                Return "AcDbFace"
+            End Get
+        End Property
+
+        Friend Overrides ReadOnly Property DxfName As String
+            Get
+                Return "3DFACE"
+            End Get
+        End Property
+    End Class
+
     Public Class Spline
         Inherits PunktElement
         Implements AcadSpline
@@ -1012,7 +1029,8 @@ Namespace BricscadStandIn
 
         Friend Overrides Function Geometrie() As String
             Dim t = "vertices=" & String.Join(" ", mPunkte.Select(Function(p) PktText(p)))
-            If ContentType = AcMLeaderContentType.acBlockContent Then t &= " block=""" & mBlockName & """" Else t &= " text=""" & TextString & """"
+            If ContentType = AcMLeaderContentType.acBlockContent Then t &= " block=""" & mBlockName & """"
+            t &= " text=""" & TextString & """"
             Return t
         End Function
 
