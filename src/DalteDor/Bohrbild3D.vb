@@ -247,7 +247,7 @@ Public Class Bohrbild3D
                     PfadDwg3D, FileIO.SearchOption.SearchTopLevelOnly, "*.dwg")
             If Dateien.Count = 0 Then
                 AnzeigeEinfügen(False)
-                ListeErstellen.Items.Add("Im Verzeichnis ist keine Zeichnungen!")
+                ListeErstellen.Items.Add("Im Verzeichnis sind keine Zeichnungen.")
                 XdatenInfo.Text = ""
             Else
                 AnzeigeEinfügen(True)
@@ -281,7 +281,7 @@ Public Class Bohrbild3D
             Return True
         Else
             AnzeigeEinfügen(False)
-            ListeErstellen.Items.Add("Das Verzeichniss ist nicht vorhanden!")
+            ListeErstellen.Items.Add("Das Verzeichnis ist nicht vorhanden.")
             ErstellenPrüfen()
             Return False
         End If
@@ -353,7 +353,7 @@ Public Class Bohrbild3D
             Next
             If Vorhanden = True Then
                 Namen.ForeColor = Color.Red
-                FehlerInfoEingabe.Text = "Der Zeichnungsname schon ist vorhanden"
+                FehlerInfoEingabe.Text = "Der Zeichnungsname ist schon vorhanden."
             Else
                 Namen.ForeColor = Color.Black
                 FehlerInfoEingabe.Text = ""

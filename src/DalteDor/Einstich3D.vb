@@ -72,7 +72,7 @@ Public Class Einstich3D
         E_W_471_2.Text = Sp.Eins(7)
         E_W_471_3.Text = Sp.Eins(8)
         E_W_471_4.Text = Sp.Eins(9)
-        E_W_472_1.Text = Sp.Eins(8)
+        E_W_472_1.Text = Sp.EI3(3)
         E_W_472_2.Text = Sp.Eins(10)
 
         Ha.Text = Sp.AL3(0)

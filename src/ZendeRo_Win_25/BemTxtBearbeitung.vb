@@ -728,7 +728,7 @@ Public Class BemTxtBearbeitung
                     ' prüfen is coloured red while the message is shown and reset once
                     ' FehlerAnzeige returns.
                     prüfen.ForeColor = Color.Red
-                    Meldung.FehlerAnzeige(Sp.BT(26) & vbCrLf & vbCrLf & Sp.BT(26), "I", "", Me, 410, 170, ContentAlignment.MiddleCenter)
+                    Meldung.FehlerAnzeige(Sp.Bem(25) & vbCrLf & vbCrLf & Sp.BT(26), "I", "", Me, 410, 170, ContentAlignment.MiddleCenter)
 
                     prüfen.ForeColor = Color.FromName("ControlText")
             End Select
