@@ -592,7 +592,7 @@ Partial Class Schweisszeichen
         Me.mB.Size = New System.Drawing.Size(241, 17)
         Me.mB.TabIndex = 73
         Me.mB.TabStop = False
-        Me.mB.Text = "mB"
+        Me.mB.Text = "Bemaßung"
         Me.mB.UseVisualStyleBackColor = False
         '
         'Messen_9
@@ -627,7 +627,7 @@ Partial Class Schweisszeichen
         Me.ElementWählen.RightToLeft = System.Windows.Forms.RightToLeft.No
         Me.ElementWählen.Size = New System.Drawing.Size(241, 24)
         Me.ElementWählen.TabIndex = 61
-        Me.ElementWählen.Text = "ElementWählen"
+        Me.ElementWählen.Text = "Länge vom Element übernehmen"
         Me.ElementWählen.UseVisualStyleBackColor = False
         '
         'Eingabe_10
@@ -682,7 +682,7 @@ Partial Class Schweisszeichen
         Me.OP_7.Size = New System.Drawing.Size(241, 17)
         Me.OP_7.TabIndex = 68
         Me.OP_7.TabStop = False
-        Me.OP_7.Text = "OP_7"
+        Me.OP_7.Text = "Gegenseite"
         Me.OP_7.UseVisualStyleBackColor = False
         '
         'Eingabe_9

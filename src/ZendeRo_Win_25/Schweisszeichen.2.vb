@@ -55,9 +55,9 @@ Partial Friend Class Schweisszeichen
             Wahl3.ToolTipText = Sp.Schw(4)
             Wahl4.ToolTipText = Sp.Schw(5)
             mnuTsFix.ToolTipText = Sp.A(26)
-            mnuTsOK0.ToolTipText = "Fügt das gewählten Scheißzeichen ein."
-            mnuTsOK1.ToolTipText = "Fügt das gewählten Scheißzeichen mehrfach ein. Abbruch mit der ESC-Taste."
-            mnuTsOk2.ToolTipText = "Ersetzt das gewählten Scheißzeichen, durch den gewählte Block in der Zeichnung."
+            mnuTsOK0.ToolTipText = "Fügt das gewählte Schweißzeichen ein."
+            mnuTsOK1.ToolTipText = "Fügt das gewählte Schweißzeichen mehrfach ein. Abbruch mit der ESC-Taste."
+            mnuTsOk2.ToolTipText = "Ersetzt das gewählte Schweißzeichen, durch den gewählten Block in der Zeichnung."
             mnuTMassStab.ToolTipText = Sp.Mass(7) & vbCrLf & Sp.Mass(8)
             mnuTsMin.ToolTipText = Sp.A(27)
             mnuTsHilf.ToolTipText = Sp.A(28)
