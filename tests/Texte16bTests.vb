@@ -1,0 +1,99 @@
+Imports System.Globalization
+Imports System.Threading
+Imports BricscadStandIn
+
+''' <summary>
+''' Texte der Sprachdatei dort, wo das Programm sie zeigt (Issue 16, Teil B): die Reihen der
+''' 3D²-Senkungen, die Namen der Stufenbohrungen und die Aufforderungen von B_WE und B_SO.
+''' </summary>
+Public Class Texte16bTests
+    Implements IDisposable
+
+    Private ReadOnly AlteKultur As CultureInfo = Thread.CurrentThread.CurrentCulture
+
+    Public Sub New()
+        Thread.CurrentThread.CurrentCulture = New CultureInfo("de-DE")
+        Fu.Init()
+        Assert.True(Sp.AktuelleSpracheEinlesen())
+        Layer.Vorgaben(False)
+        Definitionen.Programm.Lizenziert = True
+        Definitionen.Programm.ProgArtWahl = 2
+        Sitzung.Neu()
+        Sitzung.AntwortenLeeren()
+    End Sub
+
+    Public Sub Dispose() Implements IDisposable.Dispose
+        For Each F As Form In Application.OpenForms.Cast(Of Form).ToList()
+            F.Dispose()
+        Next
+        Thread.CurrentThread.CurrentCulture = AlteKultur
+    End Sub
+
+    <Fact>
+    Public Sub SE_jeder_Reihenknopf_zeigt_die_Reihe_die_er_nennt()
+        Dim F = Starten(Of Senkung3D)("3_SE")
+        F.REIHE_0.Checked = True
+        Assert.Equal("Alle Reihen", F.REIHE_0.Text)
+        Assert.Equal({"f", "g", "m"}, Reihen(F))
+        For Each Fall In {(F.REIHE_1, "fein"), (F.REIHE_2, "mittel"), (F.REIHE_3, "grob")}
+            Fall.Item1.Checked = True
+            Assert.Equal("Reihe " & Fall.Item2, Fall.Item1.Text)
+            Assert.Equal({Fall.Item2.Substring(0, 1)}, Reihen(F))
+        Next
+    End Sub
+
+    <Fact>
+    Public Sub BO_Stufenbohrungen_tragen_ihren_Namen_im_Block_und_in_den_Daten()
+        For Each Fall In {(3, "B3", "Durchgangs-Stufenbohrung"), (4, "B4", "Sackloch-Stufenbohrung")}
+            Reg.Schreiben("3_BO", "W", Fall.Item1)
+            Dim F = Starten(Of Bohrung3D)("3_BO")
+            Assert.Equal(Fall.Item3, If(Fall.Item1 = 3, F.Wahl3, F.Wahl4).ToolTipText)
+            Sitzung.Antwort("0,0,0", "0")
+            F.mnuTsOK0.PerformClick()
+            F.Close()
+            Dim Ref = Zeilen("Model" & vbTab & "AcDbBlockReference").Last()
+            Assert.Contains("ZENDERO_3D2[1000=" & Fall.Item2 & ";1000=" & Fall.Item3 & ";", Ref)
+            Assert.StartsWith(Fall.Item3, Ref.Split(""""c)(1))
+        Next
+    End Sub
+
+    <Fact>
+    Public Sub B_WE_und_B_SO_fragen_nach_Ausgangsmaß_und_Basispunkt()
+        Dim Modell As Object = CreateObject(BcadSchlüsselNamen).ActiveDocument.ModelSpace
+        Modell.AddDimRotated(New Double() {0, 0, 0}, New Double() {50, 0, 0}, New Double() {25, 10, 0}, 0)
+        Sitzung.Antwort("E:0", "100,0", "", "")
+        CAD.FunktionStarten(Nothing, "B_WE", "", "BC")
+        Assert.Contains(Sitzung.Befehlsprotokoll, Function(z) z.EndsWith("Weiter: Ausgangsmaß wählen"))
+
+        Sitzung.Antwort("0,0", "S:*", "")
+        CAD.FunktionStarten(Nothing, "B_SO", "", "BC")
+        Assert.Contains(Sitzung.Befehlsprotokoll, Function(z) z.StartsWith("Prompt: ") AndAlso z.EndsWith("Basispunkt angeben"))
+    End Sub
+
+    ' Die Reihen (letzter Buchstabe) der Senkungen im Browser, sortiert und ohne Doppelte.
+    Private Shared Function Reihen(F As Senkung3D) As String()
+        Return F.L.Nodes.Cast(Of TreeNode).Select(Function(n) n.Text.Trim.Split(" "c).Last()).
+            Where(Function(r) r.Length = 1).Distinct().OrderBy(Function(r) r).ToArray()
+    End Function
+
+    ' Öffnet das Fenster des Schlüssels wie die Übersicht und lässt Load und Shown laufen.
+    Private Shared Function Starten(Of T As Form)(Schlüssel As String) As T
+        Fenster.Starten(Schlüssel, "UE")
+        Dim F = CType(Fenster.ObjektSuchen(Schlüssel), T)
+        Dim Uhr = Stopwatch.StartNew
+        Do Until F.Visible OrElse Uhr.Elapsed.TotalSeconds > 30
+            Application.DoEvents()
+            Thread.Sleep(20)
+        Loop
+        Application.DoEvents()
+        Return F
+    End Function
+
+    ' Die Zeilen der aktiven (letzten) Zeichnung im Auszug, die mit Anfang beginnen.
+    Private Shared Function Zeilen(Anfang As String) As String()
+        Dim Auszug = Sitzung.DumpText()
+        Return Auszug.Substring(Auszug.LastIndexOf("# BricsCAD stand-in drawing")).Split({vbCrLf, vbLf}, StringSplitOptions.RemoveEmptyEntries).
+            Where(Function(z) z.StartsWith(Anfang)).ToArray()
+    End Function
+
+End Class
