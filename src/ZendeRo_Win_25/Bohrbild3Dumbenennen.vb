@@ -6,7 +6,7 @@ Public Class Bohrbild3Dumbenennen
     Dim EingabeAlt As String
     Private Sub BohrbildUmbenennen_Load(sender As Object, e As EventArgs) Handles MyBase.Load
         Text = "Bohrbild-Zeichnung umbenennen"
-        Hinweis.Text = "Neuer Zeichnungsnamen eingeben umbenennen"
+        Hinweis.Text = "Neuen Zeichnungsnamen eingeben"
         Frage.Text = "Möchten Sie den Zeichnungsnamen umbenennen?"
         Eingabe.Text = CStr(Bohrbild3D.ListeErstellen.SelectedItem)
         EingabeAlt = Eingabe.Text

@@ -140,8 +140,8 @@ Partial Module Listen
             ' This is the heavy shaft version, with fewer sizes from d1 = 12 to 200. For the same
             ' d1 the ring is thicker than in DIN471, e.g. d1 = 50 has s = 3,00 here against 2,00
             ' there.
-            Case "DIN471-S"  ' Einstich für Sicherungsring DIN471-S / Schwere Auführung A+B normal
-                EinstichListen.Beschreibung = "Einstich für Sicherungsring DIN471-S / Schwere Auführung A+B normal"
+            Case "DIN471-S"  ' Einstich für Sicherungsring DIN471-S / Schwere Ausführung A+B normal
+                EinstichListen.Beschreibung = "Einstich für Sicherungsring DIN471-S / Schwere Ausführung A+B normal"
                 EinstichListen.Überschrift = "d1|d2|m|n|s|a|b|d5"
                 EinstichListen.Daten =
                     " 12| 11,5|1,60|0,7|1,50| 3,4| 1,8|1,7♪" &
@@ -201,8 +201,8 @@ Partial Module Listen
 
             ' Only d1 = 20 to 35 are covered, in eleven rows, so larger shafts have no entry under
             ' this key.
-            Case "DIN471-S06" '  Einstich für Sicherungsring DIN471-S06 / Schwere Auführung A+B groß
-                EinstichListen.Beschreibung = "Einstich für Sicherungsring DIN471-S06 / Schwere Auführung A+B groß"
+            Case "DIN471-S06" '  Einstich für Sicherungsring DIN471-S06 / Schwere Ausführung A+B groß
+                EinstichListen.Beschreibung = "Einstich für Sicherungsring DIN471-S06 / Schwere Ausführung A+B groß"
                 EinstichListen.Überschrift = "d1|d2|m|n|s|a|b|d5"
                 EinstichListen.Daten =
                     " 20| 18,8|1,85|1,8|1,75| 5,5| 3,0|2,5♪" &
@@ -219,8 +219,8 @@ Partial Module Listen
 
             ' There are only six sizes, d1 = 15, 16, 23, 28, 29 and 33. Any other diameter has no
             ' row under this key.
-            Case "DIN471-S30" '  Einstich für Sicherungsring DIN471-S30 / Schwere Auführung mit Haken
-                EinstichListen.Beschreibung = "Einstich für Sicherungsring DIN471-S30 / Schwere Auführung mit Haken"
+            Case "DIN471-S30" '  Einstich für Sicherungsring DIN471-S30 / Schwere Ausführung mit Haken
+                EinstichListen.Beschreibung = "Einstich für Sicherungsring DIN471-S30 / Schwere Ausführung mit Haken"
                 EinstichListen.Überschrift = "d1|d2|m|n|s|a|b|d5"
                 EinstichListen.Daten =
                     " 15| 14,2|1,60|1,2|1,50| 4,7| 2,4|2,0♪" &
@@ -346,8 +346,8 @@ Partial Module Listen
             ' This is the heavy bore version, from d1 = 20 to 200. For the same d1 the ring is
             ' thicker than in DIN472, e.g. d1 = 100 has s = 4,00 here against 3,00 there, while d2
             ' stays at 103,5.
-            Case "DIN472-S" ' Einstich für Sicherungsring DIN472-S / Schwere Auführung
-                EinstichListen.Beschreibung = "Einstich für Sicherungsring DIN472-S / Schwere Auführung"
+            Case "DIN472-S" ' Einstich für Sicherungsring DIN472-S / Schwere Ausführung
+                EinstichListen.Beschreibung = "Einstich für Sicherungsring DIN472-S / Schwere Ausführung"
                 EinstichListen.Überschrift = "d1|d2|m|n|s|a|b|d5"
                 EinstichListen.Daten =
                     " 20| 21,0|1,60|1,5|1,50| 4,1| 2,4|2,0♪" &

@@ -627,7 +627,7 @@ Partial Class Schweisszeichen
         Me.ElementWählen.RightToLeft = System.Windows.Forms.RightToLeft.No
         Me.ElementWählen.Size = New System.Drawing.Size(241, 24)
         Me.ElementWählen.TabIndex = 61
-        Me.ElementWählen.Text = "Länge vom Element übernehmen"
+        Me.ElementWählen.Text = "Länge übernehmen"
         Me.ElementWählen.UseVisualStyleBackColor = False
         '
         'Eingabe_10
