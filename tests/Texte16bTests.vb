@@ -1,10 +1,12 @@
 Imports System.Globalization
+Imports System.Text.RegularExpressions
 Imports System.Threading
 Imports BricscadStandIn
 
 ''' <summary>
 ''' Texte der Sprachdatei dort, wo das Programm sie zeigt (Issue 16, Teil B): die Reihen der
-''' 3D²-Senkungen, die Namen der Stufenbohrungen und die Aufforderungen von B_WE und B_SO.
+''' 3D²-Senkungen, die Namen der Stufenbohrungen, die Aufforderungen von B_WE und B_SO und die
+''' Werkzeugkästen im BricsCAD-Menü.
 ''' </summary>
 Public Class Texte16bTests
     Implements IDisposable
@@ -68,6 +70,22 @@ Public Class Texte16bTests
         Sitzung.Antwort("0,0", "S:*", "")
         CAD.FunktionStarten(Nothing, "B_SO", "", "BC")
         Assert.Contains(Sitzung.Befehlsprotokoll, Function(z) z.StartsWith("Prompt: ") AndAlso z.EndsWith("Basispunkt angeben"))
+    End Sub
+
+    <Fact>
+    Public Sub Werkzeugkästen_zeigen_die_Leiste_die_sie_nennen()
+        For Each Datei In IO.Directory.GetFiles(Reg.Lesen("Pfad", "Menü"))
+            IO.File.Delete(Datei)
+        Next
+        Assert.True(CAD.Start(False, True))
+        Dim Mns = IO.File.ReadAllText(Reg.Lesen("Pfad", "Menü") & "PMmechanical3D².mns")
+        Dim Leisten = Regex.Matches(Mns, "\*\*(TB\d+)\r?\n\S+ +\[_Toolbar\(""PM ([^""]+)""").Cast(Of Match)
+        Dim Einträge = Regex.Matches(Mns, "\[([^\]]+)\]\^C\^C\^P\(command""_toolbar""""[^.]+\.(TB\d+)""""_show""\)\(princ\)").Cast(Of Match)
+        Dim Namen = Leisten.Where(Function(m) m.Groups(1).Value Like "TB[3-8]").Select(Function(m) m.Groups(2).Value).ToArray()
+        Assert.Equal({"Symbole", "Bemaßung", "Maschinenelemente", "Verwaltung", "Programme", "Optionen"}, Namen)
+        For Each Leiste In Leisten.Where(Function(m) m.Groups(1).Value Like "TB[3-8]")
+            Assert.Equal(Leiste.Groups(2).Value, Einträge.Single(Function(e) e.Groups(2).Value = Leiste.Groups(1).Value).Groups(1).Value)
+        Next
     End Sub
 
     ' Die Reihen (letzter Buchstabe) der Senkungen im Browser, sortiert und ohne Doppelte.

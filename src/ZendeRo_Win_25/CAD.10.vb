@@ -78,8 +78,8 @@ Friend Partial Class CAD
 				  "ID_ASK_TB    [" & Sp.Bem(0) & "]^C^C^P(command""_toolbar""""" & MenuGroupName & ".TB4""""_show" & SE &
 				  "ID_ASK_TM    [" & Sp.CADmenu(2) & "]^C^C^P(command""_toolbar""""" & MenuGroupName & ".TB5""""_show" & SE &
 				  "ID_ASK_TV    [" & Sp.CADmenu(18) & "]^C^C^P(command""_toolbar""""" & MenuGroupName & ".TB6""""_show" & SE &
-				  "ID_ASK_TO    [" & Sp.CADmenu(3) & "]^C^C^P(command""_toolbar""""" & MenuGroupName & ".TB7""""_show" & SE &
-				  "ID_ASK_TP    [" & Sp.CADmenu(8) & "]^C^C^P(command""_toolbar""""" & MenuGroupName & ".TB8""""_show" & SE &
+				  "ID_ASK_TO    [" & Sp.CADmenu(8) & "]^C^C^P(command""_toolbar""""" & MenuGroupName & ".TB7""""_show" & SE &
+				  "ID_ASK_TP    [" & Sp.CADmenu(3) & "]^C^C^P(command""_toolbar""""" & MenuGroupName & ".TB8""""_show" & SE &
 				  "ID_ASK_TP    [" & Sp.CADmenu(13) & "]^C^C^P(command""_toolbar""""" & MenuGroupName & ".TB9""""_show" & SE &
 				  "ID_ASK_L1    [--]" & vbNewLine &
 				  "ID_ASK_TPE   [" & Sp.CADmenu(11) & "]^C^C^P(command""_toolbar""""" & MenuGroupName & ".TB1A""""_show"")(command""_toolbar""""" & MenuGroupName & ".TB1B""""_show"")"
