@@ -37,24 +37,24 @@ Public Class Bohrbild3D
         If CBool(Reg.Lesen("O_EI", "mTT")) = True Then
             ControlBox = True
             TT.Active = True
-            Wahl1.ToolTipText = "Füge ein 3D² Bohrbild in einen Festkörper ein."
-            Wahl2.ToolTipText = "Erstellt ein 3D² Bohrbild aus 3D²-Elemente und speichert es ab."
+            Wahl1.ToolTipText = "Fügt ein 3D² Bohrbild in einen Festkörper ein."
+            Wahl2.ToolTipText = "Erstellt ein 3D² Bohrbild aus 3D²-Elementen und speichert es ab."
             TT.SetToolTip(Zeichen_Q, "Sonderzeichen am Cursor einfügen!" & vbNewLine &
-                                   "Einigen Versionen von BricsCAD, wird dieses Zeichne nicht erkannt!")
+                                   "Einige Versionen von BricsCAD erkennen dieses Zeichen nicht!")
             TT.SetToolTip(Zeichen_D, "Sonderzeichen am Cursor einfügen")
             TT.SetToolTip(Zeichen_G, "Sonderzeichen am Cursor einfügen")
             TT.SetToolTip(Zeichen_3, "Sonderzeichen am Cursor einfügen")
             TT.SetToolTip(Zeichen_2, "Sonderzeichen am Cursor einfügen")
             TT.SetToolTip(VorSchauBild, Sp.A(67))
             TT.SetToolTip(ListeErstellen, "Zeichnungsnamen zum Einfügen wählen")
-            mnuEimCadÖffnen.ToolTipText = "Öffnet die markierte Zeichnung um Sie in BricsCAD zubearbeiten"
+            mnuEimCadÖffnen.ToolTipText = "Öffnet die markierte Zeichnung, um sie in BricsCAD zu bearbeiten"
             mnuElöschen.ToolTipText = "Löscht die markierte Zeichnung mit Vorschau"
-            mnuEumbenennen.ToolTipText = "Benennent die markierte Zeichnung um"
+            mnuEumbenennen.ToolTipText = "Benennt die markierte Zeichnung um"
             ' PfadDwg3D is first read from the registry in Shown, so unless a caller set it, this
             ' tooltip shows no path yet.
             mnuEzpWechseln.ToolTipText = "Wählt einen neuen Zeichnungspfad" & vbNewLine & PfadDwg3D
-            mnuEzpÖffnen.ToolTipText = "Zeigt das Zeichnungverzeichnis mit dem Explorer an"
-            TT.SetToolTip(XdatenInfo, "Zeigt Text-Informationen des Bohrbildes. Nach Bedarf können hier zusätzlich infos eingegebn werden.")
+            mnuEzpÖffnen.ToolTipText = "Zeigt das Zeichnungsverzeichnis mit dem Explorer an"
+            TT.SetToolTip(XdatenInfo, "Zeigt Text-Informationen des Bohrbildes. Nach Bedarf können hier zusätzlich Infos eingegeben werden.")
             mnuTsErw.ToolTipText = Sp.A(25)
             mnuTsFix.ToolTipText = Sp.A(26)
             mnuTsOnlineBil.ToolTipText = Sp.OB(0) & vbNewLine & Sp.OB(17)
@@ -160,7 +160,7 @@ Public Class Bohrbild3D
                 PanelEinfügen.Visible = False
                 PanelErstellen.Visible = True
                 Namen.SelectAll()
-                mnuTsOK0.ToolTipText = "Erstellt ein 3D² Bohrbild aus 3D²- und Standard-Elemente und speichert es ab."
+                mnuTsOK0.ToolTipText = "Erstellt ein 3D² Bohrbild aus 3D²- und Standard-Elementen und speichert es ab."
                 XdatenInfo.Visible = False
         End Select
         aktuall = AK
@@ -611,7 +611,7 @@ Public Class Bohrbild3D
 
         PfadForm = PfadDwg3D
         FBB.SelectedPath = PfadForm
-        FBB.Description = "Neuer Zeichnungspfad wählen"
+        FBB.Description = "Neuen Zeichnungspfad wählen"
 
         If FBB.ShowDialog = Windows.Forms.DialogResult.Cancel Then
         Else
@@ -619,7 +619,7 @@ Public Class Bohrbild3D
             Reg.Schreiben("Pfad", "BohrBild", FBB.SelectedPath.TrimEnd("\"c) & "\")
             FSW_Bohrbild.Path = CStr(Reg.Lesen("Pfad", "BohrBild"))
             PfadDwg3D = FSW_Bohrbild.Path
-            mnuEzpWechseln.ToolTipText = "Neuer Zeichnungspfad wählen" & vbNewLine & PfadDwg3D
+            mnuEzpWechseln.ToolTipText = "Neuen Zeichnungspfad wählen" & vbNewLine & PfadDwg3D
             LochbildVerzeichniseinlesn()
             aktuall = True
         End If

@@ -96,9 +96,9 @@ Public Class Einstich3D
             TT.SetToolTip(InfoBild, Sp.A(67))
             mnuTsErw.ToolTipText = Sp.A(25)      ' Vergrösserung Formular
             mnuTsFix.ToolTipText = Sp.A(26)      ' Fixieren des Formulars
-            mnuTsOK0.ToolTipText = "Fügt die gewählte 3D² Einstich in den Festkörper ein."
-            mnuTsOK1.ToolTipText = "Fügt die gewählte 3D² Einstich in den Festkörper mehrfach ein. Abbruch mit der ESC-Taste."
-            mnuTsOk2.ToolTipText = "Ersetzt die gewählte 3D² Einstich durch den gewählten Block in der Zeichnung."
+            mnuTsOK0.ToolTipText = "Fügt den gewählten 3D² Einstich in den Festkörper ein."
+            mnuTsOK1.ToolTipText = "Fügt den gewählten 3D² Einstich in den Festkörper mehrfach ein. Abbruch mit der ESC-Taste."
+            mnuTsOk2.ToolTipText = "Ersetzt den gewählten 3D² Einstich, durch den gewählten Block in der Zeichnung."
             mnuTsMin.ToolTipText = Sp.A(27)      ' verkleinern in Minidialog
             mnuTsHilf.ToolTipText = Sp.A(28)
 

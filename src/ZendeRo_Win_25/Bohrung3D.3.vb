@@ -523,7 +523,7 @@ Partial Public Class Bohrung3D
                          New String() {"PM mechanical 3D² und BricsCAD mechanical",
                                        "BricsCAD Platinum und PM mechanical 3D²"},
                          New String() {"Es wird aus einfachen 3D-Teilen, eine Baugruppe mit Positionsnummern und Stückliste mit der 3D² Technologie des PM mechanical 3D² erstellt.",
-                                       "Es werden Gewinde, Bohrungen und Senkungen ein gefügt. Der Befehl Reihe wird auf die 3D²-Elemente angewandt."},
+                                       "Es werden Gewinde, Bohrungen und Senkungen eingefügt. Der Befehl Reihe wird auf die 3D²-Elemente angewandt."},
                          New String() {
                          "<iframe width=""1186"" height=""618"" src=""https://www.youtube.com/embed/EN4odzfhM2w"" title=""PM mechanical 3D² und BricsCAD mechanical"" frameborder=""0"" allow=""accelerometer; autoplay; clipboard-write; encrypted-media; gyroscope; picture-in-picture; web-share"" allowfullscreen></iframe>",
                          "<iframe width=""993"" height=""668"" src=""https://www.youtube.com/embed/2RZCA1Q2qlc"" title=""BricsCAD Platinum und PM mechanical 3D²"" frameborder=""0"" allow=""accelerometer; autoplay; clipboard-write; encrypted-media; gyroscope; picture-in-picture; web-share"" allowfullscreen></iframe>"

@@ -1172,7 +1172,7 @@ Public Class GewindeEcht3D
 
         If ScType <> -1 Then
             Hüllkreis = Reg.Lesen("O_EI", "MlÜs")
-            Call StatusAnzeige("Fügt das 3D² Echtgewinde (Gewindebohrung , in einen Festkörper (Innengewinde) ein.   " & Sp.A(38), False, True)
+            Call StatusAnzeige("Fügt das 3D² Echtgewinde (Gewindebohrung) in einen Festkörper (Innengewinde) ein.   " & Sp.A(38), False, True)
             Call ParameterSet("3DOSMODE", 0)
             Call ParameterSet("OSMODE", 0)
 

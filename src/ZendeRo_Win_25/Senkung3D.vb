@@ -156,7 +156,7 @@ Public Class Senkung3D
         ReDim BV(0)
 
         Bez = "BricsCAD Platinum und PM mechanical 3D²"
-        BX(0) = "Es werden Gewinde, Bohrungen und Senkungen ein gefügt. Der Befehl Reihe wird auf die 3D²-Elemente angewandt."
+        BX(0) = "Es werden Gewinde, Bohrungen und Senkungen eingefügt. Der Befehl Reihe wird auf die 3D²-Elemente angewandt."
         BV(0) = "<iframe width=""993"" height=""668"" src=""https://www.youtube.com/embed/2RZCA1Q2qlc"" title=""BricsCAD Platinum und PM mechanical 3D²"" frameborder=""0"" allow=""accelerometer; autoplay; clipboard-write; encrypted-media; gyroscope; picture-in-picture; web-share"" allowfullscreen></iframe>"
         Video.Anzeigen(Text, {Bez}, BX, BV)
     End Sub
