@@ -2,17 +2,20 @@ Namespace ZendeRo_Win_25
 Partial Public Class Ansicht
 
     ''' <summary>
-    ''' Führt die Wahl der offenen Karte aus: Schnittansicht (SchnittZeichnen) oder Detailansicht.
-    ''' Beide brauchen ein Layout (Papierbereich); im Modellbereich melden sie das und zeichnen
-    ''' nichts. Das Fenster ist währenddessen ausgeblendet.
+    ''' Führt die Wahl der offenen Karte aus: Grundansichten (AnsichtZeichnen), Schnittansicht
+    ''' (SchnittZeichnen), Detailansicht oder Bruch (BruchZeichnen). Alle brauchen ein Layout
+    ''' (Papierbereich); im Modellbereich melden sie das und zeichnen nichts. Das Fenster ist
+    ''' währenddessen ausgeblendet.
     ''' </summary>
     Private Sub Ok()
         If Not CAD.Start(True, True, Nothing) Then Exit Sub
         Fenster.EinAus(Me, False, True)
         CAD.ZurückAnfang()
         Select Case Tab.SelectedTab.Name
+            Case "TabAnsicht" : AnsichtZeichnen()
             Case "TabSchnitt" : SchnittZeichnen()
             Case "TabDetail" : DetailZeichnen()
+            Case "TabBruch" : BruchZeichnen()
         End Select
         CAD.ZurückEnde()
         Fenster.EinAus(Me, True, True)
@@ -29,19 +32,18 @@ Partial Public Class Ansicht
         Dim P1, P2, Ort As Object
         Dim Grenze As String
         Dim Lisp As String
-        Dim AnfangIndex, EndIndex As Integer
-        Dim Lineweight As Layer.LI
+        Dim AnfangIndex As Integer
 
         If CAD.ImModellbereich(True) Then Return False
         CAD.AltParameterSichern()
 
-        P1 = CAD.GetPoint(Nothing, Sp.An(70))
+        P1 = CAD.GetPoint(Nothing, Sp.An(If(Wahl = 2, 58, 57)))
         If P1 Is Nothing Then
             CAD.AltParameterSetzen()
             Return False
         End If
         If Wahl = 2 Then
-            P2 = CAD.GetPoint(P1, Sp.An(72))
+            P2 = CAD.GetPoint(P1, Sp.An(59))
             If P2 Is Nothing Then
                 CAD.AltParameterSetzen()
                 Return False
@@ -50,7 +52,7 @@ Partial Public Class Ansicht
         Else
             Grenze = Chr(34) + "_B" + Chr(34) + Chr(34) + "_C" + Chr(34) + LispPunkt(P1) + " " + CDbl(DetailRadius.Value).ToString.Replace(",", ".")
         End If
-        Ort = CAD.GetPoint(P1, Sp.An(71))
+        Ort = CAD.GetPoint(P1, Sp.An(60))
         If Ort Is Nothing Then
             CAD.AltParameterSetzen()
             Return False
@@ -61,15 +63,26 @@ Partial Public Class Ansicht
         Lisp = "(defun C:PM_VIEWDETAIL()(Command" + Chr(34) + "_VIEWDETAIL" + Chr(34) + Grenze + LispPunkt(Ort) + Chr(34) + Chr(34) + ")(princ))"
         AnfangIndex = CAD.LetztesElementIndex()
         CAD.LispCodeStart(Lisp, "PM_VIEWDETAIL", False, True, False, False)
-        EndIndex = CAD.LetztesElementIndex() - 1
+        NeueAnsichtenGestalten(AnfangIndex, "DetailMaPos")
 
-        For Hilf As Integer = AnfangIndex To EndIndex
+        CAD.AltParameterSetzen()
+        Return True
+    End Function
+
+    ''' <summary>
+    ''' Was ein Ansichtsbefehl ab AnfangIndex im Layout erzeugt hat: Ansichtsfenster auf den Layer
+    ''' "Drafting Viewports" mit dem Maßstab an der Position MaPos (Registry-Wert) von ListeMass,
+    ''' Beschriftungen im Textstil "PM mechanical" auf Layer 13.
+    ''' </summary>
+    Private Sub NeueAnsichtenGestalten(AnfangIndex As Integer, MaPos As String)
+        Dim Lineweight As Layer.LI
+        For Hilf As Integer = AnfangIndex To CAD.LetztesElementIndex() - 1
             Dim Element As Object = CAD.Bereich.item(Hilf)
             Select Case Element.EntityName.ToString
                 Case "AcDbViewport"
                     Element.Layer = "Drafting Viewports"
                     If ListeMass IsNot Nothing Then
-                        Element.CustomScale = 1 / Fu.StringInDouble(ListeMass(Reg.Lesen(Key, "DetailMaPos")).ToString.Split("|"c)(1))
+                        Element.CustomScale = 1 / Fu.StringInDouble(ListeMass(Reg.Lesen(Key, MaPos)).ToString.Split("|"c)(1))
                     End If
                 Case "AcDbMText"
                     Layer.NummerSeiteErstellenSetzen(13, "NZ", False, True, True)
@@ -79,10 +92,7 @@ Partial Public Class Ansicht
                     Element.Layer = Lineweight.AKNamen
             End Select
         Next
-
-        CAD.AltParameterSetzen()
-        Return True
-    End Function
+    End Sub
 
     ''' <summary>
     ''' Punkt als LISP-Liste mit Dezimalpunkt, z. B. "(List 10.5 20 0)".

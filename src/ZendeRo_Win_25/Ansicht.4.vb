@@ -41,7 +41,7 @@ Partial Public Class Ansicht
         If CBool(Reg.Lesen("O_EI", "mTT")) Then
             ControlBox = True
             TT.Active = True
-            mnuTsOK0.ToolTipText = "Zeichnet die gewählte Schnitt- oder Detailansicht im Layout."
+            mnuTsOK0.ToolTipText = "Zeichnet die Ansichten, den Schnitt, das Detail oder den Bruch der gewählten Karte im Layout."
             mnuTsErw.ToolTipText = Sp.A(25)
             mnuTsFix.ToolTipText = Sp.A(26)
             mnuTsMin.ToolTipText = Sp.A(27)
@@ -67,6 +67,7 @@ Partial Public Class Ansicht
 
         SchnittWahlSetzen()
         DetailWahlSetzen()
+        AnsichtUndBruchLaden()
         SchnittWahl.Cursor = Cursors.Hand
         DetailWahl.Cursor = Cursors.Hand
 

@@ -307,7 +307,7 @@ Partial Class Ansicht
         Me.VorwahlStandard.Name = "VorwahlStandard"
         Me.VorwahlStandard.Size = New System.Drawing.Size(85, 22)
         Me.VorwahlStandard.TabIndex = 158
-        Me.VorwahlStandard.Text = "VorwahlStandard"
+        Me.VorwahlStandard.Text = "Standard"
         Me.VorwahlStandard.TextAlign = System.Drawing.ContentAlignment.TopCenter
         Me.VorwahlStandard.UseVisualStyleBackColor = False
         '
@@ -323,7 +323,7 @@ Partial Class Ansicht
         Me.VorwahDraufsicht.Name = "VorwahDraufsicht"
         Me.VorwahDraufsicht.Size = New System.Drawing.Size(85, 22)
         Me.VorwahDraufsicht.TabIndex = 159
-        Me.VorwahDraufsicht.Text = "VorwahDraufsicht"
+        Me.VorwahDraufsicht.Text = "Draufsicht"
         Me.VorwahDraufsicht.TextAlign = System.Drawing.ContentAlignment.TopCenter
         Me.VorwahDraufsicht.UseVisualStyleBackColor = False
         '
@@ -339,7 +339,7 @@ Partial Class Ansicht
         Me.VorwahlAlle.Name = "VorwahlAlle"
         Me.VorwahlAlle.Size = New System.Drawing.Size(85, 22)
         Me.VorwahlAlle.TabIndex = 160
-        Me.VorwahlAlle.Text = "VorwahlAlle"
+        Me.VorwahlAlle.Text = "Alle"
         Me.VorwahlAlle.TextAlign = System.Drawing.ContentAlignment.TopCenter
         Me.VorwahlAlle.UseVisualStyleBackColor = False
         '
@@ -373,7 +373,7 @@ Partial Class Ansicht
         Me.AnsichtMasstabT.RightToLeft = System.Windows.Forms.RightToLeft.No
         Me.AnsichtMasstabT.Size = New System.Drawing.Size(402, 21)
         Me.AnsichtMasstabT.TabIndex = 37
-        Me.AnsichtMasstabT.Text = "AnsichtMasstabT"
+        Me.AnsichtMasstabT.Text = "Maßstab"
         Me.AnsichtMasstabT.TextAlign = System.Drawing.ContentAlignment.MiddleLeft
         '
         'AnsichtZusätzlich
@@ -389,7 +389,7 @@ Partial Class Ansicht
         Me.AnsichtZusätzlich.Size = New System.Drawing.Size(402, 23)
         Me.AnsichtZusätzlich.TabIndex = 156
         Me.AnsichtZusätzlich.TabStop = False
-        Me.AnsichtZusätzlich.Text = "AnsichtZusätzlich"
+        Me.AnsichtZusätzlich.Text = "Zusätzliche Ansichten zu einer vorhandenen Ansicht"
         Me.AnsichtZusätzlich.UseVisualStyleBackColor = False
         '
         'AnsichtVonUnten
@@ -409,6 +409,7 @@ Partial Class Ansicht
         Me.AnsichtVonUnten.RightToLeft = System.Windows.Forms.RightToLeft.No
         Me.AnsichtVonUnten.Size = New System.Drawing.Size(30, 30)
         Me.AnsichtVonUnten.TabIndex = 148
+        Me.AnsichtVonUnten.Text = "⊙"
         Me.AnsichtVonUnten.TextImageRelation = System.Windows.Forms.TextImageRelation.ImageBeforeText
         Me.AnsichtVonUnten.UseVisualStyleBackColor = False
         '
@@ -430,6 +431,7 @@ Partial Class Ansicht
         Me.AnsichtVonOben.RightToLeft = System.Windows.Forms.RightToLeft.No
         Me.AnsichtVonOben.Size = New System.Drawing.Size(30, 30)
         Me.AnsichtVonOben.TabIndex = 147
+        Me.AnsichtVonOben.Text = "⊗"
         Me.AnsichtVonOben.TextImageRelation = System.Windows.Forms.TextImageRelation.ImageBeforeText
         Me.AnsichtVonOben.UseVisualStyleBackColor = False
         '
@@ -450,6 +452,7 @@ Partial Class Ansicht
         Me.AnsichtVonVorne.RightToLeft = System.Windows.Forms.RightToLeft.No
         Me.AnsichtVonVorne.Size = New System.Drawing.Size(30, 30)
         Me.AnsichtVonVorne.TabIndex = 33
+        Me.AnsichtVonVorne.Text = "↑"
         Me.AnsichtVonVorne.TextImageRelation = System.Windows.Forms.TextImageRelation.ImageBeforeText
         Me.AnsichtVonVorne.UseVisualStyleBackColor = False
         '
@@ -471,6 +474,7 @@ Partial Class Ansicht
         Me.AnsichtVonHinten.RightToLeft = System.Windows.Forms.RightToLeft.No
         Me.AnsichtVonHinten.Size = New System.Drawing.Size(30, 30)
         Me.AnsichtVonHinten.TabIndex = 19
+        Me.AnsichtVonHinten.Text = "↓"
         Me.AnsichtVonHinten.TextImageRelation = System.Windows.Forms.TextImageRelation.ImageBeforeText
         Me.AnsichtVonHinten.UseVisualStyleBackColor = False
         '
@@ -512,6 +516,7 @@ Partial Class Ansicht
         Me.AnsichtVonLinks.RightToLeft = System.Windows.Forms.RightToLeft.No
         Me.AnsichtVonLinks.Size = New System.Drawing.Size(30, 30)
         Me.AnsichtVonLinks.TabIndex = 34
+        Me.AnsichtVonLinks.Text = "→"
         Me.AnsichtVonLinks.TextImageRelation = System.Windows.Forms.TextImageRelation.ImageBeforeText
         Me.AnsichtVonLinks.UseVisualStyleBackColor = False
         '
@@ -542,6 +547,7 @@ Partial Class Ansicht
         Me.AnsichtWahl1.Name = "AnsichtWahl1"
         Me.AnsichtWahl1.Size = New System.Drawing.Size(90, 90)
         Me.AnsichtWahl1.Tag = "1"
+        Me.AnsichtWahl1.ToolTipText = "Ansicht oben links der Grundansicht"
         Me.AnsichtWahl1.TextImageRelation = System.Windows.Forms.TextImageRelation.ImageAboveText
         '
         'AnsichtWahl2
@@ -556,6 +562,7 @@ Partial Class Ansicht
         Me.AnsichtWahl2.Name = "AnsichtWahl2"
         Me.AnsichtWahl2.Size = New System.Drawing.Size(90, 90)
         Me.AnsichtWahl2.Tag = "2"
+        Me.AnsichtWahl2.ToolTipText = "Ansicht oben der Grundansicht"
         Me.AnsichtWahl2.TextImageRelation = System.Windows.Forms.TextImageRelation.ImageAboveText
         '
         'AnsichtWahl3
@@ -570,6 +577,7 @@ Partial Class Ansicht
         Me.AnsichtWahl3.Name = "AnsichtWahl3"
         Me.AnsichtWahl3.Size = New System.Drawing.Size(90, 90)
         Me.AnsichtWahl3.Tag = "3"
+        Me.AnsichtWahl3.ToolTipText = "Ansicht oben rechts der Grundansicht"
         Me.AnsichtWahl3.TextImageRelation = System.Windows.Forms.TextImageRelation.ImageAboveText
         '
         'AnsichtWahl4
@@ -598,6 +606,7 @@ Partial Class Ansicht
         Me.AnsichtWahl5.Name = "AnsichtWahl5"
         Me.AnsichtWahl5.Size = New System.Drawing.Size(90, 90)
         Me.AnsichtWahl5.Tag = "5"
+        Me.AnsichtWahl5.ToolTipText = "Ansicht links der Grundansicht"
         Me.AnsichtWahl5.TextImageRelation = System.Windows.Forms.TextImageRelation.ImageAboveText
         '
         'AnsichtWahl6
@@ -627,6 +636,7 @@ Partial Class Ansicht
         Me.AnsichtWahl7.Name = "AnsichtWahl7"
         Me.AnsichtWahl7.Size = New System.Drawing.Size(90, 90)
         Me.AnsichtWahl7.Tag = "7"
+        Me.AnsichtWahl7.ToolTipText = "Ansicht rechts der Grundansicht"
         Me.AnsichtWahl7.TextImageRelation = System.Windows.Forms.TextImageRelation.ImageAboveText
         '
         'AnsichtWahl8
@@ -641,6 +651,7 @@ Partial Class Ansicht
         Me.AnsichtWahl8.Name = "AnsichtWahl8"
         Me.AnsichtWahl8.Size = New System.Drawing.Size(90, 90)
         Me.AnsichtWahl8.Tag = "8"
+        Me.AnsichtWahl8.ToolTipText = "Ansicht rechts außen der Grundansicht"
         Me.AnsichtWahl8.TextImageRelation = System.Windows.Forms.TextImageRelation.ImageAboveText
         '
         'AnsichtWahl9
@@ -655,6 +666,7 @@ Partial Class Ansicht
         Me.AnsichtWahl9.Name = "AnsichtWahl9"
         Me.AnsichtWahl9.Size = New System.Drawing.Size(90, 90)
         Me.AnsichtWahl9.Tag = "9"
+        Me.AnsichtWahl9.ToolTipText = "Ansicht unten links der Grundansicht"
         Me.AnsichtWahl9.TextImageRelation = System.Windows.Forms.TextImageRelation.ImageAboveText
         '
         'AnsichtWahl10
@@ -669,6 +681,7 @@ Partial Class Ansicht
         Me.AnsichtWahl10.Name = "AnsichtWahl10"
         Me.AnsichtWahl10.Size = New System.Drawing.Size(90, 90)
         Me.AnsichtWahl10.Tag = "10"
+        Me.AnsichtWahl10.ToolTipText = "Ansicht unten der Grundansicht"
         Me.AnsichtWahl10.TextImageRelation = System.Windows.Forms.TextImageRelation.ImageAboveText
         '
         'AnsichtWahl11
@@ -683,6 +696,7 @@ Partial Class Ansicht
         Me.AnsichtWahl11.Name = "AnsichtWahl11"
         Me.AnsichtWahl11.Size = New System.Drawing.Size(90, 90)
         Me.AnsichtWahl11.Tag = "11"
+        Me.AnsichtWahl11.ToolTipText = "Ansicht unten rechts der Grundansicht"
         Me.AnsichtWahl11.TextImageRelation = System.Windows.Forms.TextImageRelation.ImageAboveText
         '
         'AnsichtWahl12
@@ -1069,7 +1083,7 @@ Partial Class Ansicht
         Me.BruchLinienWellenHöheT.RightToLeft = System.Windows.Forms.RightToLeft.No
         Me.BruchLinienWellenHöheT.Size = New System.Drawing.Size(402, 18)
         Me.BruchLinienWellenHöheT.TabIndex = 181
-        Me.BruchLinienWellenHöheT.Text = "BruchLinienWellenHöheT"
+        Me.BruchLinienWellenHöheT.Text = "Wellenhöhe"
         Me.BruchLinienWellenHöheT.TextAlign = System.Drawing.ContentAlignment.MiddleLeft
         Me.BruchLinienWellenHöheT.Visible = False
         '
@@ -1123,7 +1137,7 @@ Partial Class Ansicht
         Me.BruchLinienWellenAbstandT.RightToLeft = System.Windows.Forms.RightToLeft.No
         Me.BruchLinienWellenAbstandT.Size = New System.Drawing.Size(402, 18)
         Me.BruchLinienWellenAbstandT.TabIndex = 178
-        Me.BruchLinienWellenAbstandT.Text = "BruchLinienWellenAbstand"
+        Me.BruchLinienWellenAbstandT.Text = "Wellenabstand"
         Me.BruchLinienWellenAbstandT.TextAlign = System.Drawing.ContentAlignment.MiddleLeft
         Me.BruchLinienWellenAbstandT.Visible = False
         '
@@ -1177,7 +1191,7 @@ Partial Class Ansicht
         Me.BruchLinienÜberstandT.RightToLeft = System.Windows.Forms.RightToLeft.No
         Me.BruchLinienÜberstandT.Size = New System.Drawing.Size(402, 18)
         Me.BruchLinienÜberstandT.TabIndex = 175
-        Me.BruchLinienÜberstandT.Text = "BruchLinienÜberstandT"
+        Me.BruchLinienÜberstandT.Text = "Überstand der Bruchlinien"
         Me.BruchLinienÜberstandT.TextAlign = System.Drawing.ContentAlignment.MiddleLeft
         Me.BruchLinienÜberstandT.Visible = False
         '
@@ -1231,7 +1245,7 @@ Partial Class Ansicht
         Me.BruchLinienAbstandT.RightToLeft = System.Windows.Forms.RightToLeft.No
         Me.BruchLinienAbstandT.Size = New System.Drawing.Size(402, 18)
         Me.BruchLinienAbstandT.TabIndex = 172
-        Me.BruchLinienAbstandT.Text = "BruchLinienAbstandT"
+        Me.BruchLinienAbstandT.Text = "Abstand der Bruchlinien"
         Me.BruchLinienAbstandT.TextAlign = System.Drawing.ContentAlignment.MiddleLeft
         Me.BruchLinienAbstandT.Visible = False
         '
@@ -1262,6 +1276,7 @@ Partial Class Ansicht
         Me.BruchWahlLinien1.Name = "BruchWahlLinien1"
         Me.BruchWahlLinien1.Size = New System.Drawing.Size(70, 50)
         Me.BruchWahlLinien1.Tag = "1"
+        Me.BruchWahlLinien1.ToolTipText = "Gerade Bruchlinien"
         Me.BruchWahlLinien1.TextImageRelation = System.Windows.Forms.TextImageRelation.ImageAboveText
         '
         'BruchWahlLinien2
@@ -1276,6 +1291,7 @@ Partial Class Ansicht
         Me.BruchWahlLinien2.Name = "BruchWahlLinien2"
         Me.BruchWahlLinien2.Size = New System.Drawing.Size(70, 50)
         Me.BruchWahlLinien2.Tag = "2"
+        Me.BruchWahlLinien2.ToolTipText = "Wellenlinien"
         Me.BruchWahlLinien2.TextImageRelation = System.Windows.Forms.TextImageRelation.ImageAboveText
         '
         'BruchWahlLinien3
@@ -1290,6 +1306,7 @@ Partial Class Ansicht
         Me.BruchWahlLinien3.Name = "BruchWahlLinien3"
         Me.BruchWahlLinien3.Size = New System.Drawing.Size(70, 50)
         Me.BruchWahlLinien3.Tag = "3"
+        Me.BruchWahlLinien3.ToolTipText = "Zickzacklinien"
         Me.BruchWahlLinien3.TextImageRelation = System.Windows.Forms.TextImageRelation.ImageAboveText
         '
         'BruchWahlLinien4
@@ -1304,6 +1321,7 @@ Partial Class Ansicht
         Me.BruchWahlLinien4.Name = "BruchWahlLinien4"
         Me.BruchWahlLinien4.Size = New System.Drawing.Size(70, 50)
         Me.BruchWahlLinien4.Tag = "4"
+        Me.BruchWahlLinien4.ToolTipText = "Kleine Zickzacklinien"
         Me.BruchWahlLinien4.TextImageRelation = System.Windows.Forms.TextImageRelation.ImageAboveText
         '
         'BruchWahl
@@ -1333,6 +1351,7 @@ Partial Class Ansicht
         Me.BruchWahl1.Name = "BruchWahl1"
         Me.BruchWahl1.Size = New System.Drawing.Size(120, 120)
         Me.BruchWahl1.Tag = "1"
+        Me.BruchWahl1.ToolTipText = "Bruchsymbol waagerecht"
         Me.BruchWahl1.TextImageRelation = System.Windows.Forms.TextImageRelation.ImageAboveText
         '
         'BruchWahl2
@@ -1347,6 +1366,7 @@ Partial Class Ansicht
         Me.BruchWahl2.Name = "BruchWahl2"
         Me.BruchWahl2.Size = New System.Drawing.Size(120, 120)
         Me.BruchWahl2.Tag = "2"
+        Me.BruchWahl2.ToolTipText = "Bruchsymbol senkrecht"
         Me.BruchWahl2.TextImageRelation = System.Windows.Forms.TextImageRelation.ImageAboveText
         '
         'OptionenAUTOVP
@@ -1365,7 +1385,7 @@ Partial Class Ansicht
         Me.OptionenAUTOVP.Size = New System.Drawing.Size(276, 18)
         Me.OptionenAUTOVP.TabIndex = 169
         Me.OptionenAUTOVP.TabStop = False
-        Me.OptionenAUTOVP.Text = "OptionenAUTOVP"
+        Me.OptionenAUTOVP.Text = "Ansichtsfenster automatisch an die Ansicht anpassen"
         Me.OptionenAUTOVP.UseVisualStyleBackColor = False
         '
         'OptionenMasstab
@@ -1396,7 +1416,7 @@ Partial Class Ansicht
         Me.OptionenScale.Size = New System.Drawing.Size(276, 23)
         Me.OptionenScale.TabIndex = 158
         Me.OptionenScale.TabStop = False
-        Me.OptionenScale.Text = "OptionenScale"
+        Me.OptionenScale.Text = "Maßstabsliste bearbeiten"
         Me.OptionenScale.UseVisualStyleBackColor = False
         '
         'AnsichtAnordungA
@@ -1415,7 +1435,7 @@ Partial Class Ansicht
         Me.AnsichtAnordungA.Padding = New System.Windows.Forms.Padding(5, 0, 0, 0)
         Me.AnsichtAnordungA.Size = New System.Drawing.Size(276, 18)
         Me.AnsichtAnordungA.TabIndex = 41
-        Me.AnsichtAnordungA.Text = "AnsichtAnordungA"
+        Me.AnsichtAnordungA.Text = "Amerikanische Anordnung (Projektionsmethode 3)"
         Me.AnsichtAnordungA.UseVisualStyleBackColor = False
         '
         'OptionenMasstabT
@@ -1432,7 +1452,7 @@ Partial Class Ansicht
         Me.OptionenMasstabT.RightToLeft = System.Windows.Forms.RightToLeft.No
         Me.OptionenMasstabT.Size = New System.Drawing.Size(276, 21)
         Me.OptionenMasstabT.TabIndex = 166
-        Me.OptionenMasstabT.Text = "OptionenMasstabT"
+        Me.OptionenMasstabT.Text = "Maßstab"
         Me.OptionenMasstabT.TextAlign = System.Drawing.ContentAlignment.MiddleLeft
         '
         'SichtbarTangential
@@ -1451,7 +1471,7 @@ Partial Class Ansicht
         Me.SichtbarTangential.Size = New System.Drawing.Size(276, 18)
         Me.SichtbarTangential.TabIndex = 155
         Me.SichtbarTangential.TabStop = False
-        Me.SichtbarTangential.Text = "SichtbarTangential"
+        Me.SichtbarTangential.Text = "Tangentiale Kanten anzeigen"
         Me.SichtbarTangential.UseVisualStyleBackColor = False
         '
         'AnsichtAnordungE
@@ -1470,7 +1490,7 @@ Partial Class Ansicht
         Me.AnsichtAnordungE.Padding = New System.Windows.Forms.Padding(5, 0, 0, 0)
         Me.AnsichtAnordungE.Size = New System.Drawing.Size(276, 18)
         Me.AnsichtAnordungE.TabIndex = 40
-        Me.AnsichtAnordungE.Text = "AnsichtAnordungE"
+        Me.AnsichtAnordungE.Text = "Europäische Anordnung (Projektionsmethode 1)"
         Me.AnsichtAnordungE.UseVisualStyleBackColor = False
         '
         'ViewAutoUpdate
@@ -1489,7 +1509,7 @@ Partial Class Ansicht
         Me.ViewAutoUpdate.Size = New System.Drawing.Size(276, 18)
         Me.ViewAutoUpdate.TabIndex = 43
         Me.ViewAutoUpdate.TabStop = False
-        Me.ViewAutoUpdate.Text = "ViewAutoUpdate"
+        Me.ViewAutoUpdate.Text = "Ansichten automatisch aktualisieren"
         Me.ViewAutoUpdate.UseVisualStyleBackColor = False
         '
         'AFenster
@@ -1508,7 +1528,7 @@ Partial Class Ansicht
         Me.AFenster.Size = New System.Drawing.Size(276, 18)
         Me.AFenster.TabIndex = 42
         Me.AFenster.TabStop = False
-        Me.AFenster.Text = "AFenster"
+        Me.AFenster.Text = "Ansichtsfenster sperren"
         Me.AFenster.UseVisualStyleBackColor = False
         '
         'VerdeckTangential
@@ -1527,7 +1547,7 @@ Partial Class Ansicht
         Me.VerdeckTangential.Size = New System.Drawing.Size(276, 18)
         Me.VerdeckTangential.TabIndex = 149
         Me.VerdeckTangential.TabStop = False
-        Me.VerdeckTangential.Text = "VerdeckTangential"
+        Me.VerdeckTangential.Text = "Verdeckte tangentiale Kanten anzeigen"
         Me.VerdeckTangential.UseVisualStyleBackColor = False
         '
         'OptionenUrsprung
@@ -1545,7 +1565,7 @@ Partial Class Ansicht
         Me.OptionenUrsprung.Size = New System.Drawing.Size(276, 23)
         Me.OptionenUrsprung.TabIndex = 161
         Me.OptionenUrsprung.TabStop = False
-        Me.OptionenUrsprung.Text = "OptionenUrsprung"
+        Me.OptionenUrsprung.Text = "Ansichten auflösen"
         Me.OptionenUrsprung.UseVisualStyleBackColor = False
         '
         'VerdecktKanten
@@ -1564,7 +1584,7 @@ Partial Class Ansicht
         Me.VerdecktKanten.Size = New System.Drawing.Size(276, 18)
         Me.VerdecktKanten.TabIndex = 31
         Me.VerdecktKanten.TabStop = False
-        Me.VerdecktKanten.Text = "VerdecktKanten"
+        Me.VerdecktKanten.Text = "Verdeckte Kanten anzeigen"
         Me.VerdecktKanten.UseVisualStyleBackColor = False
         '
         'OptionenExport
@@ -1580,7 +1600,7 @@ Partial Class Ansicht
         Me.OptionenExport.Size = New System.Drawing.Size(276, 23)
         Me.OptionenExport.TabIndex = 157
         Me.OptionenExport.TabStop = False
-        Me.OptionenExport.Text = "OptionenExport"
+        Me.OptionenExport.Text = "Ansichten in den Modellbereich exportieren"
         Me.OptionenExport.UseVisualStyleBackColor = False
         '
         'TT
@@ -1637,7 +1657,7 @@ Partial Class Ansicht
         Me.OptionenMassstabNeu.Size = New System.Drawing.Size(276, 23)
         Me.OptionenMassstabNeu.TabIndex = 170
         Me.OptionenMassstabNeu.TabStop = False
-        Me.OptionenMassstabNeu.Text = "OptionenMassstabNeu"
+        Me.OptionenMassstabNeu.Text = "Maßstab den gewählten Ansichten zuweisen"
         Me.OptionenMassstabNeu.UseVisualStyleBackColor = False
         '
         'Ansicht
