@@ -1,6 +1,7 @@
 ' Stand-in for BricsCAD: a small LISP reader and evaluator for the expressions the program sends
 ' (defun, lambda, setq, if, while, progn, command/vl-cmdf, getvar/setvar, getpoint, ssget and
-' friends, entlast, entget, entmod, strcat, list, point math, vl-sort, vla-sendcommand).
+' friends, entlast, entget, entmod, strcat, list, point math, vl-sort, vla-sendcommand;
+' setpropertyvalue is only logged).
 Imports System.Globalization
 Imports System.Text
 
@@ -458,6 +459,9 @@ Namespace BricscadStandIn
                 Case "VLA-GET-ACTIVEDOCUMENT" : Return d
                 Case "VLA-SENDCOMMAND"
                     Befehle.Senden(If(TryCast(a(0), Dokument), d), CStr(a(1)))
+                    Return Nothing
+                Case "SETPROPERTYVALUE"
+                    Sitzung.Notieren("setpropertyvalue " & String.Join(" ", a.Skip(1).Select(Function(x) Convert.ToString(x, CultureInfo.InvariantCulture))) & " (only logged)")
                     Return Nothing
                 Case "STARTAPP"
                     Sitzung.Notieren("startapp " & String.Join(" ", a.Select(Function(x) CStr(x))))
