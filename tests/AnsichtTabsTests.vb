@@ -74,7 +74,7 @@ Public Class AnsichtTabsTests
         Dim Ansicht = Öffnen("TabBruch")
         Ansicht.BruchWahl2.PerformClick()
         Ansicht.BruchWahlLinien3.PerformClick()
-        Assert.True(Ansicht.BruchLinienWellenHöhe.Visible)
+        Assert.True(Ansicht.BruchLinienWellenHöhe.Enabled)
         Ansicht.BruchLinienAbstand.Value = 8
         Ansicht.BruchLinienÜberstand.Value = 3
         Ansicht.BruchLinienWellenAbstand.Value = 4
@@ -88,14 +88,14 @@ Public Class AnsichtTabsTests
         Assert.Empty(Fehler.Select(Function(f) f.ToString))
     End Sub
 
-    ''' <summary>Gerade Bruchlinien haben keine Wellen: ihre Felder sind verborgen und werden nicht gesendet.</summary>
+    ''' <summary>Gerade Bruchlinien haben keine Wellen: ihre Felder sind gesperrt und werden nicht gesendet.</summary>
     <Fact>
     Public Sub Bruch_GeradeLinien_OhneWellenmaße()
         Dim Ansicht = Öffnen("TabBruch")
         Ansicht.BruchWahl1.PerformClick()
         Ansicht.BruchWahlLinien1.PerformClick()
-        Assert.False(Ansicht.BruchLinienWellenAbstand.Visible)
-        Assert.True(Ansicht.BruchLinienAbstand.Visible)
+        Assert.False(Ansicht.BruchLinienWellenAbstand.Enabled)
+        Assert.True(Ansicht.BruchLinienAbstand.Enabled)
 
         BricscadStandIn.Sitzung.Antwort("50,50", "30,40", "70,40")
         Ansicht.mnuTsOK0.PerformClick()

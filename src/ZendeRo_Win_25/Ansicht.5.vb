@@ -180,18 +180,16 @@ Partial Public Class Ansicht
         BruchWahlSetzen()
     End Sub
 
-    ''' <summary>Wellenabstand und -höhe sind nur bei Welle und Zickzack (BruchWahlLinien 2 bis 4) sichtbar.</summary>
+    ''' <summary>Wellenabstand und -höhe gelten nur für Welle und Zickzack (BruchWahlLinien 2 bis 4).</summary>
     Private Sub BruchWahlSetzen()
         For Each Leiste As ToolStrip In {BruchWahl, BruchWahlLinien}
             For Each Knopf As ToolStripButton In Leiste.Items
                 Knopf.Checked = Knopf.Tag.ToString = Reg.Lesen(Key, Leiste.Name).ToString
             Next
         Next
-        For Each Feld As Control In {BruchLinienAbstand, BruchLinienAbstandT, BruchLinienAbstandM, BruchLinienÜberstand, BruchLinienÜberstandT, BruchLinienÜberstandM}
+        For Each Feld As Control In TabBruch.Controls
             Feld.Visible = True
-        Next
-        For Each Feld As Control In {BruchLinienWellenAbstand, BruchLinienWellenAbstandT, BruchLinienWellenAbstandM, BruchLinienWellenHöhe, BruchLinienWellenHöheT, BruchLinienWellenHöheM}
-            Feld.Visible = CInt(Reg.Lesen(Key, "BruchWahlLinien")) > 1
+            If Feld.Name.StartsWith("BruchLinienWellen") Then Feld.Enabled = CInt(Reg.Lesen(Key, "BruchWahlLinien")) > 1
         Next
     End Sub
 

@@ -1385,7 +1385,7 @@ Partial Class Ansicht
         Me.OptionenAUTOVP.Size = New System.Drawing.Size(276, 18)
         Me.OptionenAUTOVP.TabIndex = 169
         Me.OptionenAUTOVP.TabStop = False
-        Me.OptionenAUTOVP.Text = "Ansichtsfenster automatisch an die Ansicht anpassen"
+        Me.OptionenAUTOVP.Text = "Ansichtsfenster automatisch anpassen"
         Me.OptionenAUTOVP.UseVisualStyleBackColor = False
         '
         'OptionenMasstab
@@ -1435,7 +1435,7 @@ Partial Class Ansicht
         Me.AnsichtAnordungA.Padding = New System.Windows.Forms.Padding(5, 0, 0, 0)
         Me.AnsichtAnordungA.Size = New System.Drawing.Size(276, 18)
         Me.AnsichtAnordungA.TabIndex = 41
-        Me.AnsichtAnordungA.Text = "Amerikanische Anordnung (Projektionsmethode 3)"
+        Me.AnsichtAnordungA.Text = "Amerikanische Anordnung (Methode 3)"
         Me.AnsichtAnordungA.UseVisualStyleBackColor = False
         '
         'OptionenMasstabT
@@ -1490,7 +1490,7 @@ Partial Class Ansicht
         Me.AnsichtAnordungE.Padding = New System.Windows.Forms.Padding(5, 0, 0, 0)
         Me.AnsichtAnordungE.Size = New System.Drawing.Size(276, 18)
         Me.AnsichtAnordungE.TabIndex = 40
-        Me.AnsichtAnordungE.Text = "Europäische Anordnung (Projektionsmethode 1)"
+        Me.AnsichtAnordungE.Text = "Europäische Anordnung (Methode 1)"
         Me.AnsichtAnordungE.UseVisualStyleBackColor = False
         '
         'ViewAutoUpdate
