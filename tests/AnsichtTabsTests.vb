@@ -106,4 +106,16 @@ Public Class AnsichtTabsTests
         Assert.DoesNotContain("""Width""", Befehl)
     End Sub
 
+    ''' <summary>Der Messknopf neben einem Bruchmaß misst in BricsCAD und speichert den Wert unter V_AN.</summary>
+    <Fact>
+    Public Sub Bruch_Messknopf_ÜbernimmtGemessenenAbstand()
+        Dim Ansicht = Öffnen("TabBruch")
+        BricscadStandIn.Sitzung.Antwort("10,10", "10,16.5")
+        Ansicht.BruchLinienÜberstandM.PerformClick()
+
+        Assert.Equal(6.5D, Ansicht.BruchLinienÜberstand.Value)
+        Assert.Equal(6.5, CDbl(Reg.Lesen("V_AN", "BruchLinienÜberstand")))
+        Assert.Empty(Fehler.Select(Function(f) f.ToString))
+    End Sub
+
 End Class
