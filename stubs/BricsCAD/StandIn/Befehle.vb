@@ -4,7 +4,7 @@
 ' Bemaszen.vb, a system variable as command, a command defined in LISP as C:name), every other
 ' command is only logged. BeginCommand/EndCommand are raised around each
 ' command, EndLisp after each LISP expression. An input PAUSE with no queued answer cancels like
-' ESC: the rest is dropped and ERRNO becomes -3.
+' ESC: the rest is dropped and ERRNO becomes -3. UNDO (_M, _B) is carried out in Zurueck.vb.
 Imports BricscadDb
 
 Namespace BricscadStandIn
@@ -141,6 +141,8 @@ Namespace BricscadStandIn
             Dim w = Holen()
             If TypeOf w Is Element Then Return CType(w, Element)
             If TypeOf w Is LispAuswahl AndAlso CType(w, LispAuswahl).Elemente.Count > 0 Then Return CType(w, LispAuswahl).Elemente(0)
+            Dim amPunkt = If(TypeOf w Is Double(), Am(Doc.KS.NachWelt(CType(w, Double()))), Nothing)
+            If amPunkt IsNot Nothing Then Return amPunkt
             If IstPause(w) Then
                 Dim p As Double() = Nothing
                 Dim e = Sitzung.ElementAntwort(Doc, Aufforderung, p)
@@ -148,6 +150,23 @@ Namespace BricscadStandIn
                 Return e
             End If
             Throw New LispFehler(Aufforderung & ": object expected")
+        End Function
+
+        ''' <summary>A point given where an object is asked picks the line, circle or arc of the current space through it (world).</summary>
+        Private Function Am(p As Double()) As Element
+            For Each e In Doc.AktuellerRaum.Liste
+                Dim l = TryCast(e, Linie), k = TryCast(e, Kreis)
+                Dim abst = Double.MaxValue
+                If l IsNot Nothing Then
+                    Dim r = Minus(l.mEnde, l.mStart)
+                    abst = Abstand(p, Plus(l.mStart, Mal(r, Math.Max(0, Math.Min(1, Skalar(Minus(p, l.mStart), r) / Math.Max(Skalar(r, r), Eps))))))
+                ElseIf k IsNot Nothing Then
+                    Dim v = Minus(p, k.mMitte), h = Skalar(v, k.mNormale)
+                    abst = Math.Sqrt(h * h + (Länge(Minus(v, Mal(k.mNormale, h))) - k.mRadius) ^ 2)
+                End If
+                If abst < 0.000001 Then Return e
+            Next
+            Return Nothing
         End Function
 
         ''' <summary>True when the next input is a keyword (a text starting with "_" that is no point).</summary>
@@ -244,6 +263,7 @@ Namespace BricscadStandIn
             End If
             Select Case n
                 Case "UCS" : Bks(d, q)
+                Case "UNDO" : d.Zurück(q.Text("UNDO option"))
                 Case "-INSERT", "INSERT" : Einfügen(d, q, False)
                 Case "BMINSERT" : Einfügen(d, q, True)
                 Case "ROTATE" : Drehen(d, q)
@@ -280,12 +300,14 @@ Namespace BricscadStandIn
             End Try
         End Function
 
-        ''' <summary>UCS: _W world, _ZA origin and Z axis point, _M new origin, _E aligned to an entity, _V/_P taken as world.</summary>
+        ''' <summary>UCS: origin [X axis point [XY plane point]], _W world, _ZA origin and Z axis point, _M new origin, _E aligned to an entity, _V/_P taken as world.</summary>
         Private Sub Bks(d As Dokument, q As Eingaben)
             Dim ks = d.KS
             Dim w = q.Anschauen()
             If TypeOf w Is Double() Then
-                ks.Ursprung = q.Punkt("origin")
+                Dim o = q.Punkt("origin")
+                Dim x = If(TypeOf q.Anschauen() Is Double(), Minus(q.Punkt("point on X axis"), o), ks.X)
+                ks.Setzen(o, x, If(TypeOf q.Anschauen() Is Double(), Minus(q.Punkt("point on XY plane"), o), ks.Y))
                 Return
             End If
             Dim opt = q.Text("UCS option").Trim().TrimStart("_"c).ToUpperInvariant()

@@ -1,7 +1,8 @@
 ' Stand-in for BricsCAD: the dimension commands the program sends (DIMLINEAR, DIMALIGNED, DIMRADIUS,
 ' DIMDIAMETER, DIMANGULAR, DIMARC, DIMBASELINE, DIMCONTINUE). Each reads its inputs like the CAD
 ' host, a PAUSE or a run-out line from the answer queue, and adds the dimension to the current
-' space. An empty input (Enter) where a point or object is asked ends the command without one.
+' space, in the plane of the current UCS. An empty input (Enter) where a point or object is asked ends
+' the command without one.
 Namespace BricscadStandIn
 
     Friend Module Bemaßen
@@ -13,9 +14,12 @@ Namespace BricscadStandIn
                     Dim a = q.Punkt("Specify first extension line origin")
                     Dim b = q.Punkt("Specify second extension line origin")
                     Dim ort = q.Punkt("Specify dimension line location")
-                    Dim w = Winkel(b(0) - a(0), b(1) - a(1))
-                    If Name = "DIMLINEAR" Then w = If(Waagerecht(a, b, ort), 0, Math.PI / 2)
-                    Neu(d, If(Name = "DIMLINEAR", "AcDbRotatedDimension", "AcDbAlignedDimension"), w, a, b, ort)
+                    ' Horizontal and vertical are those of the UCS; the angle is kept in the OCS of its Z axis.
+                    Dim ua = d.KS.VonWelt(a), ub = d.KS.VonWelt(b)
+                    Dim w = Winkel(ub(0) - ua(0), ub(1) - ua(1))
+                    If Name = "DIMLINEAR" Then w = If(Waagerecht(ua, ub, d.KS.VonWelt(ort)), 0, Math.PI / 2)
+                    Dim r = WeltNachOcs(d.KS.NachWelt({Math.Cos(w), Math.Sin(w), 0}, True), d.KS.Z)
+                    Neu(d, If(Name = "DIMLINEAR", "AcDbRotatedDimension", "AcDbAlignedDimension"), Winkel(r(0), r(1)), a, b, ort)
                 Case "DIMRADIUS", "DIMDIAMETER"
                     If Leer(q) Then Return
                     Dim k = TryCast(q.Objekt("Select arc or circle"), Kreis)
@@ -97,7 +101,7 @@ Namespace BricscadStandIn
         End Function
 
         Private Function Neu(d As Dokument, Art As String, w As Double, ParamArray Punkte As Double()()) As Bemaßung
-            Dim b As New Bemaßung With {.mArt = Art, .mWinkel = w}
+            Dim b As New Bemaßung With {.mArt = Art, .mWinkel = w, .mNormale = d.KS.Z}
             b.mPunkte.AddRange(Punkte.Select(Function(p) Kopie(p)))
             Return d.AktuellerRaum.Anhängen(b)
         End Function
@@ -118,12 +122,12 @@ Namespace BricscadStandIn
             End Try
         End Function
 
-        ''' <summary>Where the two lines, extended, meet; Nothing for parallel lines.</summary>
+        ''' <summary>Where the two lines of one plane, extended, meet; Nothing for parallel lines.</summary>
         Private Function Schnitt(l1 As Linie, l2 As Linie) As Double()
             Dim r = Minus(l1.mEnde, l1.mStart), s = Minus(l2.mEnde, l2.mStart)
-            Dim n = r(0) * s(1) - r(1) * s(0)
-            If Math.Abs(n) < Eps Then Return Nothing
-            Dim t = ((l2.mStart(0) - l1.mStart(0)) * s(1) - (l2.mStart(1) - l1.mStart(1)) * s(0)) / n
+            Dim n = Kreuz(r, s)
+            If Länge(n) < Eps Then Return Nothing
+            Dim t = Skalar(Kreuz(Minus(l2.mStart, l1.mStart), s), n) / Skalar(n, n)
             Return Plus(l1.mStart, Mal(r, t))
         End Function
 

@@ -295,10 +295,12 @@ Namespace BricscadStandIn
 
         Public Sub StartUndoMark() Implements IAcadDocument.StartUndoMark
             Sitzung.Notieren("StartUndoMark")
+            MarkeSetzen(True)
         End Sub
 
         Public Sub EndUndoMark() Implements IAcadDocument.EndUndoMark
             Sitzung.Notieren("EndUndoMark")
+            GruppeSchließen()
         End Sub
 
         ''' <summary>A block of the drawing by name, or one made from a drawing file path (Wblock store first).</summary>

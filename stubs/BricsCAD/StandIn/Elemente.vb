@@ -829,6 +829,8 @@ Namespace BricscadStandIn
         Friend mArt As String
         Friend mPunkte As New List(Of Double())
         Friend mWinkel As Double
+        ''' <summary>The Z axis of the UCS it was made in; mWinkel is measured in its OCS.</summary>
+        Friend mNormale As Double() = {0, 0, 1}
         Friend mText As String = ""
 
         Public Overrides ReadOnly Property ObjectName As String
@@ -857,7 +859,7 @@ Namespace BricscadStandIn
             Get
                 Select Case mArt
                     Case "AcDbRotatedDimension"
-                        Dim d = Minus(mPunkte(1), mPunkte(0))
+                        Dim d = WeltNachOcs(Minus(mPunkte(1), mPunkte(0)), mNormale)
                         Return Math.Abs(d(0) * Math.Cos(mWinkel) + d(1) * Math.Sin(mWinkel)) * LinearScaleFactor
                     Case "AcDb3PointAngularDimension", "AcDb2LineAngularDimension"
                         Return WinkelZwischen()
@@ -898,6 +900,7 @@ Namespace BricscadStandIn
         Friend Overrides Function Geometrie() As String
             Dim t = "points=" & String.Join(" ", mPunkte.Select(Function(p) PktText(p))) & " measurement=" & Zahl(Measurement)
             If mArt = "AcDbRotatedDimension" Then t &= " angle=" & Zahl(mWinkel)
+            If Abstand(mNormale, {0, 0, 1}) > 0.000001 Then t &= " normal=" & PktText(mNormale)
             If mText <> "" Then t &= " text=""" & mText & """"
             Return t
         End Function

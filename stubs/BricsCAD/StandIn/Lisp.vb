@@ -1,6 +1,6 @@
 ' Stand-in for BricsCAD: a small LISP reader and evaluator for the expressions the program sends
 ' (defun, lambda, setq, if, while, progn, command/vl-cmdf, getvar/setvar, getpoint, ssget and
-' friends, entlast, entget, entmod, strcat, list, point math, vl-sort, vla-sendcommand).
+' friends, entlast, entget, entmod, strcat, list, point math, trans, vl-sort, vla-sendcommand).
 Imports System.Globalization
 Imports System.Text
 
@@ -432,6 +432,12 @@ Namespace BricscadStandIn
                 Case "POLAR"
                     Dim p = CType(AlsWert(a(0)), Double()), w = Zahl(a(1)), l = Zahl(a(2))
                     Return AlsListe({p(0) + l * Math.Cos(w), p(1) + l * Math.Sin(w), p(2)})
+                Case "TRANS"
+                    ' (trans pt from to [disp]): 0 is the world, 1 the current UCS.
+                    Dim p = CType(AlsWert(a(0)), Double()), nurRichtung = a.Count > 3 AndAlso Wahr(a(3))
+                    If Zahl(a(1)) = 1 Then p = d.KS.NachWelt(p, nurRichtung)
+                    If Zahl(a(2)) = 1 Then p = d.KS.VonWelt(p, nurRichtung)
+                    Return AlsListe(p)
                 Case "INTERS"
                     ' The lines through p1 p2 and p3 p4 (in XY); with onseg nil they are extended.
                     Dim p = a.Take(4).Select(Function(x) CType(AlsWert(x), Double())).ToList()

@@ -1,4 +1,5 @@
 ' Stand-in for BricsCAD: the system variables of a drawing, typed like the CAD host answers them.
+' LASTPOINT is kept in world coordinates and read and written in those of the current UCS.
 Imports BricscadDb
 
 Namespace BricscadStandIn
@@ -50,6 +51,7 @@ Namespace BricscadStandIn
                 Case "ROAMABLEROOTPREFIX" : Return Sitzung.Wurzelordner()
                 Case "DWGNAME" : Return Doc.mName
                 Case "DWGPREFIX" : Return Doc.mPfad
+                Case "LASTPOINT" : Return Doc.KS.VonWelt(CType(Werte(Name), Double()))
             End Select
             Dim w As Object = Nothing
             If Not Werte.TryGetValue(Name, w) Then Throw Fehler.Ungültig("system variable " & Name)
@@ -72,6 +74,9 @@ Namespace BricscadStandIn
                     Return
                 Case "CTAB"
                     Doc.mRaum = If(String.Equals(CStr(Wert), "Model", StringComparison.OrdinalIgnoreCase), AcActiveSpace.acModelSpace, AcActiveSpace.acPaperSpace)
+                    Return
+                Case "LASTPOINT"
+                    LetzterPunkt(Pkt(Wert))
                     Return
                 Case "UCSORG", "UCSXDIR", "UCSYDIR", "LICKEY", "ROAMABLEROOTPREFIX", "DWGNAME", "DWGPREFIX"
                     Throw Fehler.Ungültig("read-only system variable " & Name)
@@ -104,8 +109,9 @@ Namespace BricscadStandIn
             Return r
         End Function
 
+        ''' <summary>The point as given in the current UCS.</summary>
         Friend Sub LetzterPunkt(p As Double())
-            Werte("LASTPOINT") = Kopie(p)
+            Werte("LASTPOINT") = Doc.KS.NachWelt(Pkt(p))
         End Sub
 
     End Class
