@@ -6,7 +6,7 @@ Imports BricscadDb
 Namespace BricscadStandIn
 
     <DefaultMember("Item")>
-    Public Class Raum
+    Partial Public Class Raum
         Inherits TabellenEintrag
         Implements AcadModelSpace, AcadPaperSpace, AcadBlock
 
