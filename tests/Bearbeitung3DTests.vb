@@ -258,16 +258,13 @@ Public Class Bearbeitung3DTests
         Dim Seite As String = Nothing
         Dim Uhr As New Windows.Forms.Timer With {.Interval = 200}
         AddHandler Uhr.Tick, Sub()
-                                 If File.Exists(Datei) Then Seite = File.ReadAllText(Datei) : Uhr.Stop()
+                                 If File.Exists(Datei) Then Seite = File.ReadAllText(Datei)
+                                 ' Hier öffnet kein Browser die Seite; die Meldung, die sie nennt, wird geschlossen.
+                                 For Each M In Application.OpenForms.OfType(Of Meldung).Where(Function(o) o.Visible).ToList : M.Close() : Next
                              End Sub
         Dim F = Starten(Of Bohrung3D)("3_BO")
         Uhr.Start()
-        Try
-            F.mnuStVideo.PerformClick()
-        Catch ex As ComponentModel.Win32Exception
-            ' Hier öffnet kein Browser die Seite; sie ist schon geschrieben.
-            Seite = File.ReadAllText(Datei)
-        End Try
+        F.mnuStVideo.PerformClick()
         Uhr.Dispose()
         Assert.Contains("<title>" & F.Text & "</title>", Seite)
         Assert.Contains("1. Video", Seite)

@@ -60,15 +60,12 @@ Partial Public Class EventTests
         Dim Seite As String = Nothing
         Dim Uhr As New Timer With {.Interval = 200}
         AddHandler Uhr.Tick, Sub()
-                                 If File.Exists(Datei) Then Seite = File.ReadAllText(Datei) : Uhr.Stop()
+                                 If File.Exists(Datei) Then Seite = File.ReadAllText(Datei)
+                                 ' Hier öffnet kein Browser die Seite; die Meldung, die sie nennt, wird geschlossen.
+                                 For Each M In Application.OpenForms.OfType(Of Meldung).Where(Function(o) o.Visible).ToList : M.Close() : Next
                              End Sub
         Uhr.Start()
-        Try
-            Toleranzen.mnuStVideo.PerformClick()
-        Catch ex As ComponentModel.Win32Exception
-            ' Hier öffnet kein Browser die Seite; sie ist schon geschrieben.
-            Seite = File.ReadAllText(Datei)
-        End Try
+        Toleranzen.mnuStVideo.PerformClick()
         Uhr.Dispose()
         Assert.Contains("Applikation trifft BricsCAD", Seite)
         OhneFehler()

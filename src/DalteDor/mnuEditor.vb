@@ -140,10 +140,9 @@ Public Class mnuEditor
         Dim mnuDateiname As String = MnuDateinamen.Text
         Try
             If mnuDateiname.Length <> 0 Then
-                ' InStrRev is 1-based, so the prefix keeps the trailing backslash. For example,
-                ' "C:\M\a.MNU" gives 5, and the prefix is "C:\M\". A path without a backslash
-                ' gives 0 and leaves just the new name.
-                mnuPfad = mnuPfad.Substring(0, InStrRev(mnuPfad, "\")) & mnuDateiname & ".MNU"
+                ' The new menu goes into the folder of the menu shown, e.g. "C:\M\a.MNU" gives
+                ' "C:\M\Neu1.MNU".
+                mnuPfad = Path.Combine(Path.GetDirectoryName(mnuPfad), mnuDateiname & ".MNU")
                 If Not File.Exists(mnuPfad) Then
                     File.WriteAllText(mnuPfad, Dateiinhalt, Encoding.UTF8)
                     Reg.Schreiben("TaEm", "MENUNamen", mnuDateiname)

@@ -15,6 +15,7 @@ Namespace ZendeRo_Win_25
         ''' places the finished block.
         ''' </summary>
         Private Sub Erstellen(ByVal wiederholen As Boolean, ByVal WieErstellen As Short)
+            If L.SelectedNode IsNot Nothing AndAlso L.SelectedNode.Tag IsNot Nothing Then Exit Sub
 
             ' Start must succeed before any state changes. If it fails, the method returns before
             ' the undo mark, the form lock and the coordinate system save.

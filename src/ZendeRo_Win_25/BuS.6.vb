@@ -33,7 +33,10 @@ Partial Friend Class BuS
                 Exit Sub
             End If
         Next
-        n = SVL.Rows.Add(Pfad.Substring(Math.Max(InStrRev(Pfad, "\"), InStrRev(Pfad, "/"))), Pfad, "")
+        ' Filled before it is added: Mono raises SelectionChanged inside Rows.Add.
+        Dim Zeile As New DataGridViewRow
+        Zeile.CreateCells(SVL, Pfad.Substring(Math.Max(InStrRev(Pfad, "\"), InStrRev(Pfad, "/"))), Pfad, "")
+        n = SVL.Rows.Add(Zeile)
         SVL.Rows(n).Selected = True
     End Sub
 

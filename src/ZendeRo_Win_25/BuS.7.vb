@@ -227,7 +227,7 @@ Partial Friend Class BuS
             Dim Serie As DataGridViewRow = SVL.SelectedRows(0)
             mnuTsSVL.SelectedIndex = Serie.Index
             Reg.Schreiben(Key, "SVLpos", Serie.Index)
-            Dim Pfad As String = CStr(Serie.Cells("SVL_Pfad").Value).TrimEnd("\"c, "/"c) & "\"
+            Dim Pfad As String = SerienPfad()
             If IO.Directory.Exists(Pfad) Then
                 Dim Seiten As New List(Of String)
                 If IO.Directory.GetFiles(Pfad, "*.dwg").Length > 0 Then Seiten.Add(Pfad)
@@ -370,10 +370,10 @@ Partial Friend Class BuS
     End Sub
 
     ''' <summary>
-    ''' Folder of the series selected in SVL with a closing ""; "" without a series.
+    ''' Folder of the series selected in SVL with a closing ""; "" without a series or its folder.
     ''' </summary>
     Private Function SerienPfad() As String
-        If SVL.SelectedRows.Count = 0 Then Return ""
+        If SVL.SelectedRows.Count = 0 OrElse CStr(SVL.SelectedRows(0).Cells("SVL_Pfad").Value) = "" Then Return ""
         Return CStr(SVL.SelectedRows(0).Cells("SVL_Pfad").Value).TrimEnd("\"c, "/"c) & "\"
     End Function
 

@@ -35,6 +35,10 @@ Partial Friend Class Einstellungen
         ' CAD
         CAD_EinstellungenMenüWerkzeug.Checked = CBool(Reg.Lesen(Key, "CAD_WKon"))
         CAD_FontfileListe.Text = CStr(Reg.Lesen(Key, "FileFont"))
+        ' Die Layerseiten sind zweistellige Nummern (Vorgaben 01 bis 08 aus Fu.Init).
+        For Each Liste As ComboBox In {CAD_LSN_NZ_L, CAD_LSN_ZE_L, CAD_LSN_ME_L, CAD_LSN_RS_L, CAD_LSN_PN_L, CAD_LSN_SY_L, CAD_LSN_3E_L}
+            Liste.Items.AddRange(Enumerable.Range(1, 99).Select(Function(Seite) Seite.ToString("00")).ToArray)
+        Next
         CAD_LSN_NZ_L.Text = CStr(Reg.Lesen("O_LS", "NZ"))
         CAD_LSN_ZE_L.Text = CStr(Reg.Lesen("O_LS", "ZE"))
         CAD_LSN_ME_L.Text = CStr(Reg.Lesen("O_LS", "ME"))
@@ -172,8 +176,8 @@ Partial Friend Class Einstellungen
     End Sub
 
     ''' <summary> Layerseite je Gruppe: CAD_LSN_NZ_L schreibt O_LS\NZ usw. </summary>
-    Private Sub CAD_LSN_TextChanged(sender As Object, e As EventArgs) Handles CAD_LSN_NZ_L.TextChanged, CAD_LSN_ZE_L.TextChanged,
-            CAD_LSN_ME_L.TextChanged, CAD_LSN_RS_L.TextChanged, CAD_LSN_PN_L.TextChanged, CAD_LSN_SY_L.TextChanged, CAD_LSN_3E_L.TextChanged
+    Private Sub CAD_LSN_SelectedIndexChanged(sender As Object, e As EventArgs) Handles CAD_LSN_NZ_L.SelectedIndexChanged, CAD_LSN_ZE_L.SelectedIndexChanged,
+            CAD_LSN_ME_L.SelectedIndexChanged, CAD_LSN_RS_L.SelectedIndexChanged, CAD_LSN_PN_L.SelectedIndexChanged, CAD_LSN_SY_L.SelectedIndexChanged, CAD_LSN_3E_L.SelectedIndexChanged
         If aktuall Then Reg.Schreiben("O_LS", sender.Name.Split("_"c)(2), sender.Text)
     End Sub
 

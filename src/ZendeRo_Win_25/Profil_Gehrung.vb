@@ -18,7 +18,7 @@ Public Class Profil_Gehrung
     Public WithEvents WiRi4 As RadioButton
 
     Public Sub New()
-        MyBase.New(Key, Function() Sp.Pro(32), 300, 80)
+        MyBase.New(Key, Function() Sp.Pro(32), 300, 120)
         mnuTsOK0 = New ToolStripButton()
         WIUn = New NumericUpDown()
         WIUnT = New Label()
@@ -60,6 +60,8 @@ Public Class Profil_Gehrung
         WiRi4.Name = "WiRi4"
         WiRi4.Text = "X −"
         SC1.Panel1.Controls.AddRange(New Control() {WIUnT, WIUn, WiRi0, WiRi1, WiRi2, WiRi3, WiRi4})
+        ' Mono applies no AutoSize here: at its default width each button would hide the next.
+        For Each Richtung As RadioButton In Richtungen() : Richtung.Size = Richtung.PreferredSize : Next
 
         mnuTsOK0.DisplayStyle = ToolStripItemDisplayStyle.Image
         mnuTsOK0.Image = My.Resources.Resources.mnuGehrungEin

@@ -354,8 +354,9 @@ Partial Public Class ProjektVerwaltung
     End Sub
 
     Private Sub L1_Ts_Öffnen_Click(sender As Object, e As EventArgs) Handles L1_Ts_Öffnen.Click
-        If GewählteZeichnung() = "" Then Exit Sub
-        If CAD.Start(True, False, Me) Then CAD.DocOpen(GewählteZeichnung() & ".dwg")
+        If GewählteZeichnung() = "" OrElse Not CAD.Start(True, False, Me) Then Exit Sub
+        Dim Offen As Object = OffeneZeichnung()
+        If Offen IsNot Nothing Then Offen.Activate() Else CAD.DocOpen(GewählteZeichnung() & ".dwg")
     End Sub
 
     ''' <summary>

@@ -89,13 +89,12 @@ Module Strato
     ''' </summary>
     ''' <param name="Quelle">Datei auf dem Server</param>
     ''' <param name="Ziel">lokale Datei</param>
-    ''' <returns>Wahr, wenn geladen; Falsch z.B. wenn die Datei auf dem Server fehlt</returns>
+    ''' <returns>Wahr, wenn geladen; Falsch z.B. wenn die Datei auf dem Server fehlt oder ein Ordner
+    ''' ist (dann entsteht keine lokale Datei)</returns>
     Public Function DownloadFile(Quelle As String, Ziel As String) As Boolean
         Try
             If Not Verbinden() Then Return False
-            Using Lesen = Client.OpenRead(Quelle), Schreiben = File.Create(Ziel)
-                Lesen.CopyTo(Schreiben)
-            End Using
+            File.WriteAllBytes(Ziel, Client.ReadAllBytes(Quelle))
             Return True
         Catch ex As Exception
             Return False

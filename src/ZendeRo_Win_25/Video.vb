@@ -44,7 +44,13 @@ Public Class Video
         ' folder.
         File.WriteAllText(Pfad & Datname, VideoDat)
 
-        Process.Start("file:///" & Pfad & Datname)
+        Try
+            Process.Start("file:///" & Pfad & Datname)
+        Catch ex As Exception
+            ' Without a program for the page it stays in the Temp folder, named in the message.
+            Meldung.FehlerAnzeige("Die Video-Anleitung kann nicht geöffnet werden:" & vbNewLine & Pfad & Datname, "I", "", Nothing, 410, 170)
+            Exit Sub
+        End Try
         Anhalten(3)
         ' The page is deleted after Anhalten(3), so the browser must have loaded it by then.
         If File.Exists(Pfad & Datname) = True Then File.Delete(Pfad & Datname)

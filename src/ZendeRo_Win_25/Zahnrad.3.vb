@@ -160,7 +160,7 @@ Partial Public Class Zahnrad
     ''' </summary>
     Private Sub BrowserAnzeige()
         Dim Arten() As String = {"ZA780", "ZAN780", "ZANN780", "ZI780", "ZS780", "ZSR780"}
-        Dim Ansichten() As String = {Sp.A(98), Sp.A(97), Sp.A(101), Sp.A(98) & " vereinfacht", Sp.A(102)}
+        Dim Ansichten() As String = {Sp.A(98) & " vereinfacht", Sp.A(97), Sp.A(101), Sp.A(98), Sp.A(102)}
         Dim TN, Knoten As TreeNode
         Dim Nodes() As TreeNode
 
