@@ -14,10 +14,17 @@ out=$(mktemp -d)
 classes=$(grep -h -oP '^Public Class \K[^\s(]+' tests/*.vb | sort -u)
 # $1: the class's own X display number (parallel xvfb-run -a calls could pick the same one), $2: the class.
 run_class() {
-  local home; home=$(mktemp -d); mkdir -p "$home/.fonts"
-  cd tests/bin/Release/net48 && HOME="$home" MONO_IOMAP=all timeout 900 xvfb-run -a -n "$1" \
-    mono "$runner" Tests.dll -noshadow -noappdomain -class "$2" -xml "$out/$2.xml" > "$out/$2.log" 2>&1
-  echo "$2: exit $?"; grep -E '\[FAIL\]' "$out/$2.log"
+  local home rc
+  cd tests/bin/Release/net48 || return
+  # Mono 6.8 now and then aborts in its own runtime (a double free) and its crash reporter hangs:
+  # a class that leaves no result is run once more, in a fresh process.
+  for try in 1 2; do
+    home=$(mktemp -d); mkdir -p "$home/.fonts"
+    HOME="$home" MONO_IOMAP=all xvfb-run -a -n "$1" \
+      timeout -s KILL 300 mono "$runner" Tests.dll -noshadow -noappdomain -class "$2" -xml "$out/$2.xml" > "$out/$2.log" 2>&1
+    rc=$?; [ -s "$out/$2.xml" ] && break
+  done
+  echo "$2: exit $rc"; grep -E '\[FAIL\]' "$out/$2.log"
 }
 export -f run_class
 export runner out
