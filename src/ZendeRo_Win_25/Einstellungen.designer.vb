@@ -218,7 +218,7 @@ Partial Class Einstellungen
         Me.Hinweis.Margin = New System.Windows.Forms.Padding(0, 5, 20, 5)
         Me.Hinweis.Name = "Hinweis"
         Me.Hinweis.Size = New System.Drawing.Size(49, 32)
-        Me.Hinweis.Text = "Hinweis"
+        Me.Hinweis.Text = ""
         Me.Hinweis.TextAlign = System.Drawing.ContentAlignment.MiddleLeft
         '
         'SC1
@@ -274,7 +274,7 @@ Partial Class Einstellungen
         Me.tabInfo.Name = "tabInfo"
         Me.tabInfo.Size = New System.Drawing.Size(524, 392)
         Me.tabInfo.TabIndex = 5
-        Me.tabInfo.Text = "tabInfo"
+        Me.tabInfo.Text = "Info"
         Me.tabInfo.UseVisualStyleBackColor = True
         '
         'Panel1
@@ -308,7 +308,7 @@ Partial Class Einstellungen
         Me.InfoBeschreibung.ScrollBars = System.Windows.Forms.ScrollBars.Both
         Me.InfoBeschreibung.Size = New System.Drawing.Size(524, 179)
         Me.InfoBeschreibung.TabIndex = 35
-        Me.InfoBeschreibung.Text = "InfoBeschreibung"
+        Me.InfoBeschreibung.Text = "Einstellungen des Programms: Sprache und Tooltips, CAD-Menü, Textstil und Layerseiten, Abstände, Fensterverhalten und Update."
         '
         'Panel2
         '
@@ -379,7 +379,7 @@ Partial Class Einstellungen
         Me.VaDwgInfo.Name = "VaDwgInfo"
         Me.VaDwgInfo.Size = New System.Drawing.Size(508, 22)
         Me.VaDwgInfo.TabIndex = 47
-        Me.VaDwgInfo.Text = "VaDwgInfo"
+        Me.VaDwgInfo.Text = "Zeichnungsinformationen anzeigen"
         Me.VaDwgInfo.UseVisualStyleBackColor = False
         '
         'tabSprache
@@ -390,7 +390,7 @@ Partial Class Einstellungen
         Me.tabSprache.Name = "tabSprache"
         Me.tabSprache.Size = New System.Drawing.Size(524, 392)
         Me.tabSprache.TabIndex = 1
-        Me.tabSprache.Text = "tabSprache"
+        Me.tabSprache.Text = "Sprache"
         '
         'TabSprach
         '
@@ -413,13 +413,13 @@ Partial Class Einstellungen
         Me.Sprache_TT.Cursor = System.Windows.Forms.Cursors.Hand
         Me.Sprache_TT.FlatStyle = System.Windows.Forms.FlatStyle.Flat
         Me.Sprache_TT.Font = New System.Drawing.Font("Microsoft Sans Serif", 8.25!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
-        Me.Sprache_TT.Location = New System.Drawing.Point(8, 365)
+        Me.Sprache_TT.Location = New System.Drawing.Point(8, 335)
         Me.Sprache_TT.Name = "Sprache_TT"
         Me.Sprache_TT.Padding = New System.Windows.Forms.Padding(5, 0, 0, 0)
         Me.Sprache_TT.RightToLeft = System.Windows.Forms.RightToLeft.No
         Me.Sprache_TT.Size = New System.Drawing.Size(508, 22)
         Me.Sprache_TT.TabIndex = 60
-        Me.Sprache_TT.Text = "Sprache_TT"
+        Me.Sprache_TT.Text = "Tooltips anzeigen"
         Me.Sprache_TT.UseVisualStyleBackColor = False
         '
         'Sprache_D
@@ -475,7 +475,7 @@ Partial Class Einstellungen
         Me.tabCAD.Name = "tabCAD"
         Me.tabCAD.Size = New System.Drawing.Size(524, 392)
         Me.tabCAD.TabIndex = 0
-        Me.tabCAD.Text = "tabCAD"
+        Me.tabCAD.Text = "CAD"
         '
         'CAD_StandardEinstellungenSetzen
         '
@@ -486,12 +486,12 @@ Partial Class Einstellungen
         Me.CAD_StandardEinstellungenSetzen.FlatStyle = System.Windows.Forms.FlatStyle.Flat
         Me.CAD_StandardEinstellungenSetzen.Font = New System.Drawing.Font("Microsoft Sans Serif", 8.25!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
         Me.CAD_StandardEinstellungenSetzen.ForeColor = System.Drawing.SystemColors.ControlText
-        Me.CAD_StandardEinstellungenSetzen.Location = New System.Drawing.Point(9, 334)
+        Me.CAD_StandardEinstellungenSetzen.Location = New System.Drawing.Point(9, 300)
         Me.CAD_StandardEinstellungenSetzen.Name = "CAD_StandardEinstellungenSetzen"
         Me.CAD_StandardEinstellungenSetzen.RightToLeft = System.Windows.Forms.RightToLeft.No
         Me.CAD_StandardEinstellungenSetzen.Size = New System.Drawing.Size(507, 22)
         Me.CAD_StandardEinstellungenSetzen.TabIndex = 79
-        Me.CAD_StandardEinstellungenSetzen.Text = "CAD_StandardEinstellungenSetzen"
+        Me.CAD_StandardEinstellungenSetzen.Text = "Standardeinstellungen des CAD setzen"
         Me.CAD_StandardEinstellungenSetzen.UseVisualStyleBackColor = False
         '
         'CAD_EinstellungenMenüWerkzeug
@@ -509,7 +509,7 @@ Partial Class Einstellungen
         Me.CAD_EinstellungenMenüWerkzeug.RightToLeft = System.Windows.Forms.RightToLeft.No
         Me.CAD_EinstellungenMenüWerkzeug.Size = New System.Drawing.Size(182, 24)
         Me.CAD_EinstellungenMenüWerkzeug.TabIndex = 77
-        Me.CAD_EinstellungenMenüWerkzeug.Text = "CAD_EinstellungenMenüWerkzeug"
+        Me.CAD_EinstellungenMenüWerkzeug.Text = "Werkzeugkästen ein"
         Me.CAD_EinstellungenMenüWerkzeug.UseVisualStyleBackColor = False
         '
         'CAD_EinstellungenMenüEinlesen
@@ -526,7 +526,7 @@ Partial Class Einstellungen
         Me.CAD_EinstellungenMenüEinlesen.RightToLeft = System.Windows.Forms.RightToLeft.No
         Me.CAD_EinstellungenMenüEinlesen.Size = New System.Drawing.Size(309, 24)
         Me.CAD_EinstellungenMenüEinlesen.TabIndex = 76
-        Me.CAD_EinstellungenMenüEinlesen.Text = "CAD_EinstellungenMenü"
+        Me.CAD_EinstellungenMenüEinlesen.Text = "Menü neu einlesen"
         Me.CAD_EinstellungenMenüEinlesen.UseVisualStyleBackColor = False
         '
         'CAD_TS
@@ -543,7 +543,7 @@ Partial Class Einstellungen
         Me.CAD_TS.Size = New System.Drawing.Size(507, 52)
         Me.CAD_TS.TabIndex = 75
         Me.CAD_TS.TabStop = False
-        Me.CAD_TS.Text = "CAD_TS"
+        Me.CAD_TS.Text = "Textstil"
         '
         'CAD_TS_H
         '
@@ -580,7 +580,7 @@ Partial Class Einstellungen
         Me.CAD_TS_Font.Name = "CAD_TS_Font"
         Me.CAD_TS_Font.Size = New System.Drawing.Size(121, 21)
         Me.CAD_TS_Font.TabIndex = 64
-        Me.CAD_TS_Font.Text = "CAD_TS_Font"
+        Me.CAD_TS_Font.Text = "Schriftdatei"
         Me.CAD_TS_Font.TextAlign = System.Drawing.ContentAlignment.MiddleLeft
         '
         'CAD_TS_SH
@@ -591,7 +591,7 @@ Partial Class Einstellungen
         Me.CAD_TS_SH.Name = "CAD_TS_SH"
         Me.CAD_TS_SH.Size = New System.Drawing.Size(97, 21)
         Me.CAD_TS_SH.TabIndex = 65
-        Me.CAD_TS_SH.Text = "CAD_TS_SH"
+        Me.CAD_TS_SH.Text = "Schrifthöhe"
         Me.CAD_TS_SH.TextAlign = System.Drawing.ContentAlignment.MiddleLeft
         '
         'CAD_LS
@@ -618,7 +618,7 @@ Partial Class Einstellungen
         Me.CAD_LS.Size = New System.Drawing.Size(510, 121)
         Me.CAD_LS.TabIndex = 74
         Me.CAD_LS.TabStop = False
-        Me.CAD_LS.Text = "CAD_LS"
+        Me.CAD_LS.Text = "Layerseiten"
         '
         'CAD_LSN_SY_L
         '
@@ -641,7 +641,7 @@ Partial Class Einstellungen
         Me.CAD_LSN_SY_T.Name = "CAD_LSN_SY_T"
         Me.CAD_LSN_SY_T.Size = New System.Drawing.Size(218, 21)
         Me.CAD_LSN_SY_T.TabIndex = 75
-        Me.CAD_LSN_SY_T.Text = "CAD_LSN_SY_T"
+        Me.CAD_LSN_SY_T.Text = "Symbole"
         Me.CAD_LSN_SY_T.TextAlign = System.Drawing.ContentAlignment.MiddleLeft
         '
         'CAD_LSN_NZ_L
@@ -689,12 +689,12 @@ Partial Class Einstellungen
         Me.CAD_LSN_NZ_T.Name = "CAD_LSN_NZ_T"
         Me.CAD_LSN_NZ_T.Size = New System.Drawing.Size(218, 21)
         Me.CAD_LSN_NZ_T.TabIndex = 63
-        Me.CAD_LSN_NZ_T.Text = "CAD_LSN_NZ_T"
+        Me.CAD_LSN_NZ_T.Text = "Linien"
         Me.CAD_LSN_NZ_T.TextAlign = System.Drawing.ContentAlignment.MiddleLeft
         '
         'CAD_LSN_RS_L
         '
-        Me.CAD_LSN_RS_L.Anchor = CType((System.Windows.Forms.AnchorStyles.Top Or System.Windows.Forms.AnchorStyles.Right), System.Windows.Forms.AnchorStyles)
+        Me.CAD_LSN_RS_L.Anchor = CType((System.Windows.Forms.AnchorStyles.Top Or System.Windows.Forms.AnchorStyles.Left), System.Windows.Forms.AnchorStyles)
         Me.CAD_LSN_RS_L.Cursor = System.Windows.Forms.Cursors.Hand
         Me.CAD_LSN_RS_L.DropDownStyle = System.Windows.Forms.ComboBoxStyle.DropDownList
         Me.CAD_LSN_RS_L.Enabled = False
@@ -708,14 +708,14 @@ Partial Class Einstellungen
         '
         'CAD_LSN_RS_T
         '
-        Me.CAD_LSN_RS_T.Anchor = CType((System.Windows.Forms.AnchorStyles.Top Or System.Windows.Forms.AnchorStyles.Right), System.Windows.Forms.AnchorStyles)
+        Me.CAD_LSN_RS_T.Anchor = CType((System.Windows.Forms.AnchorStyles.Top Or System.Windows.Forms.AnchorStyles.Left), System.Windows.Forms.AnchorStyles)
         Me.CAD_LSN_RS_T.BackColor = System.Drawing.Color.FromArgb(CType(CType(230, Byte), Integer), CType(CType(230, Byte), Integer), CType(CType(230, Byte), Integer))
         Me.CAD_LSN_RS_T.Enabled = False
         Me.CAD_LSN_RS_T.Location = New System.Drawing.Point(267, 97)
         Me.CAD_LSN_RS_T.Name = "CAD_LSN_RS_T"
         Me.CAD_LSN_RS_T.Size = New System.Drawing.Size(220, 21)
         Me.CAD_LSN_RS_T.TabIndex = 73
-        Me.CAD_LSN_RS_T.Text = "CAD_LSN_RS_T"
+        Me.CAD_LSN_RS_T.Text = "Rahmen und Schriftfeld"
         Me.CAD_LSN_RS_T.TextAlign = System.Drawing.ContentAlignment.MiddleLeft
         '
         'CAD_LSN_ZE_T
@@ -727,12 +727,12 @@ Partial Class Einstellungen
         Me.CAD_LSN_ZE_T.Name = "CAD_LSN_ZE_T"
         Me.CAD_LSN_ZE_T.Size = New System.Drawing.Size(218, 21)
         Me.CAD_LSN_ZE_T.TabIndex = 65
-        Me.CAD_LSN_ZE_T.Text = "CAD_LSN_ZE_T"
+        Me.CAD_LSN_ZE_T.Text = "Zeichnen"
         Me.CAD_LSN_ZE_T.TextAlign = System.Drawing.ContentAlignment.MiddleLeft
         '
         'CAD_LSN_PN_L
         '
-        Me.CAD_LSN_PN_L.Anchor = CType((System.Windows.Forms.AnchorStyles.Top Or System.Windows.Forms.AnchorStyles.Right), System.Windows.Forms.AnchorStyles)
+        Me.CAD_LSN_PN_L.Anchor = CType((System.Windows.Forms.AnchorStyles.Top Or System.Windows.Forms.AnchorStyles.Left), System.Windows.Forms.AnchorStyles)
         Me.CAD_LSN_PN_L.Cursor = System.Windows.Forms.Cursors.Hand
         Me.CAD_LSN_PN_L.DropDownStyle = System.Windows.Forms.ComboBoxStyle.DropDownList
         Me.CAD_LSN_PN_L.FlatStyle = System.Windows.Forms.FlatStyle.Flat
@@ -745,13 +745,13 @@ Partial Class Einstellungen
         '
         'CAD_LSN_PN_T
         '
-        Me.CAD_LSN_PN_T.Anchor = CType((System.Windows.Forms.AnchorStyles.Top Or System.Windows.Forms.AnchorStyles.Right), System.Windows.Forms.AnchorStyles)
+        Me.CAD_LSN_PN_T.Anchor = CType((System.Windows.Forms.AnchorStyles.Top Or System.Windows.Forms.AnchorStyles.Left), System.Windows.Forms.AnchorStyles)
         Me.CAD_LSN_PN_T.BackColor = System.Drawing.Color.FromArgb(CType(CType(230, Byte), Integer), CType(CType(230, Byte), Integer), CType(CType(230, Byte), Integer))
         Me.CAD_LSN_PN_T.Location = New System.Drawing.Point(267, 73)
         Me.CAD_LSN_PN_T.Name = "CAD_LSN_PN_T"
         Me.CAD_LSN_PN_T.Size = New System.Drawing.Size(220, 21)
         Me.CAD_LSN_PN_T.TabIndex = 71
-        Me.CAD_LSN_PN_T.Text = "CAD_LSN_PN_T"
+        Me.CAD_LSN_PN_T.Text = "Positionsnummern"
         Me.CAD_LSN_PN_T.TextAlign = System.Drawing.ContentAlignment.MiddleLeft
         '
         'CAD_LSN_ME_T
@@ -763,12 +763,12 @@ Partial Class Einstellungen
         Me.CAD_LSN_ME_T.Name = "CAD_LSN_ME_T"
         Me.CAD_LSN_ME_T.Size = New System.Drawing.Size(218, 21)
         Me.CAD_LSN_ME_T.TabIndex = 67
-        Me.CAD_LSN_ME_T.Text = "CAD_LSN_ME_T"
+        Me.CAD_LSN_ME_T.Text = "Maschinenelemente"
         Me.CAD_LSN_ME_T.TextAlign = System.Drawing.ContentAlignment.MiddleLeft
         '
         'CAD_LSN_3E_L
         '
-        Me.CAD_LSN_3E_L.Anchor = CType((System.Windows.Forms.AnchorStyles.Top Or System.Windows.Forms.AnchorStyles.Right), System.Windows.Forms.AnchorStyles)
+        Me.CAD_LSN_3E_L.Anchor = CType((System.Windows.Forms.AnchorStyles.Top Or System.Windows.Forms.AnchorStyles.Left), System.Windows.Forms.AnchorStyles)
         Me.CAD_LSN_3E_L.Cursor = System.Windows.Forms.Cursors.Hand
         Me.CAD_LSN_3E_L.DropDownStyle = System.Windows.Forms.ComboBoxStyle.DropDownList
         Me.CAD_LSN_3E_L.FlatStyle = System.Windows.Forms.FlatStyle.Flat
@@ -781,13 +781,13 @@ Partial Class Einstellungen
         '
         'CAD_LSN_3E_T
         '
-        Me.CAD_LSN_3E_T.Anchor = CType((System.Windows.Forms.AnchorStyles.Top Or System.Windows.Forms.AnchorStyles.Right), System.Windows.Forms.AnchorStyles)
+        Me.CAD_LSN_3E_T.Anchor = CType((System.Windows.Forms.AnchorStyles.Top Or System.Windows.Forms.AnchorStyles.Left), System.Windows.Forms.AnchorStyles)
         Me.CAD_LSN_3E_T.BackColor = System.Drawing.Color.FromArgb(CType(CType(230, Byte), Integer), CType(CType(230, Byte), Integer), CType(CType(230, Byte), Integer))
         Me.CAD_LSN_3E_T.Location = New System.Drawing.Point(267, 48)
         Me.CAD_LSN_3E_T.Name = "CAD_LSN_3E_T"
         Me.CAD_LSN_3E_T.Size = New System.Drawing.Size(220, 21)
         Me.CAD_LSN_3E_T.TabIndex = 69
-        Me.CAD_LSN_3E_T.Text = "CAD_LSN_3E_T"
+        Me.CAD_LSN_3E_T.Text = "3D-Bearbeitung"
         Me.CAD_LSN_3E_T.TextAlign = System.Drawing.ContentAlignment.MiddleLeft
         '
         'CAD_Error_setzen
@@ -799,12 +799,12 @@ Partial Class Einstellungen
         Me.CAD_Error_setzen.FlatStyle = System.Windows.Forms.FlatStyle.Flat
         Me.CAD_Error_setzen.Font = New System.Drawing.Font("Microsoft Sans Serif", 8.25!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
         Me.CAD_Error_setzen.ForeColor = System.Drawing.SystemColors.ControlText
-        Me.CAD_Error_setzen.Location = New System.Drawing.Point(9, 366)
+        Me.CAD_Error_setzen.Location = New System.Drawing.Point(9, 330)
         Me.CAD_Error_setzen.Name = "CAD_Error_setzen"
         Me.CAD_Error_setzen.RightToLeft = System.Windows.Forms.RightToLeft.No
         Me.CAD_Error_setzen.Size = New System.Drawing.Size(507, 22)
         Me.CAD_Error_setzen.TabIndex = 61
-        Me.CAD_Error_setzen.Text = "CAD_Error_setzen"
+        Me.CAD_Error_setzen.Text = "Fehlermeldungen des CAD einstellen"
         Me.CAD_Error_setzen.UseVisualStyleBackColor = False
         '
         'tabVariabeln
@@ -815,7 +815,7 @@ Partial Class Einstellungen
         Me.tabVariabeln.Name = "tabVariabeln"
         Me.tabVariabeln.Size = New System.Drawing.Size(524, 392)
         Me.tabVariabeln.TabIndex = 2
-        Me.tabVariabeln.Text = "tabVariabeln"
+        Me.tabVariabeln.Text = "Variablen"
         '
         'tabVar
         '
@@ -844,11 +844,11 @@ Partial Class Einstellungen
         Me.VaRegZurück.FlatStyle = System.Windows.Forms.FlatStyle.Flat
         Me.VaRegZurück.Font = New System.Drawing.Font("Microsoft Sans Serif", 8.25!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
         Me.VaRegZurück.ImageAlign = System.Drawing.ContentAlignment.MiddleLeft
-        Me.VaRegZurück.Location = New System.Drawing.Point(8, 365)
+        Me.VaRegZurück.Location = New System.Drawing.Point(8, 335)
         Me.VaRegZurück.Name = "VaRegZurück"
         Me.VaRegZurück.Size = New System.Drawing.Size(508, 22)
         Me.VaRegZurück.TabIndex = 151
-        Me.VaRegZurück.Text = "VaRegZurück"
+        Me.VaRegZurück.Text = "Alle Einstellungen zurücksetzen"
         Me.VaRegZurück.UseVisualStyleBackColor = False
         '
         'VaMlÜs
@@ -875,7 +875,7 @@ Partial Class Einstellungen
         Me.VaMlÜsT.RightToLeft = System.Windows.Forms.RightToLeft.No
         Me.VaMlÜsT.Size = New System.Drawing.Size(514, 20)
         Me.VaMlÜsT.TabIndex = 10
-        Me.VaMlÜsT.Text = "VaMlÜsT"
+        Me.VaMlÜsT.Text = "Überstand der Mittellinien"
         '
         'VaAbBemBem
         '
@@ -901,7 +901,7 @@ Partial Class Einstellungen
         Me.VaAbBemBemT.RightToLeft = System.Windows.Forms.RightToLeft.No
         Me.VaAbBemBemT.Size = New System.Drawing.Size(514, 20)
         Me.VaAbBemBemT.TabIndex = 12
-        Me.VaAbBemBemT.Text = "VaAbBemBemT"
+        Me.VaAbBemBemT.Text = "Abstand Maßlinie - Maßlinie"
         '
         'VaAbVollBem
         '
@@ -927,7 +927,7 @@ Partial Class Einstellungen
         Me.VaAbVollBemT.RightToLeft = System.Windows.Forms.RightToLeft.No
         Me.VaAbVollBemT.Size = New System.Drawing.Size(514, 20)
         Me.VaAbVollBemT.TabIndex = 11
-        Me.VaAbVollBemT.Text = "VaAbVollBemT"
+        Me.VaAbVollBemT.Text = "Abstand Körperkante - Maßlinie"
         '
         'tabFenster
         '
@@ -937,7 +937,7 @@ Partial Class Einstellungen
         Me.tabFenster.Name = "tabFenster"
         Me.tabFenster.Size = New System.Drawing.Size(524, 392)
         Me.tabFenster.TabIndex = 3
-        Me.tabFenster.Text = "tabFenster"
+        Me.tabFenster.Text = "Fenster"
         '
         'tabFen
         '
@@ -969,7 +969,7 @@ Partial Class Einstellungen
         Me.FensterVorgabe_2.Size = New System.Drawing.Size(506, 18)
         Me.FensterVorgabe_2.TabIndex = 59
         Me.FensterVorgabe_2.Tag = "2"
-        Me.FensterVorgabe_2.Text = "FensterVorgabe_2"
+        Me.FensterVorgabe_2.Text = "Mitte des zweiten Monitors, magnetisch"
         Me.FensterVorgabe_2.TextImageRelation = System.Windows.Forms.TextImageRelation.ImageBeforeText
         Me.FensterVorgabe_2.UseMnemonic = False
         Me.FensterVorgabe_2.UseVisualStyleBackColor = False
@@ -988,7 +988,7 @@ Partial Class Einstellungen
         Me.FensterVorgabe_1.Size = New System.Drawing.Size(506, 18)
         Me.FensterVorgabe_1.TabIndex = 58
         Me.FensterVorgabe_1.Tag = "1"
-        Me.FensterVorgabe_1.Text = "FensterVorgabe_1"
+        Me.FensterVorgabe_1.Text = "Mitte des ersten Monitors, immer im Vordergrund"
         Me.FensterVorgabe_1.TextImageRelation = System.Windows.Forms.TextImageRelation.ImageBeforeText
         Me.FensterVorgabe_1.UseMnemonic = False
         Me.FensterVorgabe_1.UseVisualStyleBackColor = False
@@ -1009,7 +1009,7 @@ Partial Class Einstellungen
         Me.FensterVorgabe_0.TabIndex = 57
         Me.FensterVorgabe_0.TabStop = True
         Me.FensterVorgabe_0.Tag = "0"
-        Me.FensterVorgabe_0.Text = "FensterVorgabe_0"
+        Me.FensterVorgabe_0.Text = "Eigene Einstellung"
         Me.FensterVorgabe_0.TextImageRelation = System.Windows.Forms.TextImageRelation.ImageBeforeText
         Me.FensterVorgabe_0.UseMnemonic = False
         Me.FensterVorgabe_0.UseVisualStyleBackColor = False
@@ -1026,7 +1026,7 @@ Partial Class Einstellungen
         Me.FensterMagnet.RightToLeft = System.Windows.Forms.RightToLeft.No
         Me.FensterMagnet.Size = New System.Drawing.Size(447, 20)
         Me.FensterMagnet.TabIndex = 42
-        Me.FensterMagnet.Text = "FensterMagnet"
+        Me.FensterMagnet.Text = "Fenster magnetisch"
         Me.FensterMagnet.UseVisualStyleBackColor = False
         '
         'Panel6
@@ -1250,7 +1250,7 @@ Partial Class Einstellungen
         Me.FensterIO.RightToLeft = System.Windows.Forms.RightToLeft.No
         Me.FensterIO.Size = New System.Drawing.Size(445, 20)
         Me.FensterIO.TabIndex = 9
-        Me.FensterIO.Text = "FensterIO"
+        Me.FensterIO.Text = "Fenster immer im Vordergrund"
         Me.FensterIO.UseVisualStyleBackColor = False
         '
         'tabUpdate
@@ -1267,7 +1267,7 @@ Partial Class Einstellungen
         Me.tabUpdate.Padding = New System.Windows.Forms.Padding(3)
         Me.tabUpdate.Size = New System.Drawing.Size(524, 392)
         Me.tabUpdate.TabIndex = 6
-        Me.tabUpdate.Text = "tabUpdate"
+        Me.tabUpdate.Text = "Update"
         '
         'UpdatePrüfenEinmal
         '
@@ -1277,11 +1277,11 @@ Partial Class Einstellungen
         Me.UpdatePrüfenEinmal.Cursor = System.Windows.Forms.Cursors.Hand
         Me.UpdatePrüfenEinmal.FlatStyle = System.Windows.Forms.FlatStyle.Flat
         Me.UpdatePrüfenEinmal.Font = New System.Drawing.Font("Microsoft Sans Serif", 8.25!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
-        Me.UpdatePrüfenEinmal.Location = New System.Drawing.Point(95, 365)
+        Me.UpdatePrüfenEinmal.Location = New System.Drawing.Point(95, 335)
         Me.UpdatePrüfenEinmal.Name = "UpdatePrüfenEinmal"
         Me.UpdatePrüfenEinmal.Size = New System.Drawing.Size(334, 22)
         Me.UpdatePrüfenEinmal.TabIndex = 152
-        Me.UpdatePrüfenEinmal.Text = "UpdatePrüfenEinmal"
+        Me.UpdatePrüfenEinmal.Text = "Jetzt nach Updates suchen"
         Me.UpdatePrüfenEinmal.UseVisualStyleBackColor = False
         '
         'UpdateBeschreibung
@@ -1302,9 +1302,9 @@ Partial Class Einstellungen
         Me.UpdateBeschreibung.ReadOnly = True
         Me.UpdateBeschreibung.RightToLeft = System.Windows.Forms.RightToLeft.No
         Me.UpdateBeschreibung.ScrollBars = System.Windows.Forms.ScrollBars.Both
-        Me.UpdateBeschreibung.Size = New System.Drawing.Size(508, 300)
+        Me.UpdateBeschreibung.Size = New System.Drawing.Size(508, 270)
         Me.UpdateBeschreibung.TabIndex = 36
-        Me.UpdateBeschreibung.Text = "UpdateBeschreibung"
+        Me.UpdateBeschreibung.Text = ""
         Me.UpdateBeschreibung.TextAlign = System.Windows.Forms.HorizontalAlignment.Center
         Me.UpdateBeschreibung.WordWrap = False
         '
@@ -1343,7 +1343,7 @@ Partial Class Einstellungen
         Me.UpdateVVT.Name = "UpdateVVT"
         Me.UpdateVVT.Size = New System.Drawing.Size(508, 20)
         Me.UpdateVVT.TabIndex = 40
-        Me.UpdateVVT.Text = "UpdateVVT"
+        Me.UpdateVVT.Text = "Verfügbare Version"
         Me.UpdateVVT.TextAlign = System.Drawing.ContentAlignment.MiddleLeft
         '
         'UpdateIVT
@@ -1357,7 +1357,7 @@ Partial Class Einstellungen
         Me.UpdateIVT.Name = "UpdateIVT"
         Me.UpdateIVT.Size = New System.Drawing.Size(508, 20)
         Me.UpdateIVT.TabIndex = 39
-        Me.UpdateIVT.Text = "UpdateIVT"
+        Me.UpdateIVT.Text = "Installierte Version"
         Me.UpdateIVT.TextAlign = System.Drawing.ContentAlignment.MiddleLeft
         '
         'Panel4

@@ -374,7 +374,7 @@ Partial Class ProjektVerwaltung
         Me.L0_Ts_Liste.Margin = New System.Windows.Forms.Padding(0, 2, 0, 5)
         Me.L0_Ts_Liste.Name = "L0_Ts_Liste"
         Me.L0_Ts_Liste.Size = New System.Drawing.Size(83, 21)
-        Me.L0_Ts_Liste.Text = "L0_Ts_Liste"
+        Me.L0_Ts_Liste.Text = "Projekte"
         Me.L0_Ts_Liste.TextAlign = System.Drawing.ContentAlignment.MiddleLeft
         Me.L0_Ts_Liste.TextImageRelation = System.Windows.Forms.TextImageRelation.TextAboveImage
         '
@@ -433,7 +433,7 @@ Partial Class ProjektVerwaltung
         Me.L1_S.DefaultCellStyle = DataGridViewCellStyle94
         Me.L1_S.FillWeight = 22.0!
         Me.L1_S.Frozen = True
-        Me.L1_S.HeaderText = "L1_S"
+        Me.L1_S.HeaderText = ""
         Me.L1_S.Image = CType(resources.GetObject("L1_S.Image"), System.Drawing.Image)
         Me.L1_S.MinimumWidth = 25
         Me.L1_S.Name = "L1_S"
@@ -443,91 +443,91 @@ Partial Class ProjektVerwaltung
         '
         'L1_Index
         '
-        Me.L1_Index.HeaderText = "L1_Index"
+        Me.L1_Index.HeaderText = "Index"
         Me.L1_Index.Name = "L1_Index"
         Me.L1_Index.ReadOnly = True
         Me.L1_Index.Visible = False
         '
         'L1_DateiNamen
         '
-        Me.L1_DateiNamen.HeaderText = "L1_DateiNamen"
+        Me.L1_DateiNamen.HeaderText = "Dateiname"
         Me.L1_DateiNamen.Name = "L1_DateiNamen"
         Me.L1_DateiNamen.ReadOnly = True
         Me.L1_DateiNamen.Width = 109
         '
         'L1_CadBezeichnung1
         '
-        Me.L1_CadBezeichnung1.HeaderText = "L1_CadBezeichnung1"
+        Me.L1_CadBezeichnung1.HeaderText = "Bezeichnung 1"
         Me.L1_CadBezeichnung1.Name = "L1_CadBezeichnung1"
         Me.L1_CadBezeichnung1.ReadOnly = True
         Me.L1_CadBezeichnung1.Width = 137
         '
         'L1_CadBezeichnung2
         '
-        Me.L1_CadBezeichnung2.HeaderText = "L1_CadBezeichnung2"
+        Me.L1_CadBezeichnung2.HeaderText = "Bezeichnung 2"
         Me.L1_CadBezeichnung2.Name = "L1_CadBezeichnung2"
         Me.L1_CadBezeichnung2.ReadOnly = True
         Me.L1_CadBezeichnung2.Width = 137
         '
         'L1_CadZeichnungsNamen
         '
-        Me.L1_CadZeichnungsNamen.HeaderText = "L1_CadZeichnungsNamen"
+        Me.L1_CadZeichnungsNamen.HeaderText = "Zeichnungsname"
         Me.L1_CadZeichnungsNamen.Name = "L1_CadZeichnungsNamen"
         Me.L1_CadZeichnungsNamen.ReadOnly = True
         Me.L1_CadZeichnungsNamen.Width = 159
         '
         'L1_CadErstellerNamen
         '
-        Me.L1_CadErstellerNamen.HeaderText = "L1_CadErstellerNamen"
+        Me.L1_CadErstellerNamen.HeaderText = "Ersteller"
         Me.L1_CadErstellerNamen.Name = "L1_CadErstellerNamen"
         Me.L1_CadErstellerNamen.ReadOnly = True
         Me.L1_CadErstellerNamen.Width = 140
         '
         'L1_CadErstellDatum
         '
-        Me.L1_CadErstellDatum.HeaderText = "L1_CadErstellDatum"
+        Me.L1_CadErstellDatum.HeaderText = "Erstellt am"
         Me.L1_CadErstellDatum.Name = "L1_CadErstellDatum"
         Me.L1_CadErstellDatum.ReadOnly = True
         Me.L1_CadErstellDatum.Width = 128
         '
         'L1_CadWaermebehandlung
         '
-        Me.L1_CadWaermebehandlung.HeaderText = "L1_CadWaermebehandlung"
+        Me.L1_CadWaermebehandlung.HeaderText = "Wärmebehandlung"
         Me.L1_CadWaermebehandlung.Name = "L1_CadWaermebehandlung"
         Me.L1_CadWaermebehandlung.ReadOnly = True
         Me.L1_CadWaermebehandlung.Width = 165
         '
         'L1_CadOberflaeche
         '
-        Me.L1_CadOberflaeche.HeaderText = "L1_CadOberflaeche"
+        Me.L1_CadOberflaeche.HeaderText = "Oberfläche"
         Me.L1_CadOberflaeche.Name = "L1_CadOberflaeche"
         Me.L1_CadOberflaeche.ReadOnly = True
         Me.L1_CadOberflaeche.Width = 127
         '
         'L1_CadMassstab
         '
-        Me.L1_CadMassstab.HeaderText = "L1_CadMassstab"
+        Me.L1_CadMassstab.HeaderText = "Maßstab"
         Me.L1_CadMassstab.Name = "L1_CadMassstab"
         Me.L1_CadMassstab.ReadOnly = True
         Me.L1_CadMassstab.Width = 114
         '
         'L1_CadWerkstoff
         '
-        Me.L1_CadWerkstoff.HeaderText = "L1_CadWerkstoff"
+        Me.L1_CadWerkstoff.HeaderText = "Werkstoff"
         Me.L1_CadWerkstoff.Name = "L1_CadWerkstoff"
         Me.L1_CadWerkstoff.ReadOnly = True
         Me.L1_CadWerkstoff.Width = 115
         '
         'L1_CadGewicht
         '
-        Me.L1_CadGewicht.HeaderText = "L1_CadGewicht"
+        Me.L1_CadGewicht.HeaderText = "Gewicht"
         Me.L1_CadGewicht.Name = "L1_CadGewicht"
         Me.L1_CadGewicht.ReadOnly = True
         Me.L1_CadGewicht.Width = 108
         '
         'L1_Bemerkung
         '
-        Me.L1_Bemerkung.HeaderText = "L1_Bemerkung"
+        Me.L1_Bemerkung.HeaderText = "Bemerkung"
         Me.L1_Bemerkung.Name = "L1_Bemerkung"
         Me.L1_Bemerkung.ReadOnly = True
         Me.L1_Bemerkung.Width = 104
@@ -732,7 +732,7 @@ Partial Class ProjektVerwaltung
         '
         Me.L1_CMS_NurAktiveAnzeigen.Name = "L1_CMS_NurAktiveAnzeigen"
         Me.L1_CMS_NurAktiveAnzeigen.Size = New System.Drawing.Size(223, 22)
-        Me.L1_CMS_NurAktiveAnzeigen.Text = "L1_CMS_NurAktiveAnzeigen"
+        Me.L1_CMS_NurAktiveAnzeigen.Text = "Nur aktive Zeichnungen anzeigen"
         '
         'SC1
         '
@@ -776,7 +776,7 @@ Partial Class ProjektVerwaltung
         Me.OP_AlleSpaltenEin.Name = "OP_AlleSpaltenEin"
         Me.OP_AlleSpaltenEin.Size = New System.Drawing.Size(338, 23)
         Me.OP_AlleSpaltenEin.TabIndex = 131
-        Me.OP_AlleSpaltenEin.Text = "OP_AlleSpaltenEin"
+        Me.OP_AlleSpaltenEin.Text = "Alle Spalten einblenden"
         '
         'OP_Einstellungen
         '
@@ -788,7 +788,7 @@ Partial Class ProjektVerwaltung
         Me.OP_Einstellungen.Name = "OP_Einstellungen"
         Me.OP_Einstellungen.Size = New System.Drawing.Size(338, 23)
         Me.OP_Einstellungen.TabIndex = 130
-        Me.OP_Einstellungen.Text = "OP_Einstellungen"
+        Me.OP_Einstellungen.Text = "Einstellungen"
         '
         'OP_ProjektPfadÖffnen
         '
@@ -802,7 +802,7 @@ Partial Class ProjektVerwaltung
         Me.OP_ProjektPfadÖffnen.Name = "OP_ProjektPfadÖffnen"
         Me.OP_ProjektPfadÖffnen.Size = New System.Drawing.Size(338, 30)
         Me.OP_ProjektPfadÖffnen.TabIndex = 129
-        Me.OP_ProjektPfadÖffnen.Text = "OP_ProjektPfadÖffnen"
+        Me.OP_ProjektPfadÖffnen.Text = "Projektverzeichnis öffnen"
         '
         'XDWGFADECTL
         '
@@ -857,7 +857,7 @@ Partial Class ProjektVerwaltung
         Me.OP_DatenBankNeu.Name = "OP_DatenBankNeu"
         Me.OP_DatenBankNeu.Size = New System.Drawing.Size(338, 23)
         Me.OP_DatenBankNeu.TabIndex = 111
-        Me.OP_DatenBankNeu.Text = "OP_DatenBankNeu"
+        Me.OP_DatenBankNeu.Text = "Datenbank neu schreiben"
         '
         'OP_Programm_3dDruckerV
         '
@@ -886,7 +886,7 @@ Partial Class ProjektVerwaltung
         Me.OP_BildEin.Size = New System.Drawing.Size(338, 20)
         Me.OP_BildEin.TabIndex = 100
         Me.OP_BildEin.TabStop = False
-        Me.OP_BildEin.Text = "OP_BildEin"
+        Me.OP_BildEin.Text = "Vorschaubild anzeigen"
         Me.OP_BildEin.UseVisualStyleBackColor = False
         '
         'Label1
@@ -908,7 +908,7 @@ Partial Class ProjektVerwaltung
         Me.OP_Programm_3dDruckerT.Padding = New System.Windows.Forms.Padding(5, 0, 0, 0)
         Me.OP_Programm_3dDruckerT.Size = New System.Drawing.Size(338, 20)
         Me.OP_Programm_3dDruckerT.TabIndex = 107
-        Me.OP_Programm_3dDruckerT.Text = "OP_Programm_3dDruckerT"
+        Me.OP_Programm_3dDruckerT.Text = "Programm für den 3D-Drucker"
         Me.OP_Programm_3dDruckerT.TextAlign = System.Drawing.ContentAlignment.MiddleLeft
         '
         'OP_VerzeichnissEin
@@ -926,7 +926,7 @@ Partial Class ProjektVerwaltung
         Me.OP_VerzeichnissEin.Size = New System.Drawing.Size(338, 20)
         Me.OP_VerzeichnissEin.TabIndex = 101
         Me.OP_VerzeichnissEin.TabStop = False
-        Me.OP_VerzeichnissEin.Text = "OP_VerzeichnissEin"
+        Me.OP_VerzeichnissEin.Text = "Verzeichnisse anzeigen"
         Me.OP_VerzeichnissEin.UseVisualStyleBackColor = False
         '
         'TT
@@ -966,7 +966,7 @@ Partial Class ProjektVerwaltung
         Me.mnuTsFehler.Margin = New System.Windows.Forms.Padding(0, 5, 0, 5)
         Me.mnuTsFehler.Name = "mnuTsFehler"
         Me.mnuTsFehler.Size = New System.Drawing.Size(80, 28)
-        Me.mnuTsFehler.Text = "mnuTsFehler"
+        Me.mnuTsFehler.Text = ""
         '
         'mnuTsAus
         '
@@ -1036,7 +1036,7 @@ Partial Class ProjektVerwaltung
         Me.DataGridViewImageColumn1.DefaultCellStyle = DataGridViewCellStyle95
         Me.DataGridViewImageColumn1.FillWeight = 22.0!
         Me.DataGridViewImageColumn1.Frozen = True
-        Me.DataGridViewImageColumn1.HeaderText = "L1_S"
+        Me.DataGridViewImageColumn1.HeaderText = ""
         Me.DataGridViewImageColumn1.Image = CType(resources.GetObject("DataGridViewImageColumn1.Image"), System.Drawing.Image)
         Me.DataGridViewImageColumn1.MinimumWidth = 25
         Me.DataGridViewImageColumn1.Name = "DataGridViewImageColumn1"
