@@ -298,7 +298,7 @@ Partial Friend Class Federn
         Me.D_Dm.Name = "D_Dm"
         Me.D_Dm.Size = New System.Drawing.Size(130, 18)
         Me.D_Dm.TabIndex = 2
-        Me.D_Dm.TextAlign = System.Windows.Forms.HorizontalAlignment.Right
+        Me.D_Dm.TextAlign = System.Windows.Forms.HorizontalAlignment.Left
         '
         'D_md
         '
@@ -335,7 +335,7 @@ Partial Friend Class Federn
         Me.D_Lg.Name = "D_Lg"
         Me.D_Lg.Size = New System.Drawing.Size(130, 18)
         Me.D_Lg.TabIndex = 3
-        Me.D_Lg.TextAlign = System.Windows.Forms.HorizontalAlignment.Right
+        Me.D_Lg.TextAlign = System.Windows.Forms.HorizontalAlignment.Left
         '
         'D_mL
         '
@@ -372,7 +372,7 @@ Partial Friend Class Federn
         Me.D_n.Name = "D_n"
         Me.D_n.Size = New System.Drawing.Size(130, 18)
         Me.D_n.TabIndex = 4
-        Me.D_n.TextAlign = System.Windows.Forms.HorizontalAlignment.Right
+        Me.D_n.TextAlign = System.Windows.Forms.HorizontalAlignment.Left
         '
         'Label2
         '
@@ -416,7 +416,7 @@ Partial Friend Class Federn
         Me.Z_Dm.Name = "Z_Dm"
         Me.Z_Dm.Size = New System.Drawing.Size(130, 18)
         Me.Z_Dm.TabIndex = 2
-        Me.Z_Dm.TextAlign = System.Windows.Forms.HorizontalAlignment.Right
+        Me.Z_Dm.TextAlign = System.Windows.Forms.HorizontalAlignment.Left
         '
         'Z_md
         '
@@ -453,7 +453,7 @@ Partial Friend Class Federn
         Me.Z_Lg.Name = "Z_Lg"
         Me.Z_Lg.Size = New System.Drawing.Size(130, 18)
         Me.Z_Lg.TabIndex = 3
-        Me.Z_Lg.TextAlign = System.Windows.Forms.HorizontalAlignment.Right
+        Me.Z_Lg.TextAlign = System.Windows.Forms.HorizontalAlignment.Left
         '
         'Z_mL
         '
@@ -490,7 +490,7 @@ Partial Friend Class Federn
         Me.Z_n.Name = "Z_n"
         Me.Z_n.Size = New System.Drawing.Size(130, 18)
         Me.Z_n.TabIndex = 4
-        Me.Z_n.TextAlign = System.Windows.Forms.HorizontalAlignment.Right
+        Me.Z_n.TextAlign = System.Windows.Forms.HorizontalAlignment.Left
         '
         'Z_G0
         '

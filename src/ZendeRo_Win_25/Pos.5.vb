@@ -33,6 +33,7 @@ Partial Public Class Pos
             TT.Active = False
         End If
         mnuTS.Cursor = Cursors.Hand
+        SC = Fu.MassStab(mnuTMassStab)
 
         PosPlusAutomatisch.Checked = CBool(Reg.Lesen(Key, "PosAuto"))
         Try

@@ -214,7 +214,7 @@ Partial Class Wälzlager
         Me.RiKuAusf_0.Size = New System.Drawing.Size(58, 17)
         Me.RiKuAusf_0.TabIndex = 35
         Me.RiKuAusf_0.TabStop = True
-        Me.RiKuAusf_0.Text = "without"
+        Me.RiKuAusf_0.Text = "ohne"
         Me.RiKuAusf_0.UseVisualStyleBackColor = False
         '
         'RiKuAusf_1
@@ -291,7 +291,7 @@ Partial Class Wälzlager
         Me.Text_1.RightToLeft = System.Windows.Forms.RightToLeft.No
         Me.Text_1.Size = New System.Drawing.Size(376, 17)
         Me.Text_1.TabIndex = 40
-        Me.Text_1.Text = "Text_1"
+        Me.Text_1.Text = "Ausführung"
         Me.Text_1.TextAlign = System.Drawing.ContentAlignment.MiddleLeft
         '
         'PanelEingabe
@@ -323,7 +323,7 @@ Partial Class Wälzlager
         Me.LS.Name = "LS"
         Me.LS.Size = New System.Drawing.Size(69, 16)
         Me.LS.TabIndex = 60
-        Me.LS.TextAlign = System.Windows.Forms.HorizontalAlignment.Right
+        Me.LS.TextAlign = System.Windows.Forms.HorizontalAlignment.Left
         '
         'mLS
         '
@@ -340,7 +340,7 @@ Partial Class Wälzlager
         Me.mLS.Size = New System.Drawing.Size(304, 17)
         Me.mLS.TabIndex = 2
         Me.mLS.TabStop = False
-        Me.mLS.Text = "mLS"
+        Me.mLS.Text = "mit Lagerspiel"
         Me.mLS.UseVisualStyleBackColor = False
         '
         'mM
