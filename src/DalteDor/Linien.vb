@@ -969,7 +969,7 @@ Friend Class Linien
                                 Try
                                     ' If GetPoint returns Nothing, reading TP(0) throws, and the
                                     ' catch sets LISP_ABBRUCH, which ends the repeat loop.
-                                    TP = CAD.GetPoint(Nothing, Sp.Lin(25) + "(" + Sp.Lin(15) + "  " + Sch1.Text + " - " + Sch2.Text + ")")
+                                    TP = CAD.GetPoint(Nothing, Sp.Lin(25) + " (" + Sp.Lin(15) + "  " + Sch1.Text + " - " + Sch2.Text + ")")
                                     Ti(0, 0) = TP(0)
                                     Ti(0, 1) = TP(1)
                                     Ti(0, 2) = TP(2)
