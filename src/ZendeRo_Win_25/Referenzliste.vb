@@ -72,6 +72,8 @@ Public Class Referenzliste
         For N As Short = 1 To 5
             ProListeTeile.Columns("ProNorm" & N).HeaderText = Sp.Ref(N)
         Next
+        ' ProNorm0 names the norm a part is listed under.
+        ProListeTeile.Columns("ProNorm0").HeaderText = Sp.Sch(5)
         Listen.ProgrammRefListeLesen(ProListeTeile)
         Listen.KundenRefListeLesen(KuListeTeile)
         If Reg.Lesen("O_EI", "mTT") Then mnuTsOnlBib.ToolTipText = Sp.OB(0)

@@ -67,6 +67,14 @@ Partial Public Class Übersicht
             Next
         Next
         If Art <> 2 Then mnu3_Separator.Visible = False
+        If Tipps Then
+            mnuTsAus.ToolTipText = Sp.A(29)
+            mnuTsHilf.ToolTipText = Sp.A(28)
+            mnuTsMin.ToolTipText = Sp.A(27)
+            mnuTsFix.ToolTipText = Sp.A(26)
+            mnuTsErw.ToolTipText = Sp.A(25)
+            mnuStVideo.ToolTipText = Sp.A(12)
+        End If
 
         Stamm.Expand()
         L.EndUpdate()
