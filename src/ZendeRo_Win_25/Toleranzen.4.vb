@@ -63,6 +63,7 @@ Partial Class Toleranzen
         For Each Knopf As ToolStripItem In WahlC.Items
             If TypeOf Knopf Is ToolStripButton Then CType(Knopf, ToolStripButton).Checked = (Knopf.Name = "WahlC" & CStr(Reg.Lesen(Key, "Farbe")))
         Next
+        Fu.MassStab(mnuTMassStab)
 
         mnuTsErw.Checked = CBool(Reg.Lesen(Key, "TsErw"))
         mnuTsFix.Checked = CBool(Reg.Lesen(Key, "TsFix"))

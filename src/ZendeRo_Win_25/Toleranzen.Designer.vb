@@ -218,7 +218,7 @@ Partial Class Toleranzen
         Me.WahlC8.Margin = New System.Windows.Forms.Padding(5)
         Me.WahlC8.Name = "WahlC8"
         Me.WahlC8.Size = New System.Drawing.Size(23, 20)
-        Me.WahlC8.Text = "WahlC8"
+        Me.WahlC8.Text = ""
         '
         'mnuFarbeEingabe
         '
@@ -239,7 +239,7 @@ Partial Class Toleranzen
         Me.ToleranzFarbeT.RightToLeft = System.Windows.Forms.RightToLeft.No
         Me.ToleranzFarbeT.Size = New System.Drawing.Size(344, 98)
         Me.ToleranzFarbeT.TabIndex = 43
-        Me.ToleranzFarbeT.Text = "ToleranzFarbeT"
+        Me.ToleranzFarbeT.Text = "Farbe der Toleranz"
         '
         'L3
         '
@@ -271,7 +271,7 @@ Partial Class Toleranzen
         DataGridViewCellStyle6.NullValue = "-"
         Me.SP1.DefaultCellStyle = DataGridViewCellStyle6
         Me.SP1.Frozen = True
-        Me.SP1.HeaderText = "SP1"
+        Me.SP1.HeaderText = "Maß"
         Me.SP1.Name = "SP1"
         Me.SP1.Width = 55
         '
@@ -464,7 +464,7 @@ Partial Class Toleranzen
         Me.ListenTextNachkommaStellenT.RightToLeft = System.Windows.Forms.RightToLeft.No
         Me.ListenTextNachkommaStellenT.Size = New System.Drawing.Size(338, 22)
         Me.ListenTextNachkommaStellenT.TabIndex = 54
-        Me.ListenTextNachkommaStellenT.Text = "ListenTextNachkommaStellenT"
+        Me.ListenTextNachkommaStellenT.Text = "Nachkommastellen der Liste"
         Me.ListenTextNachkommaStellenT.TextAlign = System.Drawing.ContentAlignment.MiddleLeft
         '
         'SHW_100
@@ -575,7 +575,7 @@ Partial Class Toleranzen
         Me.LW2.Padding = New System.Windows.Forms.Padding(5, 0, 0, 0)
         Me.LW2.Size = New System.Drawing.Size(324, 22)
         Me.LW2.TabIndex = 47
-        Me.LW2.Text = "LW2"
+        Me.LW2.Text = "Höchst- und Mindestmaß"
         Me.LW2.UseVisualStyleBackColor = False
         '
         'LW1
@@ -591,7 +591,7 @@ Partial Class Toleranzen
         Me.LW1.Padding = New System.Windows.Forms.Padding(5, 0, 0, 0)
         Me.LW1.Size = New System.Drawing.Size(324, 22)
         Me.LW1.TabIndex = 46
-        Me.LW1.Text = "LW1"
+        Me.LW1.Text = "Oberes und unteres Abmaß"
         Me.LW1.UseVisualStyleBackColor = False
         '
         'ListenArtT
@@ -606,7 +606,7 @@ Partial Class Toleranzen
         Me.ListenArtT.RightToLeft = System.Windows.Forms.RightToLeft.No
         Me.ListenArtT.Size = New System.Drawing.Size(338, 22)
         Me.ListenArtT.TabIndex = 45
-        Me.ListenArtT.Text = "ListenArtT"
+        Me.ListenArtT.Text = "Art der Liste"
         Me.ListenArtT.TextAlign = System.Drawing.ContentAlignment.MiddleLeft
         '
         'ListenTextHöheT
@@ -621,7 +621,7 @@ Partial Class Toleranzen
         Me.ListenTextHöheT.RightToLeft = System.Windows.Forms.RightToLeft.No
         Me.ListenTextHöheT.Size = New System.Drawing.Size(338, 22)
         Me.ListenTextHöheT.TabIndex = 51
-        Me.ListenTextHöheT.Text = "ListenTextHöheT"
+        Me.ListenTextHöheT.Text = "Texthöhe der Liste"
         Me.ListenTextHöheT.TextAlign = System.Drawing.ContentAlignment.MiddleLeft
         '
         'mnuTS
@@ -811,7 +811,7 @@ Partial Class Toleranzen
         Me.nurIso.Size = New System.Drawing.Size(288, 22)
         Me.nurIso.TabIndex = 60
         Me.nurIso.TabStop = False
-        Me.nurIso.Text = "nurIso"
+        Me.nurIso.Text = "Nur ISO-Toleranzen"
         Me.nurIso.UseVisualStyleBackColor = False
         '
         'Wahl
