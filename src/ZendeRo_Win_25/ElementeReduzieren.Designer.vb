@@ -284,7 +284,7 @@ Partial Class ElementeReduzieren
         Me.SolidsGröße.Name = "SolidsGröße"
         Me.SolidsGröße.Size = New System.Drawing.Size(59, 16)
         Me.SolidsGröße.TabIndex = 37
-        Me.SolidsGröße.TextAlign = System.Windows.Forms.HorizontalAlignment.Right
+        Me.SolidsGröße.TextAlign = System.Windows.Forms.HorizontalAlignment.Left
         Me.SolidsGröße.Value = New Decimal(New Integer() {10, 0, 0, 0})
         '
         'SolidsGrößeLöschen
@@ -334,7 +334,7 @@ Partial Class ElementeReduzieren
         Me.SolidsVolumen.Name = "SolidsVolumen"
         Me.SolidsVolumen.Size = New System.Drawing.Size(59, 16)
         Me.SolidsVolumen.TabIndex = 32
-        Me.SolidsVolumen.TextAlign = System.Windows.Forms.HorizontalAlignment.Right
+        Me.SolidsVolumen.TextAlign = System.Windows.Forms.HorizontalAlignment.Left
         Me.SolidsVolumen.Value = New Decimal(New Integer() {300000, 0, 0, 0})
         '
         'SolidsVolumenLöschen

@@ -73,7 +73,7 @@ Public Class Referenzliste
             ProListeTeile.Columns("ProNorm" & N).HeaderText = Sp.Ref(N)
         Next
         ' ProNorm0 names the norm a part is listed under.
-        ProListeTeile.Columns("ProNorm0").HeaderText = Sp.Sch(5)
+        ProListeTeile.Columns("ProNorm0").HeaderText = "Norm"
         Listen.ProgrammRefListeLesen(ProListeTeile)
         Listen.KundenRefListeLesen(KuListeTeile)
         If Reg.Lesen("O_EI", "mTT") Then mnuTsOnlBib.ToolTipText = Sp.OB(0)
