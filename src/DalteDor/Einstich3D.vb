@@ -67,12 +67,11 @@ Public Class Einstich3D
 
         Text = Sp.EI3(0) & Definitionen.Programm.Überschrift
 
-        ' The third outer variant and the first inner variant share the same label text.
         E_W_471_1.Text = Sp.Eins(6)
         E_W_471_2.Text = Sp.Eins(7)
         E_W_471_3.Text = Sp.Eins(8)
         E_W_471_4.Text = Sp.Eins(9)
-        E_W_472_1.Text = Sp.Eins(8)
+        E_W_472_1.Text = Sp.Eins(5)
         E_W_472_2.Text = Sp.Eins(10)
 
         Ha.Text = Sp.AL3(0)
