@@ -674,6 +674,7 @@ Partial Class Einstellungen
         Me.CAD_LSN_ME_L.DropDownStyle = System.Windows.Forms.ComboBoxStyle.DropDownList
         Me.CAD_LSN_ME_L.FlatStyle = System.Windows.Forms.FlatStyle.Flat
         Me.CAD_LSN_ME_L.FormattingEnabled = True
+        Me.CAD_LSN_ME_L.Anchor = CType((System.Windows.Forms.AnchorStyles.Top Or System.Windows.Forms.AnchorStyles.Right), System.Windows.Forms.AnchorStyles)
         Me.CAD_LSN_ME_L.Location = New System.Drawing.Point(444, 25)
         Me.CAD_LSN_ME_L.Name = "CAD_LSN_ME_L"
         Me.CAD_LSN_ME_L.Size = New System.Drawing.Size(45, 21)
@@ -694,7 +695,7 @@ Partial Class Einstellungen
         '
         'CAD_LSN_RS_L
         '
-        Me.CAD_LSN_RS_L.Anchor = CType((System.Windows.Forms.AnchorStyles.Top Or System.Windows.Forms.AnchorStyles.Left), System.Windows.Forms.AnchorStyles)
+        Me.CAD_LSN_RS_L.Anchor = CType((System.Windows.Forms.AnchorStyles.Top Or System.Windows.Forms.AnchorStyles.Right), System.Windows.Forms.AnchorStyles)
         Me.CAD_LSN_RS_L.Cursor = System.Windows.Forms.Cursors.Hand
         Me.CAD_LSN_RS_L.DropDownStyle = System.Windows.Forms.ComboBoxStyle.DropDownList
         Me.CAD_LSN_RS_L.Enabled = False
@@ -708,14 +709,14 @@ Partial Class Einstellungen
         '
         'CAD_LSN_RS_T
         '
-        Me.CAD_LSN_RS_T.Anchor = CType((System.Windows.Forms.AnchorStyles.Top Or System.Windows.Forms.AnchorStyles.Left), System.Windows.Forms.AnchorStyles)
+        Me.CAD_LSN_RS_T.Anchor = CType((System.Windows.Forms.AnchorStyles.Top Or System.Windows.Forms.AnchorStyles.Right), System.Windows.Forms.AnchorStyles)
         Me.CAD_LSN_RS_T.BackColor = System.Drawing.Color.FromArgb(CType(CType(230, Byte), Integer), CType(CType(230, Byte), Integer), CType(CType(230, Byte), Integer))
         Me.CAD_LSN_RS_T.Enabled = False
-        Me.CAD_LSN_RS_T.Location = New System.Drawing.Point(267, 97)
+        Me.CAD_LSN_RS_T.Location = New System.Drawing.Point(333, 97)
         Me.CAD_LSN_RS_T.Name = "CAD_LSN_RS_T"
-        Me.CAD_LSN_RS_T.Size = New System.Drawing.Size(220, 21)
+        Me.CAD_LSN_RS_T.Size = New System.Drawing.Size(154, 21)
         Me.CAD_LSN_RS_T.TabIndex = 73
-        Me.CAD_LSN_RS_T.Text = "Rahmen und Schriftfeld"
+        Me.CAD_LSN_RS_T.Text = "Rahmen, Schriftfeld"
         Me.CAD_LSN_RS_T.TextAlign = System.Drawing.ContentAlignment.MiddleLeft
         '
         'CAD_LSN_ZE_T
@@ -732,7 +733,7 @@ Partial Class Einstellungen
         '
         'CAD_LSN_PN_L
         '
-        Me.CAD_LSN_PN_L.Anchor = CType((System.Windows.Forms.AnchorStyles.Top Or System.Windows.Forms.AnchorStyles.Left), System.Windows.Forms.AnchorStyles)
+        Me.CAD_LSN_PN_L.Anchor = CType((System.Windows.Forms.AnchorStyles.Top Or System.Windows.Forms.AnchorStyles.Right), System.Windows.Forms.AnchorStyles)
         Me.CAD_LSN_PN_L.Cursor = System.Windows.Forms.Cursors.Hand
         Me.CAD_LSN_PN_L.DropDownStyle = System.Windows.Forms.ComboBoxStyle.DropDownList
         Me.CAD_LSN_PN_L.FlatStyle = System.Windows.Forms.FlatStyle.Flat
@@ -745,11 +746,11 @@ Partial Class Einstellungen
         '
         'CAD_LSN_PN_T
         '
-        Me.CAD_LSN_PN_T.Anchor = CType((System.Windows.Forms.AnchorStyles.Top Or System.Windows.Forms.AnchorStyles.Left), System.Windows.Forms.AnchorStyles)
+        Me.CAD_LSN_PN_T.Anchor = CType((System.Windows.Forms.AnchorStyles.Top Or System.Windows.Forms.AnchorStyles.Right), System.Windows.Forms.AnchorStyles)
         Me.CAD_LSN_PN_T.BackColor = System.Drawing.Color.FromArgb(CType(CType(230, Byte), Integer), CType(CType(230, Byte), Integer), CType(CType(230, Byte), Integer))
-        Me.CAD_LSN_PN_T.Location = New System.Drawing.Point(267, 73)
+        Me.CAD_LSN_PN_T.Location = New System.Drawing.Point(333, 73)
         Me.CAD_LSN_PN_T.Name = "CAD_LSN_PN_T"
-        Me.CAD_LSN_PN_T.Size = New System.Drawing.Size(220, 21)
+        Me.CAD_LSN_PN_T.Size = New System.Drawing.Size(154, 21)
         Me.CAD_LSN_PN_T.TabIndex = 71
         Me.CAD_LSN_PN_T.Text = "Positionsnummern"
         Me.CAD_LSN_PN_T.TextAlign = System.Drawing.ContentAlignment.MiddleLeft
@@ -768,7 +769,7 @@ Partial Class Einstellungen
         '
         'CAD_LSN_3E_L
         '
-        Me.CAD_LSN_3E_L.Anchor = CType((System.Windows.Forms.AnchorStyles.Top Or System.Windows.Forms.AnchorStyles.Left), System.Windows.Forms.AnchorStyles)
+        Me.CAD_LSN_3E_L.Anchor = CType((System.Windows.Forms.AnchorStyles.Top Or System.Windows.Forms.AnchorStyles.Right), System.Windows.Forms.AnchorStyles)
         Me.CAD_LSN_3E_L.Cursor = System.Windows.Forms.Cursors.Hand
         Me.CAD_LSN_3E_L.DropDownStyle = System.Windows.Forms.ComboBoxStyle.DropDownList
         Me.CAD_LSN_3E_L.FlatStyle = System.Windows.Forms.FlatStyle.Flat
@@ -781,11 +782,11 @@ Partial Class Einstellungen
         '
         'CAD_LSN_3E_T
         '
-        Me.CAD_LSN_3E_T.Anchor = CType((System.Windows.Forms.AnchorStyles.Top Or System.Windows.Forms.AnchorStyles.Left), System.Windows.Forms.AnchorStyles)
+        Me.CAD_LSN_3E_T.Anchor = CType((System.Windows.Forms.AnchorStyles.Top Or System.Windows.Forms.AnchorStyles.Right), System.Windows.Forms.AnchorStyles)
         Me.CAD_LSN_3E_T.BackColor = System.Drawing.Color.FromArgb(CType(CType(230, Byte), Integer), CType(CType(230, Byte), Integer), CType(CType(230, Byte), Integer))
-        Me.CAD_LSN_3E_T.Location = New System.Drawing.Point(267, 48)
+        Me.CAD_LSN_3E_T.Location = New System.Drawing.Point(333, 48)
         Me.CAD_LSN_3E_T.Name = "CAD_LSN_3E_T"
-        Me.CAD_LSN_3E_T.Size = New System.Drawing.Size(220, 21)
+        Me.CAD_LSN_3E_T.Size = New System.Drawing.Size(154, 21)
         Me.CAD_LSN_3E_T.TabIndex = 69
         Me.CAD_LSN_3E_T.Text = "3D-Bearbeitung"
         Me.CAD_LSN_3E_T.TextAlign = System.Drawing.ContentAlignment.MiddleLeft
