@@ -733,7 +733,7 @@ Public Class Scheiben
                     Fenster.EinAus(Me, False, True)
                     '-------------------------------------------------------------------------------------
                     CAD.ZurückAnfang()
-                    CAD.StatusAnzeige(Sp.Bo(0), False, True)
+                    CAD.StatusAnzeige(Sp.Sch(0), False, True)
                     CAD.BksSichernWsetzen()
                     CAD.AltParameterSichern()
                     ' This is the last element index before anything is drawn. Together with

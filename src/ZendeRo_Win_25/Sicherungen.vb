@@ -593,7 +593,7 @@ Partial Public Class Sicherungen
         ' paper-space exits do.
         Fenster.EinAus(Me, False, True)
         CAD.ZurückAnfang()
-        CAD.StatusAnzeige(Sp.Bo(0), False, True)
+        CAD.StatusAnzeige(Sp.SSI(0), False, True)
         CAD.BksSichernWsetzen()
         CAD.AltParameterSichern()
         ' z1 is taken before anything is drawn. Every entity created from here up to z2 falls into
