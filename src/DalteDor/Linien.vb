@@ -71,9 +71,9 @@ Friend Class Linien
             Wahl5.ToolTipText = Sp.Lin(13)
             Wahl6.ToolTipText = Sp.Lin(20)
             TT.SetToolTip(InfoBild, Sp.A(67))
-            TT.SetToolTip(LinienFaktorGesamt, "Stellt den Gesamtlinenfaktor ein")
+            TT.SetToolTip(LinienFaktorGesamt, "Stellt den Gesamt-Linienfaktor ein")
             TT.SetToolTip(LinienFackorObjektWählen, "Objekte für Einzel-Linienfaktor wählen.")
-            TT.SetToolTip(LinienFaktorEinzel, "Einzel-Linienfaktor <- verkleinern / vergrößeren ->")
+            TT.SetToolTip(LinienFaktorEinzel, "Einzel-Linienfaktor <- verkleinern / vergrößern ->")
             TT.SetToolTip(Eingabe_0, Sp.EiSt(23) + " " + Sp.Lin(14))
             TT.SetToolTip(Eingabe_1, Sp.Lin(17) + " " + Sp.Lin(14))
             TT.SetToolTip(Eingabe_2, Sp.Lin(18) + " " + Sp.Lin(14))
@@ -516,7 +516,7 @@ Friend Class Linien
                                 Definitionen.LISP_ABBRUCH = True
                                 Call CAD.BefehlAbbruch(False)
                             Else
-                                NP = CAD.GetPoint(TP, "Zeiten Punkt wählen - " + Sp.A(32))
+                                NP = CAD.GetPoint(TP, "Zweiten Punkt wählen - " + Sp.A(32))
                                 If NP Is Nothing Then
                                     Definitionen.LISP_ABBRUCH = True
                                     Call CAD.BefehlAbbruch(False)
