@@ -450,7 +450,7 @@ Partial Class Schweisszeichen
         Me.Eingabe_5.Name = "Eingabe_5"
         Me.Eingabe_5.Size = New System.Drawing.Size(56, 16)
         Me.Eingabe_5.TabIndex = 53
-        Me.Eingabe_5.TextAlign = System.Windows.Forms.HorizontalAlignment.Right
+        Me.Eingabe_5.TextAlign = System.Windows.Forms.HorizontalAlignment.Left
         Me.Eingabe_5.Value = New Decimal(New Integer() {10, 0, 0, 0})
         '
         'Messen_5
@@ -592,7 +592,7 @@ Partial Class Schweisszeichen
         Me.mB.Size = New System.Drawing.Size(241, 17)
         Me.mB.TabIndex = 73
         Me.mB.TabStop = False
-        Me.mB.Text = "mB"
+        Me.mB.Text = "Bemaßung"
         Me.mB.UseVisualStyleBackColor = False
         '
         'Messen_9
@@ -627,7 +627,7 @@ Partial Class Schweisszeichen
         Me.ElementWählen.RightToLeft = System.Windows.Forms.RightToLeft.No
         Me.ElementWählen.Size = New System.Drawing.Size(241, 24)
         Me.ElementWählen.TabIndex = 61
-        Me.ElementWählen.Text = "ElementWählen"
+        Me.ElementWählen.Text = "Länge aus Element übernehmen"
         Me.ElementWählen.UseVisualStyleBackColor = False
         '
         'Eingabe_10
@@ -645,7 +645,7 @@ Partial Class Schweisszeichen
         Me.Eingabe_10.RightToLeft = System.Windows.Forms.RightToLeft.No
         Me.Eingabe_10.Size = New System.Drawing.Size(70, 16)
         Me.Eingabe_10.TabIndex = 71
-        Me.Eingabe_10.TextAlign = System.Windows.Forms.HorizontalAlignment.Right
+        Me.Eingabe_10.TextAlign = System.Windows.Forms.HorizontalAlignment.Left
         Me.Eingabe_10.Value = New Decimal(New Integer() {10, 0, 0, 0})
         '
         'Messen_8
@@ -682,7 +682,7 @@ Partial Class Schweisszeichen
         Me.OP_7.Size = New System.Drawing.Size(241, 17)
         Me.OP_7.TabIndex = 68
         Me.OP_7.TabStop = False
-        Me.OP_7.Text = "OP_7"
+        Me.OP_7.Text = "Naht versetzt"
         Me.OP_7.UseVisualStyleBackColor = False
         '
         'Eingabe_9
@@ -698,7 +698,7 @@ Partial Class Schweisszeichen
         Me.Eingabe_9.Name = "Eingabe_9"
         Me.Eingabe_9.Size = New System.Drawing.Size(70, 16)
         Me.Eingabe_9.TabIndex = 63
-        Me.Eingabe_9.TextAlign = System.Windows.Forms.HorizontalAlignment.Right
+        Me.Eingabe_9.TextAlign = System.Windows.Forms.HorizontalAlignment.Left
         Me.Eingabe_9.Value = New Decimal(New Integer() {10, 0, 0, 0})
         '
         'AnzeigeText
@@ -729,7 +729,7 @@ Partial Class Schweisszeichen
         Me.Eingabe_6.Name = "Eingabe_6"
         Me.Eingabe_6.Size = New System.Drawing.Size(70, 16)
         Me.Eingabe_6.TabIndex = 59
-        Me.Eingabe_6.TextAlign = System.Windows.Forms.HorizontalAlignment.Right
+        Me.Eingabe_6.TextAlign = System.Windows.Forms.HorizontalAlignment.Left
         Me.Eingabe_6.Value = New Decimal(New Integer() {10, 0, 0, 0})
         '
         'Eingabe_8
@@ -745,7 +745,7 @@ Partial Class Schweisszeichen
         Me.Eingabe_8.Name = "Eingabe_8"
         Me.Eingabe_8.Size = New System.Drawing.Size(70, 16)
         Me.Eingabe_8.TabIndex = 57
-        Me.Eingabe_8.TextAlign = System.Windows.Forms.HorizontalAlignment.Right
+        Me.Eingabe_8.TextAlign = System.Windows.Forms.HorizontalAlignment.Left
         Me.Eingabe_8.Value = New Decimal(New Integer() {500, 0, 0, 0})
         '
         'Messen_7
@@ -791,7 +791,7 @@ Partial Class Schweisszeichen
         Me.Eingabe_7.Name = "Eingabe_7"
         Me.Eingabe_7.Size = New System.Drawing.Size(70, 16)
         Me.Eingabe_7.TabIndex = 53
-        Me.Eingabe_7.TextAlign = System.Windows.Forms.HorizontalAlignment.Right
+        Me.Eingabe_7.TextAlign = System.Windows.Forms.HorizontalAlignment.Left
         Me.Eingabe_7.Value = New Decimal(New Integer() {10, 0, 0, 0})
         '
         'Messen_6
