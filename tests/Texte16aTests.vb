@@ -4,7 +4,8 @@ Imports BricscadStandIn
 
 ''' <summary>
 ''' Texte der Sprachdatei an der Stelle, an der das Programm sie zeigt (issue 16, Teil A): die
-''' Tooltips der Mittellinien-Varianten und der Schnittverlauf mit Aufforderungen und Überschrift.
+''' Tooltips der Mittellinien-Varianten und der Schnittverlauf mit Aufforderungen und Überschrift;
+''' die Knöpfe der Übersicht mit Tooltips.
 ''' </summary>
 Public Class Texte16aTests
     Implements IDisposable
@@ -52,5 +53,16 @@ Public Class Texte16aTests
         Assert.Contains("Prompt: Position der Schnittbezeichnung angeben (Schnitt  A - B)", Sitzung.Befehlsprotokoll)
         Assert.Contains(Sitzung.DumpText().Split({vbCrLf, vbLf}, StringSplitOptions.RemoveEmptyEntries),
                         Function(z) z.StartsWith("Model" & vbTab & "AcDbText") AndAlso z.Contains("%%uSchnitt  A - B"))
+    End Sub
+
+    <Fact>
+    Public Sub Übersicht_Knöpfe_haben_Tooltips()
+        Reg.Schreiben("O_EI", "mTT", True)
+        Fenster.Starten("UE", "")
+        Dim F = CType(Fenster.ObjektSuchen("UE"), Übersicht)
+        Assert.Equal(Sp.Bo(0), F.mnuZ_Bohrung.ToolTipText)
+        For Each Knopf In {F.mnuTsAus, F.mnuTsHilf, F.mnuTsMin, F.mnuTsFix, F.mnuTsErw}
+            Assert.NotEqual("", Knopf.ToolTipText)
+        Next
     End Sub
 End Class
