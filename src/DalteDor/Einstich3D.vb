@@ -67,7 +67,6 @@ Public Class Einstich3D
 
         Text = Sp.EI3(0) & Definitionen.Programm.Überschrift
 
-        ' The third outer variant and the first inner variant share the same label text.
         E_W_471_1.Text = Sp.Eins(6)
         E_W_471_2.Text = Sp.Eins(7)
         E_W_471_3.Text = Sp.Eins(8)

@@ -71,9 +71,9 @@ Friend Class Linien
             Wahl5.ToolTipText = Sp.Lin(13)
             Wahl6.ToolTipText = Sp.Lin(20)
             TT.SetToolTip(InfoBild, Sp.A(67))
-            TT.SetToolTip(LinienFaktorGesamt, "Stellt den Gesamtlinenfaktor ein")
+            TT.SetToolTip(LinienFaktorGesamt, "Stellt den Gesamt-Linienfaktor ein")
             TT.SetToolTip(LinienFackorObjektWählen, "Objekte für Einzel-Linienfaktor wählen.")
-            TT.SetToolTip(LinienFaktorEinzel, "Einzel-Linienfaktor <- verkleinern / vergrößeren ->")
+            TT.SetToolTip(LinienFaktorEinzel, "Einzel-Linienfaktor <- verkleinern / vergrößern ->")
             TT.SetToolTip(Eingabe_0, Sp.EiSt(23) + " " + Sp.Lin(14))
             TT.SetToolTip(Eingabe_1, Sp.Lin(17) + " " + Sp.Lin(14))
             TT.SetToolTip(Eingabe_2, Sp.Lin(18) + " " + Sp.Lin(14))
@@ -516,7 +516,7 @@ Friend Class Linien
                                 Definitionen.LISP_ABBRUCH = True
                                 Call CAD.BefehlAbbruch(False)
                             Else
-                                NP = CAD.GetPoint(TP, "Zeiten Punkt wählen - " + Sp.A(32))
+                                NP = CAD.GetPoint(TP, "Zweiten Punkt wählen - " + Sp.A(32))
                                 If NP Is Nothing Then
                                     Definitionen.LISP_ABBRUCH = True
                                     Call CAD.BefehlAbbruch(False)
@@ -969,7 +969,7 @@ Friend Class Linien
                                 Try
                                     ' If GetPoint returns Nothing, reading TP(0) throws, and the
                                     ' catch sets LISP_ABBRUCH, which ends the repeat loop.
-                                    TP = CAD.GetPoint(Nothing, Sp.Lin(25) + "(" + Sp.Lin(15) + "  " + Sch1.Text + " - " + Sch2.Text + ")")
+                                    TP = CAD.GetPoint(Nothing, Sp.Lin(25) + " (" + Sp.Lin(15) + "  " + Sch1.Text + " - " + Sch2.Text + ")")
                                     Ti(0, 0) = TP(0)
                                     Ti(0, 1) = TP(1)
                                     Ti(0, 2) = TP(2)
