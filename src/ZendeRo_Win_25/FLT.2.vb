@@ -22,18 +22,18 @@ Partial Friend Class FLT
         Reg.Vorgabe(Key, "TsErw", False)
         Reg.Vorgabe(Key, "TsFix", False)
 
-        Text = Sp.FLT(0) & Definitionen.Programm.Überschrift
-        WahlA1.Text = Sp.FLT(1)
-        WahlA2.Text = Sp.FLT(2)
-        WahlA3.Text = Sp.FLT(3)
-        WahlA4.Text = Sp.FLT(4)
-        EingabeZurückSetzen.Text = Sp.FLT(5)
+        Text = Sp.FLS(0) & Definitionen.Programm.Überschrift
+        WahlA1.Text = Sp.FLS(1)
+        WahlA2.Text = Sp.FLS(2)
+        WahlA3.Text = Sp.FLS(3)
+        WahlA4.Text = Sp.FLS(4)
+        EingabeZurückSetzen.Text = Sp.FLS(5)
         For Each Eintrag As ToolStripItem In mnuS.Items
-            Eintrag.Text = Sp.FLT(Eintrag.Tag + 6)
+            Eintrag.Text = Sp.FLS(Eintrag.Tag + 6)
         Next
-        mnuD_Ab.Text = Sp.FLT(6) : mnuD_Leer.Text = Sp.FLT(7) : mnuD_mD.Text = Sp.FLT(22)
-        mnuM_Ab.Text = Sp.FLT(6) : mnuM_Leer.Text = Sp.FLT(7)
-        mnuM_M.Text = Sp.FLT(23) : mnuM_L.Text = Sp.FLT(24) : mnuM_S.Text = Sp.FLT(25)
+        mnuD_Ab.Text = Sp.FLS(6) : mnuD_Leer.Text = Sp.FLS(7) : mnuD_mD.Text = Sp.FLS(22)
+        mnuM_Ab.Text = Sp.FLS(6) : mnuM_Leer.Text = Sp.FLS(7)
+        mnuM_M.Text = Sp.FLS(23) : mnuM_L.Text = Sp.FLS(24) : mnuM_S.Text = Sp.FLS(25)
 
         ' Die Zeilenwerte stehen unter dem Namen ihres Feldes: Bilder mit dem Tag des gewählten
         ' Menüeintrags (1 = ohne), Textfelder mit ihrem Text.
@@ -54,8 +54,8 @@ Partial Friend Class FLT
             ControlBox = True
             TT.Active = True
             mnuTsFix.ToolTipText = Sp.A(26)
-            mnuTsOK0.ToolTipText = Sp.FLT(27)
-            mnuTsOK1.ToolTipText = Sp.FLT(28)
+            mnuTsOK0.ToolTipText = Sp.FLS(27)
+            mnuTsOK1.ToolTipText = Sp.FLS(28)
             mnuTMassStab.ToolTipText = Sp.Mass(7) & vbCrLf & Sp.Mass(8)
             mnuTsMin.ToolTipText = Sp.A(27)
             mnuTsHilf.ToolTipText = Sp.A(28)
@@ -220,7 +220,7 @@ Partial Friend Class FLT
         Fenster.EinAus(Me, False)
         CAD.ZurückAnfang()
 
-        CAD.StatusAnzeige(Sp.FLT(0), False)
+        CAD.StatusAnzeige(Sp.FLS(0), False)
         CAD.BksSichernWsetzen()
         CAD.AltParameterSichern()
         CAD.TextStyle_PM()
@@ -233,7 +233,7 @@ Partial Friend Class FLT
         End If
 
         Do
-            Punkt = CAD.GetPoint(Nothing, Sp.FLT(26))
+            Punkt = CAD.GetPoint(Nothing, Sp.FLS(26))
             If Punkt Is Nothing Then Exit Do
             CAD.Bereich().AddTolerance(Text, Punkt, New Double() {1, 0, 0}).ScaleFactor = MasSt
         Loop While WieErstellen = 1
