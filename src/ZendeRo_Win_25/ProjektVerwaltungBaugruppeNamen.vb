@@ -15,8 +15,8 @@ Public Class ProjektVerwaltungBaugruppeNamen
                 Hinweis.Text = Sp.ZPv(127)
                 Frage.Text = Sp.ZPv(128)
         End Select
-        OK_Button.Text = Sp.A(36)
-        Cancel_Button.Text = Sp.A(37)
+        OK_Button.Text = "OK"
+        Cancel_Button.Text = Sp.A(39)
 
         Eingabe.Text = CStr(Reg.Lesen(Key, "BGN"))
 

@@ -33,8 +33,8 @@ Public Class ProjektVerwaltungUmbenennen
         EingabeAlt = Eingabe.Text
 
 
-        OK_Button.Text = Sp.A(36) 'OK
-        Cancel_Button.Text = Sp.A(37) 'Abbrechen
+        OK_Button.Text = "OK"
+        Cancel_Button.Text = Sp.A(39) 'Abbrechen
         ' Setting Eingabe.Text above raises TextChanged, which shows OK; hiding it afterwards
         ' keeps OK hidden until the user edits the name.
         OK_Button.Visible = False
