@@ -455,7 +455,7 @@ Public Class GewindeEcht3D
                     ' KorrekturMaß 0.115.
                     KorrekturMaß.Value = Tol.Nennmaß - (Tol.Kleinstmaß + ((Tol.Größtmaß - Tol.Kleinstmaß) / 2))
                 Else
-                    TolInfo.Text = Sp.Tol(57).PadRight(20, ".") & ": " & String.Format("{0:N3}", CDbl(Tn)) & vbNewLine &
+                    TolInfo.Text = Sp.GC3(1).PadRight(20, ".") & ": " & String.Format("{0:N3}", CDbl(Tn)) & vbNewLine &
                                Sp.Tol(58).PadRight(20, ".") & ": " & String.Format("{0:N3}", CDbl(Tn) + CDbl(L3.Text))
                     ' "-0,1" gives −0.1. CDbl and CDec read the comma under the current culture.
                     KorrekturMaß.Value = CDec(L3.Text)
