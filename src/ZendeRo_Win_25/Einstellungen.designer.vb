@@ -496,8 +496,7 @@ Partial Class Einstellungen
         '
         'CAD_EinstellungenMenüWerkzeug
         '
-        Me.CAD_EinstellungenMenüWerkzeug.Anchor = CType(((System.Windows.Forms.AnchorStyles.Top Or System.Windows.Forms.AnchorStyles.Left) _
-            Or System.Windows.Forms.AnchorStyles.Right), System.Windows.Forms.AnchorStyles)
+        Me.CAD_EinstellungenMenüWerkzeug.Anchor = CType((System.Windows.Forms.AnchorStyles.Top Or System.Windows.Forms.AnchorStyles.Right), System.Windows.Forms.AnchorStyles)
         Me.CAD_EinstellungenMenüWerkzeug.BackColor = System.Drawing.Color.FromArgb(CType(CType(230, Byte), Integer), CType(CType(230, Byte), Integer), CType(CType(230, Byte), Integer))
         Me.CAD_EinstellungenMenüWerkzeug.Cursor = System.Windows.Forms.Cursors.Hand
         Me.CAD_EinstellungenMenüWerkzeug.FlatStyle = System.Windows.Forms.FlatStyle.Flat
@@ -626,6 +625,7 @@ Partial Class Einstellungen
         Me.CAD_LSN_SY_L.DropDownStyle = System.Windows.Forms.ComboBoxStyle.DropDownList
         Me.CAD_LSN_SY_L.FlatStyle = System.Windows.Forms.FlatStyle.Flat
         Me.CAD_LSN_SY_L.FormattingEnabled = True
+        Me.CAD_LSN_SY_L.Anchor = CType((System.Windows.Forms.AnchorStyles.Top Or System.Windows.Forms.AnchorStyles.Right), System.Windows.Forms.AnchorStyles)
         Me.CAD_LSN_SY_L.Location = New System.Drawing.Point(208, 74)
         Me.CAD_LSN_SY_L.Name = "CAD_LSN_SY_L"
         Me.CAD_LSN_SY_L.Size = New System.Drawing.Size(45, 21)
@@ -650,6 +650,7 @@ Partial Class Einstellungen
         Me.CAD_LSN_NZ_L.DropDownStyle = System.Windows.Forms.ComboBoxStyle.DropDownList
         Me.CAD_LSN_NZ_L.FlatStyle = System.Windows.Forms.FlatStyle.Flat
         Me.CAD_LSN_NZ_L.FormattingEnabled = True
+        Me.CAD_LSN_NZ_L.Anchor = CType((System.Windows.Forms.AnchorStyles.Top Or System.Windows.Forms.AnchorStyles.Right), System.Windows.Forms.AnchorStyles)
         Me.CAD_LSN_NZ_L.Location = New System.Drawing.Point(208, 25)
         Me.CAD_LSN_NZ_L.Name = "CAD_LSN_NZ_L"
         Me.CAD_LSN_NZ_L.Size = New System.Drawing.Size(45, 21)
@@ -662,6 +663,7 @@ Partial Class Einstellungen
         Me.CAD_LSN_ZE_L.DropDownStyle = System.Windows.Forms.ComboBoxStyle.DropDownList
         Me.CAD_LSN_ZE_L.FlatStyle = System.Windows.Forms.FlatStyle.Flat
         Me.CAD_LSN_ZE_L.FormattingEnabled = True
+        Me.CAD_LSN_ZE_L.Anchor = CType((System.Windows.Forms.AnchorStyles.Top Or System.Windows.Forms.AnchorStyles.Right), System.Windows.Forms.AnchorStyles)
         Me.CAD_LSN_ZE_L.Location = New System.Drawing.Point(208, 50)
         Me.CAD_LSN_ZE_L.Name = "CAD_LSN_ZE_L"
         Me.CAD_LSN_ZE_L.Size = New System.Drawing.Size(45, 21)
@@ -757,12 +759,11 @@ Partial Class Einstellungen
         '
         'CAD_LSN_ME_T
         '
-        Me.CAD_LSN_ME_T.Anchor = CType(((System.Windows.Forms.AnchorStyles.Top Or System.Windows.Forms.AnchorStyles.Left) _
-            Or System.Windows.Forms.AnchorStyles.Right), System.Windows.Forms.AnchorStyles)
+        Me.CAD_LSN_ME_T.Anchor = CType((System.Windows.Forms.AnchorStyles.Top Or System.Windows.Forms.AnchorStyles.Right), System.Windows.Forms.AnchorStyles)
         Me.CAD_LSN_ME_T.BackColor = System.Drawing.Color.FromArgb(CType(CType(230, Byte), Integer), CType(CType(230, Byte), Integer), CType(CType(230, Byte), Integer))
-        Me.CAD_LSN_ME_T.Location = New System.Drawing.Point(269, 24)
+        Me.CAD_LSN_ME_T.Location = New System.Drawing.Point(333, 24)
         Me.CAD_LSN_ME_T.Name = "CAD_LSN_ME_T"
-        Me.CAD_LSN_ME_T.Size = New System.Drawing.Size(218, 21)
+        Me.CAD_LSN_ME_T.Size = New System.Drawing.Size(154, 21)
         Me.CAD_LSN_ME_T.TabIndex = 67
         Me.CAD_LSN_ME_T.Text = "Maschinenelemente"
         Me.CAD_LSN_ME_T.TextAlign = System.Drawing.ContentAlignment.MiddleLeft
