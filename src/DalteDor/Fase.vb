@@ -41,7 +41,7 @@ Public Class Fase
 		A1T.Text = "A1"
 		A2T.Text = "A2"
 		AbWahl1.Text = "A ≠  ist ungleich"
-		AbWahl2.Text = "A =  ist gleich"
+		AbWahl2.Text = "A = gleich"
 		AbWahl3.Text = "A 0  ist Null"
 		LgT.Text = "L"
 		WiT.Text = "W"
