@@ -160,7 +160,7 @@ Partial Public Class Ansicht
                             Hilfs_Xy(0, 1) = XYZ(1)
                             Hilfs_Xy(0, 2) = XYZ(2)
                             Arrow = Arrow + "(List " + XYZ(0).ToString.Replace(",", ".") + " " + XYZ(1).ToString.Replace(",", ".") + " 0)"
-                            XYZ = CAD.GetPoint(XYZ, Sp.An(71))
+                            XYZ = CAD.GetPoint(XYZ, Sp.An(70))
                             If XYZ IsNot Nothing Then
                                 Hilfs_Xy(1, 0) = XYZ(0)
                                 Hilfs_Xy(1, 1) = XYZ(1)
@@ -221,7 +221,7 @@ Partial Public Class Ansicht
 
                                     Case Else
                                         If Seite = 1 Then
-                                            XYZ = CAD.GetPoint(XYZ, (Seite + 1).ToString + Sp.An(72))
+                                            XYZ = CAD.GetPoint(XYZ, (Seite + 1).ToString + Sp.An(73))
                                             If XYZ Is Nothing Then
                                                 EAM = False
                                                 Exit While
