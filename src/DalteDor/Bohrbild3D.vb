@@ -153,7 +153,7 @@ Public Class Bohrbild3D
                 PanelErstellen.Visible = False
                 mnuTsOK0.ToolTipText = "Fügt das gewählte 3D² Bohrbild in den Festkörper ein."
                 mnuTsOK1.ToolTipText = "Fügt das gewählte 3D² Bohrbild in den Festkörper mehrfach ein. Abbruch mit der ESC-Taste."
-                mnuTsOk2.ToolTipText = "Ersetzt das gewählte 3D² Bohrbild, durch den gewählten Block in der Zeichnung."
+                mnuTsOk2.ToolTipText = "Ersetzt den gewählten Block in der Zeichnung durch das gewählte 3D² Bohrbild."
                 XdatenInfo.Visible = True
             Case 2
                 Wahl(1) = True

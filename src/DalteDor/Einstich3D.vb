@@ -97,7 +97,7 @@ Public Class Einstich3D
             mnuTsFix.ToolTipText = Sp.A(26)      ' Fixieren des Formulars
             mnuTsOK0.ToolTipText = "Fügt den gewählten 3D² Einstich in den Festkörper ein."
             mnuTsOK1.ToolTipText = "Fügt den gewählten 3D² Einstich in den Festkörper mehrfach ein. Abbruch mit der ESC-Taste."
-            mnuTsOk2.ToolTipText = "Ersetzt den gewählten 3D² Einstich, durch den gewählten Block in der Zeichnung."
+            mnuTsOk2.ToolTipText = "Ersetzt den gewählten Block in der Zeichnung durch den gewählten 3D² Einstich."
             mnuTsMin.ToolTipText = Sp.A(27)      ' verkleinern in Minidialog
             mnuTsHilf.ToolTipText = Sp.A(28)
 

@@ -58,7 +58,7 @@ Friend Class Muttern
 
 			mnuTsOK0.ToolTipText = "Fügt die gewählte Mutter ein."
 			mnuTsOK1.ToolTipText = "Fügt die gewählte Mutter mehrfach ein. Abbruch mit der ESC-Taste."
-			mnuTsOk2.ToolTipText = "Ersetzt die gewählte Mutter, durch den gewählte Block in der Zeichnung."
+			mnuTsOk2.ToolTipText = "Ersetzt den gewählten Block in der Zeichnung durch die gewählte Mutter."
 
 			mnuTsErw.ToolTipText = Sp.A(25)
 			mnuTsFix.ToolTipText = Sp.A(26)

@@ -66,7 +66,7 @@ Public Class Sicherungsringe
 
             mnuTsOK0.ToolTipText = "Fügt den gewählten Sicherungsring ein."
             mnuTsOK1.ToolTipText = "Fügt den gewählten Sicherungsring mehrfach ein. Abbruch mit der ESC-Taste."
-            mnuTsOk2.ToolTipText = "Ersetzt den gewählten Sicherungsring, durch den gewählten Block in der Zeichnung."
+            mnuTsOk2.ToolTipText = "Ersetzt den gewählten Block in der Zeichnung durch den gewählten Sicherungsring."
             mnuTsErw.ToolTipText = Sp.A(25)
             mnuTsFix.ToolTipText = Sp.A(26)
             mnuTsMin.ToolTipText = Sp.A(27)

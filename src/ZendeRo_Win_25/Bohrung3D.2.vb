@@ -60,7 +60,7 @@ Partial Public Class Bohrung3D
             mnuStVideo.ToolTipText = Sp.A(12)
             mnuTsOK0.ToolTipText = "Fügt die gewählte 3D²-Bohrung in den Festkörper ein."
             mnuTsOK1.ToolTipText = "Fügt die gewählte 3D²-Bohrung in den Festkörper mehrfach ein. Abbruch mit der ESC-Taste."
-            mnuTsOk2.ToolTipText = "Ersetzt die gewählte 3D²-Bohrung, durch den gewählten Block in der Zeichnung."
+            mnuTsOk2.ToolTipText = "Ersetzt den gewählten Block in der Zeichnung durch die gewählte 3D²-Bohrung."
             mnuTsMin.ToolTipText = Sp.A(27)
             mnuTsHilf.ToolTipText = Sp.A(28)
             mnuTsAus.ToolTipText = Sp.A(29)

@@ -79,7 +79,7 @@ Partial Friend Class Federn
             TT.SetToolTip(InfoBild, A(67))
             mnuTsOK0.ToolTipText = "Fügt die gewählte Feder ein."
             mnuTsOK1.ToolTipText = "Fügt die gewählte Feder mehrfach ein. Abbruch mit der ESC-Taste."
-            mnuTsOk2.ToolTipText = "Ersetzt die gewählte Feder, durch den gewählten Block in der Zeichnung."
+            mnuTsOk2.ToolTipText = "Ersetzt den gewählten Block in der Zeichnung durch die gewählte Feder."
 
             mnuTsErw.ToolTipText = A(25)
             mnuTsFix.ToolTipText = A(26)

@@ -58,7 +58,7 @@ Partial Friend Class Gewinde
             TT.SetToolTip(InfoBild, A(67))
             mnuTsOK0.ToolTipText = "Fügt das gewählte Gewinde ein."
             mnuTsOK1.ToolTipText = "Fügt das gewählte Gewinde mehrfach ein. Abbruch mit der ESC-Taste."
-            mnuTsOk2.ToolTipText = "Ersetzt das gewählte Gewinde, durch den gewählten Block in der Zeichnung."
+            mnuTsOk2.ToolTipText = "Ersetzt den gewählten Block in der Zeichnung durch das gewählte Gewinde."
             mnuTsErw.ToolTipText = A(25)
             mnuTsFix.ToolTipText = A(26)
             mnuTsMin.ToolTipText = A(27)

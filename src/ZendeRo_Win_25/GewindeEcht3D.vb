@@ -74,7 +74,7 @@ Public Class GewindeEcht3D
             TT.SetToolTip(BrowserMGT, Sp.A(108))
             mnuTsOK0.ToolTipText = "Fügt das gewählte 3D² Echtgewinde in den Festkörper ein."
             mnuTsOK1.ToolTipText = "Fügt das gewählte 3D² Echtgewinde in den Festkörper mehrfach ein. Abbruch mit der ESC-Taste."
-            mnuTsOk2.ToolTipText = "Ersetzt das gewählte 3D² Echtgewinde, durch den gewählten Block in der Zeichnung."
+            mnuTsOk2.ToolTipText = "Ersetzt den gewählten Block in der Zeichnung durch das gewählte 3D² Echtgewinde."
             mnuStVideo.ToolTipText = Sp.A(12)
             mnuTsMin.ToolTipText = Sp.A(27)
             mnuTsHilf.ToolTipText = Sp.A(28)

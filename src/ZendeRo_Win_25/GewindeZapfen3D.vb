@@ -57,7 +57,7 @@ Public Class GewindeZapfen3D
 
             mnuTsOK0.ToolTipText = "Fügt den gewählten 3D² Gewindezapfen in den Festkörper ein."
             mnuTsOK1.ToolTipText = "Fügt den gewählten 3D² Gewindezapfen in den Festkörper mehrfach ein. Abbruch mit der ESC-Taste."
-            mnuTsOk2.ToolTipText = "Ersetzt den gewählten 3D² Gewindezapfen, durch den gewählten Block in der Zeichnung."
+            mnuTsOk2.ToolTipText = "Ersetzt den gewählten Block in der Zeichnung durch den gewählten 3D² Gewindezapfen."
 
             mnuTsMin.ToolTipText = Sp.A(27)
             mnuTsHilf.ToolTipText = Sp.A(28)

@@ -69,7 +69,7 @@ Partial Public Class Gewindestift
 
             mnuTsOK0.ToolTipText = "Fügt den gewählten Gewindestift ein."
             mnuTsOK1.ToolTipText = "Fügt den gewählten Gewindestift mehrfach ein. Abbruch mit der ESC-Taste."
-            mnuTsOk2.ToolTipText = "Ersetzt den gewählten Gewindestift, durch den gewählten Block in der Zeichnung."
+            mnuTsOk2.ToolTipText = "Ersetzt den gewählten Block in der Zeichnung durch den gewählten Gewindestift."
             mnuTsErw.ToolTipText = Sp.A(25)
             mnuTsFix.ToolTipText = Sp.A(26)
             mnuTsMin.ToolTipText = Sp.A(27)

@@ -34,7 +34,7 @@ Public Class Nut
             TT.SetToolTip(BrowserMGT, Sp.A(108))
             mnuTsOK0.ToolTipText = "Fügt die gewählte Nut ein."
             mnuTsOK1.ToolTipText = "Fügt die gewählte Nut mehrfach ein. Abbruch mit der ESC-Taste."
-            mnuTsOk2.ToolTipText = "Ersetzt die gewählte Nut, durch den gewählte Block in der Zeichnung."
+            mnuTsOk2.ToolTipText = "Ersetzt den gewählten Block in der Zeichnung durch die gewählte Nut."
             mnuTsErw.ToolTipText = Sp.A(25) 'Infobereich aktuelle Auswahl aufklappen.
             mnuTsFix.ToolTipText = Sp.A(26) 'Infobereich aktuelle Auswahl fixieren.
             mnuTsMin.ToolTipText = Sp.A(27) 'Infobereich aktuelle Auswahl minimieren.

@@ -42,7 +42,7 @@ Partial Public Class NutenTaschen3D
 
             mnuTsOK0.ToolTipText = "Fügt die gewählte 3D² Nut in den Festkörper ein."
             mnuTsOK1.ToolTipText = "Fügt die gewählte 3D² Nut in den Festkörper mehrfach ein. Abbruch mit der ESC-Taste."
-            mnuTsOk2.ToolTipText = "Ersetzt die gewählte 3D² Nut, durch den gewählten Block in der Zeichnung."
+            mnuTsOk2.ToolTipText = "Ersetzt den gewählten Block in der Zeichnung durch die gewählte 3D² Nut."
 
             mnuTsMin.ToolTipText = Sp.A(27)
             mnuTsHilf.ToolTipText = Sp.A(28)

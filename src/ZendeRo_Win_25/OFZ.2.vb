@@ -113,7 +113,7 @@ Partial Friend Class OFZ
             mnuTsFix.ToolTipText = Sp.A(26)
             mnuTsOK0.ToolTipText = "Fügt das gewählte Oberflächenzeichen ein."
             mnuTsOK1.ToolTipText = "Fügt das gewählte Oberflächenzeichen mehrfach ein. Abbruch mit der ESC-Taste."
-            mnuTsOk2.ToolTipText = "Ersetzt das gewählte Oberflächenzeichen, durch den gewählte Block in der Zeichnung."
+            mnuTsOk2.ToolTipText = "Ersetzt den gewählten Block in der Zeichnung durch das gewählte Oberflächenzeichen."
             mnuTMassStab.ToolTipText = Sp.Mass(7) & vbCrLf & Sp.Mass(8)
             mnuTsMin.ToolTipText = Sp.A(27)
             mnuTsHilf.ToolTipText = Sp.A(28)

@@ -83,7 +83,7 @@ Partial Public Class Profile
             ' the language tables.
             mnuTsOK0.ToolTipText = "Fügt das gewählte Profil\Träger ein."
             mnuTsOK1.ToolTipText = "Fügt das gewählte Profil\Träger mehrfach ein. Abbruch mit der ESC-Taste."
-            mnuTsOk2.ToolTipText = "Ersetzt das gewählte Profil\Träger, durch den gewählte Block in der Zeichnung."
+            mnuTsOk2.ToolTipText = "Ersetzt den gewählten Block in der Zeichnung durch das gewählte Profil\Träger."
 
             mnuTsOK4.ToolTipText = Sp.Pro(33)
 

@@ -87,7 +87,7 @@ Public Class Scheiben
             TT.SetToolTip(BrowserMGT, Sp.A(108))
             mnuTsOK0.ToolTipText = "Fügt die gewählten Scheibe ein."
             mnuTsOK1.ToolTipText = "Fügt die gewählten Scheibe mehrfach ein. Abbruch mit der ESC-Taste."
-            mnuTsOk2.ToolTipText = "Ersetzt die gewählten Scheibe, durch den gewählte Block in der Zeichnung."
+            mnuTsOk2.ToolTipText = "Ersetzt den gewählten Block in der Zeichnung durch die gewählte Scheibe."
             mnuTsErw.ToolTipText = Sp.A(25)
             mnuTsFix.ToolTipText = Sp.A(26)
             mnuTsMin.ToolTipText = Sp.A(27)

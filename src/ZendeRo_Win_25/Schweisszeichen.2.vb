@@ -57,7 +57,7 @@ Partial Friend Class Schweisszeichen
             mnuTsFix.ToolTipText = Sp.A(26)
             mnuTsOK0.ToolTipText = "Fügt das gewählte Schweißzeichen ein."
             mnuTsOK1.ToolTipText = "Fügt das gewählte Schweißzeichen mehrfach ein. Abbruch mit der ESC-Taste."
-            mnuTsOk2.ToolTipText = "Ersetzt das gewählte Schweißzeichen, durch den gewählten Block in der Zeichnung."
+            mnuTsOk2.ToolTipText = "Ersetzt den gewählten Block in der Zeichnung durch das gewählte Schweißzeichen."
             mnuTMassStab.ToolTipText = Sp.Mass(7) & vbCrLf & Sp.Mass(8)
             mnuTsMin.ToolTipText = Sp.A(27)
             mnuTsHilf.ToolTipText = Sp.A(28)

@@ -45,8 +45,8 @@ Public Class Senkschrauben
             TT.SetToolTip(InfoBild, Sp.A(67))
             TT.SetToolTip(BrowserMGT, Sp.A(108))
             mnuTsOK0.ToolTipText = "Fügt die gewählte Senkschraube ein."
-            mnuTsOK1.ToolTipText = "Fügt den die gewählte Senkschraube mehrfach ein. Abbruch mit der ESC-Taste."
-            mnuTsOk2.ToolTipText = "Ersetzt die gewählte Senkschraube, durch den gewählte Block in der Zeichnung."
+            mnuTsOK1.ToolTipText = "Fügt die gewählte Senkschraube mehrfach ein. Abbruch mit der ESC-Taste."
+            mnuTsOk2.ToolTipText = "Ersetzt den gewählten Block in der Zeichnung durch die gewählte Senkschraube."
             mnuTsErw.ToolTipText = Sp.A(25)
             mnuTsFix.ToolTipText = Sp.A(26)
             mnuTsMin.ToolTipText = Sp.A(27)

@@ -61,7 +61,7 @@ Partial Public Class Sicherungen
 
             mnuTsOK0.ToolTipText = "Fügt die gewählte Schraubensicherung ein."
             mnuTsOK1.ToolTipText = "Fügt die gewählte Schraubensicherung mehrfach ein. Abbruch mit der ESC-Taste."
-            mnuTsOk2.ToolTipText = "Ersetzt die gewählte Schraubensicherung, durch den gewählte Block in der Zeichnung."
+            mnuTsOk2.ToolTipText = "Ersetzt den gewählten Block in der Zeichnung durch die gewählte Schraubensicherung."
         Else
             ControlBox = False
             TT.Active = False

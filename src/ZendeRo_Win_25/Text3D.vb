@@ -90,7 +90,7 @@ Public Class Text3D : Inherits System.Windows.Forms.Form
       mnuTsFix.ToolTipText = Sp.A(26)
       mnuTsOK0.ToolTipText = "Fügt den gewählten 3D²-Text in den Festkörper ein."
       mnuTsOK1.ToolTipText = "Fügt den gewählten 3D²-Text in den Festkörper mehrfach ein. Abbruch mit der ESC-Taste."
-      mnuTsOk2.ToolTipText = "Ersetzt den gewählten 3D²-Text, durch den gewählten Block in der Zeichnung."
+      mnuTsOk2.ToolTipText = "Ersetzt den gewählten Block in der Zeichnung durch den gewählten 3D²-Text."
 
       mnuTsMin.ToolTipText = Sp.A(27)
       mnuTsHilf.ToolTipText = Sp.A(28)

@@ -38,7 +38,7 @@ Partial Public Class ZylinderUndFlachkopfschrauben
             TT.SetToolTip(BrowserMGT, Sp.A(108))
             mnuTsOK0.ToolTipText = "Fügt die gewählte Schraube ein."
             mnuTsOK1.ToolTipText = "Fügt die gewählte Schraube mehrfach ein. Abbruch mit der ESC-Taste."
-            mnuTsOk2.ToolTipText = "Ersetzt die gewählte Schraube, durch den gewählte Block in der Zeichnung."
+            mnuTsOk2.ToolTipText = "Ersetzt den gewählten Block in der Zeichnung durch die gewählte Schraube."
             mnuTsErw.ToolTipText = Sp.A(25)
             mnuTsFix.ToolTipText = Sp.A(26)
             mnuTsMin.ToolTipText = Sp.A(27)
