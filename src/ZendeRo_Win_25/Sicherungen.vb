@@ -266,7 +266,7 @@ Partial Public Class Sicherungen
         ' Erstellen, because selection and lookup go by these strings.
         T = "DIN127A" : Knoten = L.Nodes.Add(key:=T, text:=T, imageIndex:=3, selectedImageIndex:=3)
         Knoten.Nodes.Add(key:=T & "_1", text:=Sp.A(0098), imageIndex:=0, selectedImageIndex:=0)
-        Knoten.Nodes.Add(key:=T & "_2", text:=Sp.A(0098), imageIndex:=1, selectedImageIndex:=1)
+        Knoten.Nodes.Add(key:=T & "_2", text:=Sp.A(0098) & " vereinfacht", imageIndex:=1, selectedImageIndex:=1)
         Knoten.Nodes.Add(key:=T & "_3", text:=Sp.A(0097), imageIndex:=2, selectedImageIndex:=2)
         Knoten.Nodes.Add(key:=T & "_4", text:=Sp.A(0102), imageIndex:=3, selectedImageIndex:=3)
         ' With ProgArtWahl 0 the 3D node is shown grey and tagged "2D". It can still be selected,
@@ -277,7 +277,7 @@ Partial Public Class Sicherungen
         End If
         T = "DIN127B" : Knoten = L.Nodes.Add(key:=T, text:=T, imageIndex:=3, selectedImageIndex:=3)
         Knoten.Nodes.Add(key:=T & "_1", text:=Sp.A(0098), imageIndex:=0, selectedImageIndex:=0)
-        Knoten.Nodes.Add(key:=T & "_2", text:=Sp.A(0098), imageIndex:=1, selectedImageIndex:=1)
+        Knoten.Nodes.Add(key:=T & "_2", text:=Sp.A(0098) & " vereinfacht", imageIndex:=1, selectedImageIndex:=1)
         Knoten.Nodes.Add(key:=T & "_3", text:=Sp.A(0097), imageIndex:=2, selectedImageIndex:=2)
         Knoten.Nodes.Add(key:=T & "_4", text:=Sp.A(0102), imageIndex:=3, selectedImageIndex:=3)
         If Definitionen.Programm.ProgArtWahl = 0 Then
@@ -286,7 +286,7 @@ Partial Public Class Sicherungen
         End If
         T = "DIN7980" : Knoten = L.Nodes.Add(key:=T, text:=T, imageIndex:=3, selectedImageIndex:=3)
         Knoten.Nodes.Add(key:=T & "_1", text:=Sp.A(0098), imageIndex:=0, selectedImageIndex:=0)
-        Knoten.Nodes.Add(key:=T & "_2", text:=Sp.A(0098), imageIndex:=1, selectedImageIndex:=1)
+        Knoten.Nodes.Add(key:=T & "_2", text:=Sp.A(0098) & " vereinfacht", imageIndex:=1, selectedImageIndex:=1)
         Knoten.Nodes.Add(key:=T & "_3", text:=Sp.A(0097), imageIndex:=2, selectedImageIndex:=2)
         Knoten.Nodes.Add(key:=T & "_4", text:=Sp.A(0102), imageIndex:=3, selectedImageIndex:=3)
         If Definitionen.Programm.ProgArtWahl = 0 Then
