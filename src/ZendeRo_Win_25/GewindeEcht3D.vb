@@ -74,7 +74,7 @@ Public Class GewindeEcht3D
             TT.SetToolTip(BrowserMGT, Sp.A(108))
             mnuTsOK0.ToolTipText = "Fügt das gewählte 3D² Echtgewinde in den Festkörper ein."
             mnuTsOK1.ToolTipText = "Fügt das gewählte 3D² Echtgewinde in den Festkörper mehrfach ein. Abbruch mit der ESC-Taste."
-            mnuTsOk2.ToolTipText = "Ersetzt das gewählte 3D² Echtgewinde, durch den gewählten Block in der Zeichnung."
+            mnuTsOk2.ToolTipText = "Ersetzt den gewählten Block in der Zeichnung durch das gewählte 3D² Echtgewinde."
             mnuStVideo.ToolTipText = Sp.A(12)
             mnuTsMin.ToolTipText = Sp.A(27)
             mnuTsHilf.ToolTipText = Sp.A(28)
@@ -455,7 +455,7 @@ Public Class GewindeEcht3D
                     ' KorrekturMaß 0.115.
                     KorrekturMaß.Value = Tol.Nennmaß - (Tol.Kleinstmaß + ((Tol.Größtmaß - Tol.Kleinstmaß) / 2))
                 Else
-                    TolInfo.Text = Sp.Tol(57).PadRight(20, ".") & ": " & String.Format("{0:N3}", CDbl(Tn)) & vbNewLine &
+                    TolInfo.Text = Sp.GC3(1).PadRight(20, ".") & ": " & String.Format("{0:N3}", CDbl(Tn)) & vbNewLine &
                                Sp.Tol(58).PadRight(20, ".") & ": " & String.Format("{0:N3}", CDbl(Tn) + CDbl(L3.Text))
                     ' "-0,1" gives −0.1. CDbl and CDec read the comma under the current culture.
                     KorrekturMaß.Value = CDec(L3.Text)
