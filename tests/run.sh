@@ -16,13 +16,13 @@ classes=$(grep -h -oP '^Public Class \K[^\s(]+' tests/*.vb | sort -u)
 run_class() {
   local home rc
   cd tests/bin/Release/net48 || return
-  # Mono 6.8 now and then aborts in its own runtime (a double free) and its crash reporter hangs:
-  # a class that leaves no result is run once more, in a fresh process.
+  # Mono 6.8 now and then aborts in its own runtime (a double free) and its crash reporter hangs,
+  # and under load a class may find no X display: such a class is run once more, in a fresh process.
   for try in 1 2; do
     home=$(mktemp -d); mkdir -p "$home/.fonts"
     HOME="$home" MONO_IOMAP=all xvfb-run -a -n "$1" \
       timeout -s KILL 300 mono "$runner" Tests.dll -noshadow -noappdomain -class "$2" -xml "$out/$2.xml" > "$out/$2.log" 2>&1
-    rc=$?; [ -s "$out/$2.xml" ] && break
+    rc=$?; [ -s "$out/$2.xml" ] && ! grep -q "Could not open display" "$out/$2.log" && break
   done
   echo "$2: exit $rc"; grep -E '\[FAIL\]' "$out/$2.log"
 }
