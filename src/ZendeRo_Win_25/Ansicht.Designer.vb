@@ -1397,7 +1397,7 @@ Partial Class Ansicht
         Me.OptionenMasstab.DropDownWidth = 1
         Me.OptionenMasstab.FlatStyle = System.Windows.Forms.FlatStyle.Flat
         Me.OptionenMasstab.Font = New System.Drawing.Font("Microsoft Sans Serif", 8.25!, System.Drawing.FontStyle.Bold, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
-        Me.OptionenMasstab.Location = New System.Drawing.Point(111, 23)
+        Me.OptionenMasstab.Location = New System.Drawing.Point(111, 35)
         Me.OptionenMasstab.MaxDropDownItems = 10
         Me.OptionenMasstab.Name = "OptionenMasstab"
         Me.OptionenMasstab.RightToLeft = System.Windows.Forms.RightToLeft.No
@@ -1411,7 +1411,7 @@ Partial Class Ansicht
         Me.OptionenScale.BackColor = System.Drawing.Color.FromArgb(CType(CType(230, Byte), Integer), CType(CType(230, Byte), Integer), CType(CType(230, Byte), Integer))
         Me.OptionenScale.Cursor = System.Windows.Forms.Cursors.Hand
         Me.OptionenScale.FlatStyle = System.Windows.Forms.FlatStyle.Flat
-        Me.OptionenScale.Location = New System.Drawing.Point(6, 53)
+        Me.OptionenScale.Location = New System.Drawing.Point(6, 61)
         Me.OptionenScale.Name = "OptionenScale"
         Me.OptionenScale.Size = New System.Drawing.Size(276, 23)
         Me.OptionenScale.TabIndex = 158
@@ -1445,7 +1445,7 @@ Partial Class Ansicht
         Me.OptionenMasstabT.BackColor = System.Drawing.Color.FromArgb(CType(CType(230, Byte), Integer), CType(CType(230, Byte), Integer), CType(CType(230, Byte), Integer))
         Me.OptionenMasstabT.Cursor = System.Windows.Forms.Cursors.Default
         Me.OptionenMasstabT.Font = New System.Drawing.Font("Microsoft Sans Serif", 8.25!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
-        Me.OptionenMasstabT.Location = New System.Drawing.Point(6, 22)
+        Me.OptionenMasstabT.Location = New System.Drawing.Point(6, 34)
         Me.OptionenMasstabT.Margin = New System.Windows.Forms.Padding(3)
         Me.OptionenMasstabT.Name = "OptionenMasstabT"
         Me.OptionenMasstabT.Padding = New System.Windows.Forms.Padding(3, 0, 0, 0)
@@ -1652,7 +1652,7 @@ Partial Class Ansicht
         Me.OptionenMassstabNeu.BackColor = System.Drawing.Color.FromArgb(CType(CType(230, Byte), Integer), CType(CType(230, Byte), Integer), CType(CType(230, Byte), Integer))
         Me.OptionenMassstabNeu.Cursor = System.Windows.Forms.Cursors.Hand
         Me.OptionenMassstabNeu.FlatStyle = System.Windows.Forms.FlatStyle.Flat
-        Me.OptionenMassstabNeu.Location = New System.Drawing.Point(6, 80)
+        Me.OptionenMassstabNeu.Location = New System.Drawing.Point(6, 88)
         Me.OptionenMassstabNeu.Name = "OptionenMassstabNeu"
         Me.OptionenMassstabNeu.Size = New System.Drawing.Size(276, 23)
         Me.OptionenMassstabNeu.TabIndex = 170

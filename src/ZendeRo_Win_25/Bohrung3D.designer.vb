@@ -295,7 +295,7 @@ Partial Class Bohrung3D
         Me.B4_F1.Margin = New System.Windows.Forms.Padding(0)
         Me.B4_F1.Maximum = New Decimal(New Integer() {5, 0, 0, 0})
         Me.B4_F1.Name = "B4_F1"
-        Me.B4_F1.Size = New System.Drawing.Size(72, 16)
+        Me.B4_F1.Size = New System.Drawing.Size(64, 16)
         Me.B4_F1.TabIndex = 61
         Me.B4_F1.TextAlign = System.Windows.Forms.HorizontalAlignment.Right
         Me.B4_F1.Value = New Decimal(New Integer() {5, 0, 0, 65536})
@@ -645,7 +645,7 @@ Partial Class Bohrung3D
         Me.B3_F2.Margin = New System.Windows.Forms.Padding(0)
         Me.B3_F2.Maximum = New Decimal(New Integer() {5, 0, 0, 0})
         Me.B3_F2.Name = "B3_F2"
-        Me.B3_F2.Size = New System.Drawing.Size(72, 16)
+        Me.B3_F2.Size = New System.Drawing.Size(64, 16)
         Me.B3_F2.TabIndex = 63
         Me.B3_F2.TextAlign = System.Windows.Forms.HorizontalAlignment.Right
         Me.B3_F2.Value = New Decimal(New Integer() {5, 0, 0, 65536})
@@ -660,7 +660,7 @@ Partial Class Bohrung3D
         Me.B3_F1.Margin = New System.Windows.Forms.Padding(0)
         Me.B3_F1.Maximum = New Decimal(New Integer() {5, 0, 0, 0})
         Me.B3_F1.Name = "B3_F1"
-        Me.B3_F1.Size = New System.Drawing.Size(72, 16)
+        Me.B3_F1.Size = New System.Drawing.Size(64, 16)
         Me.B3_F1.TabIndex = 61
         Me.B3_F1.TextAlign = System.Windows.Forms.HorizontalAlignment.Right
         Me.B3_F1.Value = New Decimal(New Integer() {5, 0, 0, 65536})
@@ -986,7 +986,7 @@ Partial Class Bohrung3D
         Me.B2_F1.Margin = New System.Windows.Forms.Padding(0)
         Me.B2_F1.Maximum = New Decimal(New Integer() {5, 0, 0, 0})
         Me.B2_F1.Name = "B2_F1"
-        Me.B2_F1.Size = New System.Drawing.Size(72, 16)
+        Me.B2_F1.Size = New System.Drawing.Size(64, 16)
         Me.B2_F1.TabIndex = 59
         Me.B2_F1.TextAlign = System.Windows.Forms.HorizontalAlignment.Right
         Me.B2_F1.Value = New Decimal(New Integer() {5, 0, 0, 65536})
@@ -1202,7 +1202,7 @@ Partial Class Bohrung3D
         Me.B1_F2.Margin = New System.Windows.Forms.Padding(0)
         Me.B1_F2.Maximum = New Decimal(New Integer() {5, 0, 0, 0})
         Me.B1_F2.Name = "B1_F2"
-        Me.B1_F2.Size = New System.Drawing.Size(72, 16)
+        Me.B1_F2.Size = New System.Drawing.Size(64, 16)
         Me.B1_F2.TabIndex = 59
         Me.B1_F2.TextAlign = System.Windows.Forms.HorizontalAlignment.Right
         Me.B1_F2.Value = New Decimal(New Integer() {5, 0, 0, 65536})
@@ -1231,7 +1231,7 @@ Partial Class Bohrung3D
         Me.B1_F1.Margin = New System.Windows.Forms.Padding(0)
         Me.B1_F1.Maximum = New Decimal(New Integer() {5, 0, 0, 0})
         Me.B1_F1.Name = "B1_F1"
-        Me.B1_F1.Size = New System.Drawing.Size(72, 16)
+        Me.B1_F1.Size = New System.Drawing.Size(64, 16)
         Me.B1_F1.TabIndex = 57
         Me.B1_F1.TextAlign = System.Windows.Forms.HorizontalAlignment.Right
         Me.B1_F1.Value = New Decimal(New Integer() {5, 0, 0, 65536})

@@ -121,7 +121,7 @@ Partial Class ProjektVerwaltungUmbenennen
         Me.AutoScaleMode = System.Windows.Forms.AutoScaleMode.Font
         Me.BackColor = System.Drawing.Color.FromArgb(CType(CType(240, Byte), Integer), CType(CType(240, Byte), Integer), CType(CType(240, Byte), Integer))
         Me.CancelButton = Me.Cancel_Button
-        Me.ClientSize = New System.Drawing.Size(422, 214)
+        Me.ClientSize = New System.Drawing.Size(422, 226)
         Me.ControlBox = False
         Me.Controls.Add(Me.Info)
         Me.Controls.Add(Me.Eingabe)

@@ -209,7 +209,7 @@ Partial Class Wälzlager
         Me.RiKuAusf_0.BackColor = System.Drawing.Color.FromArgb(CType(CType(230, Byte), Integer), CType(CType(230, Byte), Integer), CType(CType(230, Byte), Integer))
         Me.RiKuAusf_0.Cursor = System.Windows.Forms.Cursors.Hand
         Me.RiKuAusf_0.FlatStyle = System.Windows.Forms.FlatStyle.Flat
-        Me.RiKuAusf_0.Location = New System.Drawing.Point(134, 4)
+        Me.RiKuAusf_0.Location = New System.Drawing.Point(90, 4)
         Me.RiKuAusf_0.Name = "RiKuAusf_0"
         Me.RiKuAusf_0.Size = New System.Drawing.Size(58, 17)
         Me.RiKuAusf_0.TabIndex = 35
@@ -224,7 +224,7 @@ Partial Class Wälzlager
         Me.RiKuAusf_1.BackColor = System.Drawing.Color.FromArgb(CType(CType(230, Byte), Integer), CType(CType(230, Byte), Integer), CType(CType(230, Byte), Integer))
         Me.RiKuAusf_1.Cursor = System.Windows.Forms.Cursors.Hand
         Me.RiKuAusf_1.FlatStyle = System.Windows.Forms.FlatStyle.Flat
-        Me.RiKuAusf_1.Location = New System.Drawing.Point(192, 4)
+        Me.RiKuAusf_1.Location = New System.Drawing.Point(152, 4)
         Me.RiKuAusf_1.Name = "RiKuAusf_1"
         Me.RiKuAusf_1.Size = New System.Drawing.Size(31, 17)
         Me.RiKuAusf_1.TabIndex = 36
@@ -239,7 +239,7 @@ Partial Class Wälzlager
         Me.RiKuAusf_4.BackColor = System.Drawing.Color.FromArgb(CType(CType(230, Byte), Integer), CType(CType(230, Byte), Integer), CType(CType(230, Byte), Integer))
         Me.RiKuAusf_4.Cursor = System.Windows.Forms.Cursors.Hand
         Me.RiKuAusf_4.FlatStyle = System.Windows.Forms.FlatStyle.Flat
-        Me.RiKuAusf_4.Location = New System.Drawing.Point(299, 4)
+        Me.RiKuAusf_4.Location = New System.Drawing.Point(284, 4)
         Me.RiKuAusf_4.Name = "RiKuAusf_4"
         Me.RiKuAusf_4.Size = New System.Drawing.Size(45, 17)
         Me.RiKuAusf_4.TabIndex = 39
@@ -254,7 +254,7 @@ Partial Class Wälzlager
         Me.RiKuAusf_2.BackColor = System.Drawing.Color.FromArgb(CType(CType(230, Byte), Integer), CType(CType(230, Byte), Integer), CType(CType(230, Byte), Integer))
         Me.RiKuAusf_2.Cursor = System.Windows.Forms.Cursors.Hand
         Me.RiKuAusf_2.FlatStyle = System.Windows.Forms.FlatStyle.Flat
-        Me.RiKuAusf_2.Location = New System.Drawing.Point(223, 4)
+        Me.RiKuAusf_2.Location = New System.Drawing.Point(191, 4)
         Me.RiKuAusf_2.Name = "RiKuAusf_2"
         Me.RiKuAusf_2.Size = New System.Drawing.Size(37, 17)
         Me.RiKuAusf_2.TabIndex = 37
@@ -269,7 +269,7 @@ Partial Class Wälzlager
         Me.RiKuAusf_3.BackColor = System.Drawing.Color.FromArgb(CType(CType(230, Byte), Integer), CType(CType(230, Byte), Integer), CType(CType(230, Byte), Integer))
         Me.RiKuAusf_3.Cursor = System.Windows.Forms.Cursors.Hand
         Me.RiKuAusf_3.FlatStyle = System.Windows.Forms.FlatStyle.Flat
-        Me.RiKuAusf_3.Location = New System.Drawing.Point(260, 4)
+        Me.RiKuAusf_3.Location = New System.Drawing.Point(238, 4)
         Me.RiKuAusf_3.Name = "RiKuAusf_3"
         Me.RiKuAusf_3.Size = New System.Drawing.Size(39, 17)
         Me.RiKuAusf_3.TabIndex = 38
