@@ -297,15 +297,6 @@ Public Class Bearbeitung3DTests
         Assert.True(CBool(Definitionen.BCadObj.Visible))
     End Sub
 
-    ' Öffnet das Fenster des Schlüssels wie die Übersicht und lässt Load und Shown laufen.
-    Private Shared Function Starten(Of T As Form)(Schlüssel As String) As T
-        Fenster.Starten(Schlüssel, "UE")
-        Dim F = CType(Fenster.ObjektSuchen(Schlüssel), T)
-        Warten(Function() F.Visible)
-        Application.DoEvents()
-        Return F
-    End Function
-
     ' Startet die 3D²-Bearbeitung mit ihren Vorgaben (und den Eingaben), fügt sie am Punkt ohne Drehung
     ' ein und gibt die Zeile ihres Blocks im Modellbereich zurück.
     Private Shared Function Einfügen(Of T As Form)(Schlüssel As String, Punkt As String, Optional Eingeben As Action(Of T) = Nothing) As String
@@ -317,13 +308,6 @@ Public Class Bearbeitung3DTests
         Dim Ref = Zeilen("Model" & vbTab & "AcDbBlockReference").Last()
         Assert.Contains("insert=(" & Punkt & ") rotation=0 ", Ref)
         Return Ref
-    End Function
-
-    ' Die Zeilen der aktiven (letzten) Zeichnung im Auszug, die mit Anfang beginnen.
-    Private Shared Function Zeilen(Anfang As String) As String()
-        Dim Auszug = BricscadStandIn.Sitzung.DumpText()
-        Return Auszug.Substring(Auszug.LastIndexOf("# BricsCAD stand-in drawing")).Split({vbCrLf, vbLf}, StringSplitOptions.RemoveEmptyEntries).
-            Where(Function(z) z.StartsWith(Anfang)).ToArray()
     End Function
 
     ' Die Zeilen der Blockdefinition zu einer Blockreferenz.
@@ -346,14 +330,4 @@ Public Class Bearbeitung3DTests
     Private Shared Sub InvokeOnClick(C As Control)
         C.GetType().GetMethod("OnClick", Reflection.BindingFlags.Instance Or Reflection.BindingFlags.NonPublic).Invoke(C, {EventArgs.Empty})
     End Sub
-
-    Private Shared Sub Warten(Bedingung As Func(Of Boolean))
-        Dim Uhr = Stopwatch.StartNew
-        Do Until Bedingung() OrElse Uhr.Elapsed.TotalSeconds > 30
-            Application.DoEvents()
-            Thread.Sleep(20)
-        Loop
-        Assert.True(Bedingung(), "Zeit abgelaufen")
-    End Sub
-
 End Class

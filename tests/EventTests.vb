@@ -216,18 +216,6 @@ Public Class EventTests
         Return F
     End Function
 
-    ''' <summary>
-    ''' Verarbeitet Fensternachrichten, bis Bedingung gilt (höchstens 30 s).
-    ''' </summary>
-    Private Shared Sub Warten(Bedingung As Func(Of Boolean))
-        Dim Uhr = Stopwatch.StartNew
-        Do Until Bedingung() OrElse Uhr.Elapsed.TotalSeconds > 30
-            Application.DoEvents()
-            Thread.Sleep(20)
-        Loop
-        Assert.True(Bedingung(), "Zeit abgelaufen")
-    End Sub
-
     ' Typ jedes Elements der Blockdefinitionen im Auszug des BricsCAD-Ersatzes.
     Private Shared Function BlockTypen() As String()
         Return BricscadStandIn.Sitzung.DumpText().Split({vbCrLf, vbLf}, StringSplitOptions.RemoveEmptyEntries) _

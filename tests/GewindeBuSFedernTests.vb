@@ -147,14 +147,4 @@ Public Class GewindeBuSFedernTests
         Return BricscadStandIn.Sitzung.DumpText().Split({vbCrLf, vbLf}, StringSplitOptions.RemoveEmptyEntries) _
             .Where(Function(z) z.StartsWith("Block:")).Select(Function(z) z.Split(vbTab(0))(1)).ToArray()
     End Function
-
-    Private Shared Sub Warten(Bedingung As Func(Of Boolean))
-        Dim Uhr = Stopwatch.StartNew
-        Do Until Bedingung() OrElse Uhr.Elapsed.TotalSeconds > 30
-            Application.DoEvents()
-            Thread.Sleep(20)
-        Loop
-        Assert.True(Bedingung(), "Zeit abgelaufen")
-    End Sub
-
 End Class

@@ -258,15 +258,6 @@ Public Class MemberTests
         Return F
     End Function
 
-    Private Shared Sub Warten(Bedingung As Func(Of Boolean))
-        Dim Uhr = Stopwatch.StartNew
-        Do Until Bedingung() OrElse Uhr.Elapsed.TotalSeconds > 30
-            Application.DoEvents()
-            Thread.Sleep(20)
-        Loop
-        Assert.True(Bedingung(), "Zeit abgelaufen")
-    End Sub
-
     ''' <summary>
     ''' Ruft eine private Ereignisbehandlung auf, die keinen eigenen Auslöser hat (Doppelklick).
     ''' </summary>

@@ -235,15 +235,6 @@ Public Class NormteileTests
         Assert.Contains("1000=ASK|002458;", Modellbereich().Single())
     End Sub
 
-    ' Öffnet das Fenster des Schlüssels wie die Übersicht und lässt Load und Shown laufen.
-    Private Shared Function Starten(Of T As Form)(Schlüssel As String) As T
-        Fenster.Starten(Schlüssel, "UE")
-        Dim F = CType(Fenster.ObjektSuchen(Schlüssel), T)
-        Warten(Function() F.Visible)
-        Application.DoEvents()
-        Return F
-    End Function
-
     ' Wählt den Knoten und, wenn angegeben, die Größe in der Auswahlliste über der Tabelle.
     Private Shared Sub Wählen(L As TreeView, Knoten As String, L1 As ComboBox, Größe As String)
         L.SelectedNode = L.Nodes.Find(Knoten, True).Single()
@@ -264,14 +255,4 @@ Public Class NormteileTests
     Private Shared Function Blockinhalt() As String
         Return String.Join(vbLf, Auszug().Where(Function(z) z.StartsWith("Block:")))
     End Function
-
-    Private Shared Sub Warten(Bedingung As Func(Of Boolean))
-        Dim Uhr = Stopwatch.StartNew
-        Do Until Bedingung() OrElse Uhr.Elapsed.TotalSeconds > 30
-            Application.DoEvents()
-            Thread.Sleep(20)
-        Loop
-        Assert.True(Bedingung(), "Zeit abgelaufen")
-    End Sub
-
 End Class

@@ -141,17 +141,4 @@ Public Class OnlineTests
         Directory.CreateDirectory(Ordner)
         Return Ordner
     End Function
-
-    ''' <summary>
-    ''' Verarbeitet Fensternachrichten, bis Bedingung gilt (höchstens 30 s).
-    ''' </summary>
-    Private Shared Sub Warten(Bedingung As Func(Of Boolean))
-        Dim Uhr = Stopwatch.StartNew
-        Do Until Bedingung() OrElse Uhr.Elapsed.TotalSeconds > 30
-            Application.DoEvents()
-            Threading.Thread.Sleep(20)
-        Loop
-        Assert.True(Bedingung(), "Zeit abgelaufen")
-    End Sub
-
 End Class

@@ -157,30 +157,9 @@ Public Class Slips15aTests
         Next
     End Sub
 
-    ' Öffnet das Fenster des Schlüssels wie die Übersicht und lässt Load und Shown laufen.
-    Private Shared Function Starten(Of T As Form)(Schlüssel As String) As T
-        Fenster.Starten(Schlüssel, "UE")
-        Dim F = CType(Fenster.ObjektSuchen(Schlüssel), T)
-        Dim Uhr = Stopwatch.StartNew
-        Do Until F.Visible OrElse Uhr.Elapsed.TotalSeconds > 30
-            Application.DoEvents()
-            Thread.Sleep(20)
-        Loop
-        Application.DoEvents()
-        Assert.True(F.Visible, Schlüssel)
-        Return F
-    End Function
-
     Private Shared ReadOnly Property Modell As Object
         Get
             Return CreateObject(BcadSchlüsselNamen).ActiveDocument.ModelSpace
         End Get
     End Property
-
-    ' Die Zeilen der aktiven (letzten) Zeichnung im Auszug, die mit Anfang beginnen.
-    Private Shared Function Zeilen(Anfang As String) As String()
-        Dim Auszug = Sitzung.DumpText()
-        Return Auszug.Substring(Auszug.LastIndexOf("# BricsCAD stand-in drawing")).Split({vbCrLf, vbLf}, StringSplitOptions.RemoveEmptyEntries).
-            Where(Function(z) z.StartsWith(Anfang)).ToArray()
-    End Function
 End Class

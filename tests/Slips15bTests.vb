@@ -264,21 +264,8 @@ Public Class Slips15bTests
         Return Ordner
     End Function
 
-    ''' <summary>
-    ''' Verarbeitet Fensternachrichten, bis Bedingung gilt (höchstens 30 s).
-    ''' </summary>
-    Private Shared Sub Warten(Bedingung As Func(Of Boolean))
-        Dim Uhr = Stopwatch.StartNew
-        Do Until Bedingung() OrElse Uhr.Elapsed.TotalSeconds > 30
-            Application.DoEvents()
-            Thread.Sleep(20)
-        Loop
-        Assert.True(Bedingung(), "Zeit abgelaufen")
-    End Sub
-
     Private Sub OhneFehler()
         Application.DoEvents()
         Assert.Empty(Fehler.Select(Function(f) f.ToString))
     End Sub
-
 End Class

@@ -115,24 +115,6 @@ Public Class StandIn17aTests
         Assert.DoesNotContain("volume=24000", File.ReadAllText(Ordner & "Platte 17.dwg"))
     End Sub
 
-    ' Öffnet das Fenster des Schlüssels wie die Übersicht und lässt Load und Shown laufen.
-    Private Shared Function Starten(Of T As Form)(Schlüssel As String) As T
-        Fenster.Starten(Schlüssel, "UE")
-        Dim F = CType(Fenster.ObjektSuchen(Schlüssel), T)
-        Warten(Function() F.Visible)
-        Application.DoEvents()
-        Return F
-    End Function
-
-    Private Shared Sub Warten(Bedingung As Func(Of Boolean))
-        Dim Uhr = Stopwatch.StartNew
-        Do Until Bedingung() OrElse Uhr.Elapsed.TotalSeconds > 30
-            Application.DoEvents()
-            Thread.Sleep(20)
-        Loop
-        Assert.True(Bedingung(), "Zeit abgelaufen")
-    End Sub
-
     Private Shared ReadOnly Property Modell As Object
         Get
             Return CreateObject(BcadSchlüsselNamen).ActiveDocument.ModelSpace
@@ -148,11 +130,4 @@ Public Class StandIn17aTests
         Modell.AddExtrudedSolid(Fläche, 20, 0)
         Fläche.Delete()
     End Sub
-
-    ' Die Zeilen der aktiven Zeichnung im Auszug, die mit Anfang beginnen.
-    Private Shared Function Zeilen(Anfang As String) As String()
-        Dim Auszug = Sitzung.DumpText()
-        Return Auszug.Substring(Auszug.LastIndexOf("# BricsCAD stand-in drawing")).Split({vbCrLf, vbLf}, StringSplitOptions.RemoveEmptyEntries).
-            Where(Function(z) z.StartsWith(Anfang)).ToArray()
-    End Function
 End Class

@@ -183,19 +183,6 @@ Public Class StandIn17bTests
         CObj(BCadObj.ActiveDocument.PaperSpace).AddPViewport(New Double() {150, 100, 0}, 100, 80).Layer = "Drafting Viewports"
     End Sub
 
-    Private Shared Function Starten(Of T As Form)(Schlüssel As String) As T
-        Fenster.Starten(Schlüssel, "UE")
-        Dim F = CType(Fenster.ObjektSuchen(Schlüssel), T)
-        Dim Uhr = Stopwatch.StartNew
-        Do Until F.Visible OrElse Uhr.Elapsed.TotalSeconds > 30
-            Application.DoEvents()
-            Thread.Sleep(20)
-        Loop
-        Assert.True(F.Visible, "Zeit abgelaufen")
-        Application.DoEvents()
-        Return F
-    End Function
-
     Private Shared Function Zeilen(Anfang As String) As String()
         Return BricscadStandIn.Sitzung.DumpText().Split({vbCrLf, vbLf}, StringSplitOptions.RemoveEmptyEntries).Where(Function(z) z.StartsWith(Anfang)).ToArray()
     End Function
@@ -211,5 +198,4 @@ Public Class StandIn17bTests
     Private Shared Function Blockzeilen() As String()
         Return Zeilen("Block:")
     End Function
-
 End Class

@@ -93,25 +93,4 @@ Public Class Texte16bTests
         Return F.L.Nodes.Cast(Of TreeNode).Select(Function(n) n.Text.Trim.Split(" "c).Last()).
             Where(Function(r) r.Length = 1).Distinct().OrderBy(Function(r) r).ToArray()
     End Function
-
-    ' Öffnet das Fenster des Schlüssels wie die Übersicht und lässt Load und Shown laufen.
-    Private Shared Function Starten(Of T As Form)(Schlüssel As String) As T
-        Fenster.Starten(Schlüssel, "UE")
-        Dim F = CType(Fenster.ObjektSuchen(Schlüssel), T)
-        Dim Uhr = Stopwatch.StartNew
-        Do Until F.Visible OrElse Uhr.Elapsed.TotalSeconds > 30
-            Application.DoEvents()
-            Thread.Sleep(20)
-        Loop
-        Application.DoEvents()
-        Return F
-    End Function
-
-    ' Die Zeilen der aktiven (letzten) Zeichnung im Auszug, die mit Anfang beginnen.
-    Private Shared Function Zeilen(Anfang As String) As String()
-        Dim Auszug = Sitzung.DumpText()
-        Return Auszug.Substring(Auszug.LastIndexOf("# BricsCAD stand-in drawing")).Split({vbCrLf, vbLf}, StringSplitOptions.RemoveEmptyEntries).
-            Where(Function(z) z.StartsWith(Anfang)).ToArray()
-    End Function
-
 End Class

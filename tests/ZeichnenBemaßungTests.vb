@@ -230,20 +230,6 @@ Public Class ZeichnenBemaßungTests
         Assert.Equal(2, Zeilen().Count(Function(z) z.StartsWith("Block:") AndAlso z.Contains("AcDbPolyline" & vbTab & "06-SYMBOLE_________02")))
     End Sub
 
-    ' Öffnet das Fenster des Schlüssels wie die Übersicht und lässt Load und Shown laufen.
-    Private Shared Function Starten(Of T As Form)(Schlüssel As String) As T
-        Fenster.Starten(Schlüssel, "UE")
-        Dim F = CType(Fenster.ObjektSuchen(Schlüssel), T)
-        Dim Uhr = Stopwatch.StartNew
-        Do Until F.Visible OrElse Uhr.Elapsed.TotalSeconds > 30
-            Application.DoEvents()
-            Thread.Sleep(20)
-        Loop
-        Application.DoEvents()
-        Assert.True(F.Visible, Schlüssel)
-        Return F
-    End Function
-
     Private ReadOnly Property Modell As Object
         Get
             Return BricsCAD.ActiveDocument.ModelSpace
