@@ -82,7 +82,7 @@ Partial Public Class Ansicht
                 Case "AcDbViewport"
                     Element.Layer = "Drafting Viewports"
                     If ListeMass IsNot Nothing Then
-                        Element.CustomScale = 1 / Fu.StringInDouble(ListeMass(Reg.Lesen(Key, MaPos)).ToString.Split("|"c)(1))
+                        Element.CustomScale = MaßstabFaktor(MaPos)
                     End If
                 Case "AcDbMText"
                     Layer.NummerSeiteErstellenSetzen(13, "NZ", False, True, True)
@@ -93,6 +93,11 @@ Partial Public Class Ansicht
             End Select
         Next
     End Sub
+
+    ''' <summary>Faktor des Maßstabs an der Position MaPos (Registry-Wert) von ListeMass, z. B. 0,5 für 1:2.</summary>
+    Private Function MaßstabFaktor(MaPos As String) As Double
+        Return 1 / Fu.StringInDouble(ListeMass(Reg.Lesen(Key, MaPos)).ToString.Split("|"c)(1))
+    End Function
 
     ''' <summary>
     ''' Punkt als LISP-Liste mit Dezimalpunkt, z. B. "(List 10.5 20 0)".

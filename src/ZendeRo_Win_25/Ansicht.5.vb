@@ -57,7 +57,7 @@ Partial Public Class Ansicht
             Dim Nr As Integer = CInt(Knopf.Tag) - 1
             If Knopf.Checked Then Ansichten += LispPunkt({Ort(0) + (Nr Mod 4 - 1) * Abstand, Ort(1) + (1 - Nr \ 4) * Abstand})
         Next
-        Faktor = 1 / Fu.StringInDouble(ListeMass(Reg.Lesen(Key, "AnsichtMaPos")).ToString.Split("|"c)(1))
+        Faktor = MaßstabFaktor("AnsichtMaPos")
 
         CAD.AltParameterSichern()
         CAD.StatusAnzeige("bitte warten...", True, True)
