@@ -5,13 +5,14 @@ Partial Public Class Ansicht
     ''' Vorgaben und Anzeige der Karten "Ansicht" und "Bruch", aus Ansicht_Load nach dem Füllen der
     ''' Maßstabslisten: AnsichtMaPos (Position 9 ist 1:1), die gewählten Nebenansichten
     ''' AnsichtWahl (Tags der Knöpfe, mit Komma getrennt; 7 und 10 sind Seiten- und Draufsicht
-    ''' in europäischer Anordnung), die Blickrichtung AnsichtVon, Richtung BruchWahl und Linienart
-    ''' BruchWahlLinien des Bruchs und seine Maße.
+    ''' in europäischer Anordnung), die Blickrichtung AnsichtVon, die amerikanische Anordnung
+    ''' AnsichtAnordungA, Richtung BruchWahl und Linienart BruchWahlLinien des Bruchs und seine Maße.
     ''' </summary>
     Private Sub AnsichtUndBruchLaden()
         Reg.Vorgabe(Key, "AnsichtMaPos", 9)
         Reg.Vorgabe(Key, "AnsichtWahl", "7,10")
         Reg.Vorgabe(Key, "AnsichtVon", "AnsichtVonVorne")
+        Reg.Vorgabe(Key, "AnsichtAnordungA", False)
         Reg.Vorgabe(Key, "BruchWahl", 1)
         Reg.Vorgabe(Key, "BruchWahlLinien", 1)
         For Each Feld As NumericUpDown In {BruchLinienAbstand, BruchLinienÜberstand, BruchLinienWellenAbstand, BruchLinienWellenHöhe}
@@ -25,6 +26,8 @@ Partial Public Class Ansicht
         For Each Knopf As Button In {AnsichtVonOben, AnsichtVonUnten, AnsichtVonVorne, AnsichtVonHinten, AnsichtVonRechts, AnsichtVonLinks}
             TT.SetToolTip(Knopf, "Grundansicht von " & Knopf.Name.Substring(10).ToLower)
         Next
+        AnsichtAnordungA.Checked = CBool(Reg.Lesen(Key, "AnsichtAnordungA"))
+        AnsichtAnordungE.Checked = Not AnsichtAnordungA.Checked
         AnsichtWahlSetzen()
         AnsichtVonSetzen()
         BruchWahlSetzen()
@@ -38,7 +41,8 @@ Partial Public Class Ansicht
     ''' Lage der Grundansicht und ein Punkt, dessen größerer Abstand in X oder Y der Abstand der
     ''' Nebenansichten ist. Jede gewählte Nebenansicht liegt in der Richtung ihres Knopfes im
     ''' Raster 4 × 3 um die Mitte (Knopf 6), z. B. Knopf 10 (unten Mitte) einen Abstand unter der
-    ''' Grundansicht. _VIEWBASE läuft nur im Modellbereich und wechselt selbst in das Layout.
+    ''' Grundansicht; in amerikanischer Anordnung (AnsichtAnordungA) gespiegelt, die Draufsicht also
+    ''' darüber. _VIEWBASE läuft nur im Modellbereich und wechselt selbst in das Layout.
     ''' </summary>
     Private Function AnsichtZeichnen() As Boolean
         Dim Ort, Nachbar As Object
@@ -51,7 +55,7 @@ Partial Public Class Ansicht
         If Ort Is Nothing Then Return False
         Nachbar = CAD.GetPoint(Ort, Sp.An(62))
         If Nachbar Is Nothing Then Return False
-        Abstand = Math.Max(Math.Abs(Nachbar(0) - Ort(0)), Math.Abs(Nachbar(1) - Ort(1)))
+        Abstand = Math.Max(Math.Abs(Nachbar(0) - Ort(0)), Math.Abs(Nachbar(1) - Ort(1))) * If(CBool(Reg.Lesen(Key, "AnsichtAnordungA")), -1, 1)
         Ansichten = ""
         For Each Knopf As ToolStripButton In AnsichtWahl.Items
             Dim Nr As Integer = CInt(Knopf.Tag) - 1
@@ -122,6 +126,10 @@ Partial Public Class Ansicht
 
     Private Sub AnsichtMasstab_SelectedIndexChanged(sender As Object, e As EventArgs) Handles AnsichtMasstab.SelectedIndexChanged
         If aktuall Then Reg.Schreiben(Key, "AnsichtMaPos", AnsichtMasstab.SelectedIndex)
+    End Sub
+
+    Private Sub AnsichtAnordungA_CheckedChanged(sender As Object, e As EventArgs) Handles AnsichtAnordungA.CheckedChanged
+        If aktuall Then Reg.Schreiben(Key, "AnsichtAnordungA", AnsichtAnordungA.Checked)
     End Sub
 
     Private Sub AnsichtWahl_CheckedChanged(sender As Object, e As EventArgs) Handles AnsichtWahl1.CheckedChanged, AnsichtWahl2.CheckedChanged, AnsichtWahl3.CheckedChanged,
