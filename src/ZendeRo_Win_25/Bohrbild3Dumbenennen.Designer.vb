@@ -95,7 +95,7 @@ Partial Class Bohrbild3Dumbenennen
         Me.AutoScaleMode = System.Windows.Forms.AutoScaleMode.Font
         Me.BackColor = System.Drawing.Color.FromArgb(CType(CType(240, Byte), Integer), CType(CType(240, Byte), Integer), CType(CType(240, Byte), Integer))
         Me.CancelButton = Me.Cancel_Button
-        Me.ClientSize = New System.Drawing.Size(412, 148)
+        Me.ClientSize = New System.Drawing.Size(412, 160)
         Me.ControlBox = False
         Me.Controls.Add(Me.Frage)
         Me.Controls.Add(Me.Eingabe)
