@@ -186,6 +186,10 @@ Public Class Nut
         F2.Tag = "B"
         F2 = F1.Nodes.Add(D & "_5", "3D", 7, 7)
         F2.Tag = "B"
+        If Programm.ProgArtWahl = 0 Then 'Auf 2D kein 3D
+            F1.Nodes(F1.Nodes.Count - 1).ForeColor = Color.Gray
+            F1.Nodes(F1.Nodes.Count - 1).Tag = "2D"
+        End If
 
         D = "DIN6885-3"
         F0 = L0.Nodes.Add(D, D, 2, 2)
@@ -214,6 +218,10 @@ Public Class Nut
         F2.Tag = "B"
         F2 = F1.Nodes.Add(D & "_5", "3D", 7, 7)
         F2.Tag = "B"
+        If Programm.ProgArtWahl = 0 Then 'Auf 2D kein 3D
+            F1.Nodes(F1.Nodes.Count - 1).ForeColor = Color.Gray
+            F1.Nodes(F1.Nodes.Count - 1).Tag = "2D"
+        End If
         Call Fu.BrowserPosSetzen(Me, L0, Key)
     End Sub
     Private Sub L_Afterselect(sender As Object, e As TreeViewEventArgs) Handles L0.AfterSelect

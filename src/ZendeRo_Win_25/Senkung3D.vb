@@ -316,6 +316,8 @@ Public Class Senkung3D
         Dim Reihe As Short
 
         Reihe = CShort(Reg.Lesen(Key, "REIHE"))
+        ' Read before Clear: Mono raises AfterSelect inside Clear and Add, which overwrites POS_Browser.
+        Dim Pos_Browser = CStr(Reg.Lesen(Key, "POS_Browser"))
 
         L.Nodes.Clear()
         If Reihe = 0 Or Reihe = 1 Then L.Nodes.Add("DIN974-1 f", "DIN 974-1 f", 0, 0)
@@ -341,7 +343,6 @@ Public Class Senkung3D
         If Reihe = 0 Or Reihe = 2 Then L.Nodes.Add("DIN74 R m", "DIN 74 R m", 8, 8)
 
         Dim TN() As TreeNode
-        Dim Pos_Browser = CStr(Reg.Lesen(Key, "POS_Browser"))
         Try
             ' Find returns an empty array when the stored norm is not in this series. TN(0) then
             ' throws, and the catch falls back to the first node.
