@@ -478,10 +478,11 @@ Public Class OnlineBibliothek
                         Select Case ProgrammWahl
                             Case "PM"
                                 ' PM and BS mirror the remote path below the local root. Example:
-                                ' tag "/Download/PM-Daten-BuS/A/B/" appends "A\B\".
-                                Pfad = PfadFestplattenStammVerzeichnis & Nod.Tag.ToString.Replace(UrlDatenPfad, "").Replace("/", "\")
+                                ' tag "/Download/PM-Daten-BuS/A/B/" appends "A\B\" ("A/B/" under Mono,
+                                ' whose Bitmap below takes no "\").
+                                Pfad = PfadFestplattenStammVerzeichnis & Nod.Tag.ToString.Replace(UrlDatenPfad, "").Replace("/", Path.DirectorySeparatorChar)
                                 Suche = ""
-                                Reg.Schreiben("V_OE", "ProjektUnterVerzeichnisAK", Nod.Text & "\")
+                                Reg.Schreiben("V_OE", "ProjektUnterVerzeichnisAK", Pfad.Substring(PfadFestplattenStammVerzeichnis.Length))
                             Case "BS"
                                 Pfad = PfadFestplattenStammVerzeichnis & Nod.Tag.ToString.Replace(UrlDatenPfad, "").Replace("/", "\")
                                 Suche = ""

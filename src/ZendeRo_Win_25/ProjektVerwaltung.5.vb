@@ -274,7 +274,7 @@ Partial Public Class ProjektVerwaltung
     Private Sub L0_Ts_Löschen_Click(sender As Object, e As EventArgs) Handles L0_Ts_Löschen.Click
         If L0.SelectedNode Is Nothing OrElse L0.SelectedNode.Level = 0 Then Exit Sub
         Dim Pfad As String = L0_GewähltesProjektVerzeichnis()
-        If MsgBox(Pfad, MsgBoxStyle.YesNo Or MsgBoxStyle.Question, Text) <> MsgBoxResult.Yes Then Exit Sub
+        If MsgBox(Sp.ZPv(28) & vbNewLine & vbNewLine & Pfad, MsgBoxStyle.YesNo Or MsgBoxStyle.Question, Text) <> MsgBoxResult.Yes Then Exit Sub
         Try
             Directory.Delete(Pfad, True)
         Catch ex As Exception
@@ -445,7 +445,7 @@ Partial Public Class ProjektVerwaltung
     Private Sub L1_Ts_Löschen_Click(sender As Object, e As EventArgs) Handles L1_Ts_Löschen.Click
         Dim Datei As String = GewählteZeichnung()
         If Datei = "" Then Exit Sub
-        If MsgBox(Datei & ".dwg", MsgBoxStyle.YesNo Or MsgBoxStyle.Question, Text) <> MsgBoxResult.Yes Then Exit Sub
+        If MsgBox(Sp.ZPv(29) & vbNewLine & vbNewLine & Datei & ".dwg", MsgBoxStyle.YesNo Or MsgBoxStyle.Question, Text) <> MsgBoxResult.Yes Then Exit Sub
         Try
             If File.Exists(Datei & ".dwg") Then File.Delete(Datei & ".dwg")
             If File.Exists(Datei & ".wmf") Then File.Delete(Datei & ".wmf")
