@@ -121,7 +121,8 @@ Public Class BegrüßungStart
     End Sub
 
     Private Sub BegrüßungStart_Load(sender As Object, e As EventArgs) Handles MyBase.Load
-        Text = Programm.Überschrift.Trim
+        ' Like the other windows' titles, with the program's name before " - nicht lizenziert".
+        Text = Sp.Sich(92) & Programm.Überschrift
         Info.Text = Programm.FehlerMeldung
         AkName.Text = CStr(Reg.Lesen("O_EI", "AkName"))
         AkCode.Text = CStr(Reg.Lesen("O_EI", "AkCode"))
@@ -131,6 +132,7 @@ Public Class BegrüßungStart
             ' Where WMI is missing (Mono), the searcher in AnCodeErstellen cannot be created.
             AnCode.Text = ""
         End Try
+        If Reg.Lesen("O_EI", "mTT") Then mnuTsAus.ToolTipText = Sp.A(29)
         mnuTS.Cursor = Cursors.Hand
     End Sub
 
@@ -138,7 +140,7 @@ Public Class BegrüßungStart
         Reg.Schreiben("O_EI", "AkName", AkName.Text.Trim)
         Reg.Schreiben("O_EI", "AkCode", AkCode.Text.Trim)
         Si.VersionsArtPrüfen()
-        Text = Programm.Überschrift.Trim
+        Text = Sp.Sich(92) & Programm.Überschrift
         If Programm.Lizenziert Then
             DialogResult = DialogResult.OK
         Else

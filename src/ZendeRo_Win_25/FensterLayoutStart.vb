@@ -96,11 +96,35 @@ Public Class FensterLayoutStart
         Return CStr(Reg.Lesen("O_EI", "FixListe")).Split(New Char() {"|"c}, StringSplitOptions.RemoveEmptyEntries)
     End Function
 
+    ''' <summary>
+    ''' The name of a window as the overview shows it (ÜbersichtEinstellen: the first text of the
+    ''' window's section), by its key; M_PG and M_ZA_ZRA, opened from Profile and Zahnrad, by their
+    ''' titles. A key without a name stays as it is.
+    ''' </summary>
+    Private Shared Function FensterName(Schlüssel As String) As String
+        Dim Namen As New Dictionary(Of String, String) From {
+            {"UE", Sp.Ues(0)}, {"Z_BO", Sp.Bo(0)}, {"Z_GE", Sp.Ge(0)}, {"Z_NU", Sp.Nu(0)}, {"Z_SE", Sp.Se(0)}, {"Z_EI", Sp.Eins(0)},
+            {"Z_MI", Sp.Lin(0)}, {"Z_SR", Sp.SRA(0)}, {"Z_RA", Sp.Rad(0)}, {"Z_FA", Sp.Fas(0)},
+            {"3_BO", Sp.BO3(0)}, {"3_GE", Sp.GE3(0)}, {"3_GZ", Sp.GZ3(0)}, {"3_NT", Sp.NT3(0)}, {"3_SE", Sp.SE3(0)}, {"3_EI", Sp.EI3(0)},
+            {"3_TE", Sp.TE3(0)}, {"3_FS", Sp.FR3(0)}, {"3_RA", Sp.RA3(0)}, {"3_ZB", Sp.ZE3(0)}, {"3_BB", Sp.BB3(0)}, {"3_GC", Sp.GC3(0)},
+            {"S_OF", Sp.OFZ(0)}, {"S_TE", Sp.Text(0)}, {"S_FL", Sp.FLT(0)}, {"S_SC", Sp.Schw(0)}, {"S_KS", Sp.Ka(0)}, {"S_FS", Sp.Fre(0)},
+            {"S_RA", Sp.Rae(0)}, {"S_ZB", Sp.Zen(0)}, {"B_TB", Sp.BT(0)}, {"B_TO", Sp.Tol(0)}, {"B_TL", Sp.Tol(22)},
+            {"M_SC", Sp.Sch(0)}, {"M_SSI", Sp.SSI(0)}, {"M_MU", Sp.Mu(0)}, {"M_SI", Sp.SI(0)}, {"M_SA", Sp.SA(0)}, {"M_SS", Sp.SS(0)},
+            {"M_GS", Sp.GS(0)}, {"M_SR", Sp.SiRi(0)}, {"M_FE", Sp.Fed(0)}, {"M_PR", Sp.Pro(0)}, {"M_KU", Sp.Wälz(0)}, {"M_BZ", Sp.BZ(0)},
+            {"M_ZA", Sp.ZA(0)}, {"M_PG", Sp.Pro(32)}, {"M_ZA_ZRA", Sp.ZAA(0)},
+            {"V_NE", Sp.ND(0)}, {"V_RA", Sp.Ra(0)}, {"V_AN", Sp.An(0)}, {"V_OE", Sp.ZPv(0)}, {"V_DE", Sp.DE(0)},
+            {"V_PO", Sp.PosER(0)}, {"V_ST", Sp.PosSt(0)}, {"P_BS", Sp.BuS(0)}, {"P_TE", Sp.Te(0)}, {"P_ER", Sp.ER(0)}, {"P_SV", Sp.SV(0)},
+            {"P_CN", Sp.CNC(0)}, {"P_AL", Sp.ATT(0)}, {"P_DE", Sp.Des(0)}, {"P_BK", Sp.BKS(0)},
+            {"O_LA", Sp.La(0)}, {"O_LS", Sp.LS(0)}, {"O_EI", Sp.EiSt(0)}, {"O_MA", Sp.Mass(0)}, {"O_RE", Sp.Ref(0)}, {"O_PE", Sp.PosEi(0)}}
+        Return If(Namen.ContainsKey(Schlüssel), Namen(Schlüssel), Schlüssel)
+    End Function
+
     Private Sub FensterLayoutStart_Load(sender As Object, e As EventArgs) Handles MyBase.Load
         Wiederherstellen = False
         Text = "Fensterlayout" & Programm.Überschrift
         Liste.Items.Clear()
-        Liste.Items.AddRange(FixSchlüssel())
+        ' The list only shows the names; OK reopens the windows by the keys of FixSchlüssel.
+        Liste.Items.AddRange(FixSchlüssel().Select(AddressOf FensterName).ToArray())
         mnuTS.Cursor = Cursors.Hand
     End Sub
 

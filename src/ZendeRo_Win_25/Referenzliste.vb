@@ -74,9 +74,25 @@ Public Class Referenzliste
         Next
         ' ProNorm0 names the norm a part is listed under.
         ProListeTeile.Columns("ProNorm0").HeaderText = "Norm"
+        TabPro.Text = Sp.Ref(6)
+        TabKu.Text = Sp.Ref(7)
+        ProListeTeile.Columns("ProTeileNr").HeaderText = Sp.Ref(8)
+        KuListeTeile.Columns("KuTeileNr").HeaderText = Sp.Ref(8)
+        KuListeTeile.Columns("KuTeileMaß").HeaderText = Sp.Ref(9)
+        ProListeTeile.Columns("ProBezeichnung1").HeaderText = Sp.PosListe(3)
+        ProListeTeile.Columns("ProBezeichnung2").HeaderText = Sp.PosListe(4)
+        ' The customer columns KuZeichnungsNr (2) to KuPreisEinheit (13) are the part data of the
+        ' same index in Sp.PosListe, as the Pos window names them; Bemerkung is its index 19.
+        For N As Short = 2 To 13
+            KuListeTeile.Columns(N).HeaderText = Sp.PosListe(N)
+        Next
+        KuListeTeile.Columns("KuBemerkung").HeaderText = Sp.PosListe(19)
         Listen.ProgrammRefListeLesen(ProListeTeile)
         Listen.KundenRefListeLesen(KuListeTeile)
-        If Reg.Lesen("O_EI", "mTT") Then mnuTsOnlBib.ToolTipText = Sp.OB(0)
+        If Reg.Lesen("O_EI", "mTT") Then
+            mnuTsOnlBib.ToolTipText = Sp.OB(0)
+            mnuTsSpeichern.ToolTipText = Sp.Te(49)
+        End If
     End Sub
 
     Private Sub mnuTsSpeichern_Click(sender As Object, e As EventArgs) Handles mnuTsSpeichern.Click
