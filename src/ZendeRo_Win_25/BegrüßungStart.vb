@@ -122,7 +122,7 @@ Public Class BegrüßungStart
 
     Private Sub BegrüßungStart_Load(sender As Object, e As EventArgs) Handles MyBase.Load
         ' Like the other windows' titles, with the program's name before " - nicht lizenziert".
-        Text = Sp.Sich(92) & Programm.Überschrift
+        Text = Sp.Sich(1) & Programm.Überschrift
         Info.Text = Programm.FehlerMeldung
         AkName.Text = CStr(Reg.Lesen("O_EI", "AkName"))
         AkCode.Text = CStr(Reg.Lesen("O_EI", "AkCode"))
@@ -140,7 +140,7 @@ Public Class BegrüßungStart
         Reg.Schreiben("O_EI", "AkName", AkName.Text.Trim)
         Reg.Schreiben("O_EI", "AkCode", AkCode.Text.Trim)
         Si.VersionsArtPrüfen()
-        Text = Sp.Sich(92) & Programm.Überschrift
+        Text = Sp.Sich(1) & Programm.Überschrift
         If Programm.Lizenziert Then
             DialogResult = DialogResult.OK
         Else

@@ -74,11 +74,11 @@ Public Class Referenzliste
         Next
         ' ProNorm0 names the norm a part is listed under.
         ProListeTeile.Columns("ProNorm0").HeaderText = "Norm"
-        TabPro.Text = Sp.Ref(6)
-        TabKu.Text = Sp.Ref(7)
-        ProListeTeile.Columns("ProTeileNr").HeaderText = Sp.Ref(8)
-        KuListeTeile.Columns("KuTeileNr").HeaderText = Sp.Ref(8)
-        KuListeTeile.Columns("KuTeileMaß").HeaderText = Sp.Ref(9)
+        TabPro.Text = Sp.OB(1)
+        TabKu.Text = Sp.OB(2)
+        ProListeTeile.Columns("ProTeileNr").HeaderText = Sp.PosListe(16)
+        KuListeTeile.Columns("KuTeileNr").HeaderText = Sp.PosListe(16)
+        KuListeTeile.Columns("KuTeileMaß").HeaderText = Sp.PosListe(17)
         ProListeTeile.Columns("ProBezeichnung1").HeaderText = Sp.PosListe(3)
         ProListeTeile.Columns("ProBezeichnung2").HeaderText = Sp.PosListe(4)
         ' The customer columns KuZeichnungsNr (2) to KuPreisEinheit (13) are the part data of the
