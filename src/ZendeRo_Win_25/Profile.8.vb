@@ -1102,11 +1102,14 @@ Partial Public Class Profile
                             os.delete()
 
                             Layer.NummerSeiteErstellenSetzen(1, "ME", False, False, True)
-                            ' The inserted block is exploded again, and only the first entity
-                            ' returned is used as the extrusion profile.
+                            ' The inserted block is exploded again. Its region is the extrusion
+                            ' profile; the rest (with mH the sharp outline drawn before the
+                            ' region) is deleted.
                             Polylinie = ProfilObjekt.explode()
                             ProfilObjekt.Delete()
-                            ProfilObjekt = Polylinie(0)
+                            For Each os In Polylinie
+                                If os.ObjectName = "AcDbRegion" Then ProfilObjekt = os Else os.Delete()
+                            Next
                             CAD.AddExtrudedSolidAlongPath(ProfilObjekt, varTemp, True, False)
                             ' First cut wall: P0 and P1 are the first vertices of the two offset
                             ' lines at the path elevation, and P2 and P3 lie above them at Z + Y1.

@@ -479,7 +479,7 @@ Namespace BricscadStandIn
             Throw New LispFehler("no function definition: " & Name)
         End Function
 
-        ''' <summary>(ssget "X" filter) over model and paper space, (ssget "_C"|"_W" p1 p2 filter) a crossing or window; otherwise the user picks (answer queue).</summary>
+        ''' <summary>(ssget "X" filter) over model and paper space, newest first, (ssget "_C"|"_W" p1 p2 filter) a crossing or window; otherwise the user picks (answer queue).</summary>
         Private Function Auswahl(d As Dokument, a As List(Of Object)) As Object
             Dim f As New Filter
             Dim filterListe = TryCast(a.LastOrDefault(), List(Of Object))
@@ -492,7 +492,7 @@ Namespace BricscadStandIn
             Dim s As New LispAuswahl
             Dim modus = If(a.Count > 0 AndAlso TypeOf a(0) Is String, CStr(a(0)).Trim().TrimStart("_"c).ToUpperInvariant(), "")
             If modus = "X" Then
-                s.Elemente.AddRange(d.mModell.Liste.Concat(d.mPapier.Liste).Where(Function(e) f.Passt(e)))
+                s.Elemente.AddRange(d.mModell.Liste.Concat(d.mPapier.Liste).Where(Function(e) f.Passt(e)).OrderByDescending(Function(e) e.Nr))
             ElseIf (modus = "C" OrElse modus = "W") AndAlso a.Count >= 3 Then
                 ' A crossing or window between the two points: no pick of the user.
                 Dim fenster As New Auswahlsatz("", Nothing)
