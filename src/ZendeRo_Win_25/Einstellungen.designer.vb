@@ -1046,7 +1046,7 @@ Partial Class Einstellungen
         Me.Panel6.Controls.Add(Me.FensterP_1)
         Me.Panel6.Controls.Add(Me.PictureBox1)
         Me.Panel6.Font = New System.Drawing.Font("Microsoft Sans Serif", 8.25!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
-        Me.Panel6.Location = New System.Drawing.Point(74, 131)
+        Me.Panel6.Location = New System.Drawing.Point(60, 131)
         Me.Panel6.Name = "Panel6"
         Me.Panel6.Size = New System.Drawing.Size(388, 150)
         Me.Panel6.TabIndex = 38

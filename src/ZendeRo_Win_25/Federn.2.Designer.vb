@@ -231,7 +231,7 @@ Partial Friend Class Federn
         Me.DF.Controls.Add(Me.Label5)
         Me.DF.Location = New System.Drawing.Point(0, 0)
         Me.DF.Name = "DF"
-        Me.DF.Size = New System.Drawing.Size(300, 214)
+        Me.DF.Size = New System.Drawing.Size(300, 208)
         Me.DF.TabIndex = 0
         '
         'ZF
@@ -253,7 +253,7 @@ Partial Friend Class Federn
         Me.ZF.Controls.Add(Me.Label7)
         Me.ZF.Location = New System.Drawing.Point(0, 0)
         Me.ZF.Name = "ZF"
-        Me.ZF.Size = New System.Drawing.Size(300, 214)
+        Me.ZF.Size = New System.Drawing.Size(300, 208)
         Me.ZF.TabIndex = 0
         '
         'Label1
@@ -558,7 +558,7 @@ Partial Friend Class Federn
         Me.vZ.BackColor = System.Drawing.Color.FromArgb(CType(CType(230, Byte), Integer), CType(CType(230, Byte), Integer), CType(CType(230, Byte), Integer))
         Me.vZ.Cursor = System.Windows.Forms.Cursors.Hand
         Me.vZ.FlatStyle = System.Windows.Forms.FlatStyle.Flat
-        Me.vZ.Location = New System.Drawing.Point(10, 222)
+        Me.vZ.Location = New System.Drawing.Point(10, 210)
         Me.vZ.Name = "vZ"
         Me.vZ.Padding = New System.Windows.Forms.Padding(5, 0, 0, 0)
         Me.vZ.Size = New System.Drawing.Size(280, 17)
@@ -571,7 +571,7 @@ Partial Friend Class Federn
         Me.mM.BackColor = System.Drawing.Color.FromArgb(CType(CType(230, Byte), Integer), CType(CType(230, Byte), Integer), CType(CType(230, Byte), Integer))
         Me.mM.Cursor = System.Windows.Forms.Cursors.Hand
         Me.mM.FlatStyle = System.Windows.Forms.FlatStyle.Flat
-        Me.mM.Location = New System.Drawing.Point(10, 244)
+        Me.mM.Location = New System.Drawing.Point(10, 228)
         Me.mM.Name = "mM"
         Me.mM.Padding = New System.Windows.Forms.Padding(5, 0, 0, 0)
         Me.mM.Size = New System.Drawing.Size(280, 17)
@@ -584,7 +584,7 @@ Partial Friend Class Federn
         Me.mB.BackColor = System.Drawing.Color.FromArgb(CType(CType(230, Byte), Integer), CType(CType(230, Byte), Integer), CType(CType(230, Byte), Integer))
         Me.mB.Cursor = System.Windows.Forms.Cursors.Hand
         Me.mB.FlatStyle = System.Windows.Forms.FlatStyle.Flat
-        Me.mB.Location = New System.Drawing.Point(10, 266)
+        Me.mB.Location = New System.Drawing.Point(10, 246)
         Me.mB.Name = "mB"
         Me.mB.Padding = New System.Windows.Forms.Padding(5, 0, 0, 0)
         Me.mB.Size = New System.Drawing.Size(280, 17)
@@ -597,7 +597,7 @@ Partial Friend Class Federn
         Me.mH.BackColor = System.Drawing.Color.FromArgb(CType(CType(230, Byte), Integer), CType(CType(230, Byte), Integer), CType(CType(230, Byte), Integer))
         Me.mH.Cursor = System.Windows.Forms.Cursors.Hand
         Me.mH.FlatStyle = System.Windows.Forms.FlatStyle.Flat
-        Me.mH.Location = New System.Drawing.Point(10, 288)
+        Me.mH.Location = New System.Drawing.Point(10, 264)
         Me.mH.Name = "mH"
         Me.mH.Padding = New System.Windows.Forms.Padding(5, 0, 0, 0)
         Me.mH.Size = New System.Drawing.Size(280, 17)
@@ -610,7 +610,7 @@ Partial Friend Class Federn
         Me.iSch.BackColor = System.Drawing.Color.FromArgb(CType(CType(230, Byte), Integer), CType(CType(230, Byte), Integer), CType(CType(230, Byte), Integer))
         Me.iSch.Cursor = System.Windows.Forms.Cursors.Hand
         Me.iSch.FlatStyle = System.Windows.Forms.FlatStyle.Flat
-        Me.iSch.Location = New System.Drawing.Point(10, 310)
+        Me.iSch.Location = New System.Drawing.Point(10, 282)
         Me.iSch.Name = "iSch"
         Me.iSch.Padding = New System.Windows.Forms.Padding(5, 0, 0, 0)
         Me.iSch.Size = New System.Drawing.Size(280, 17)
@@ -836,7 +836,7 @@ Partial Friend Class Federn
         'Federn
         '
         Me.AutoScaleDimensions = New System.Drawing.SizeF(6.0!, 13.0!)
-        Me.AutoScaleMode = System.Windows.Forms.AutoScaleMode.Font
+        Me.AutoScaleMode = System.Windows.Forms.AutoScaleMode.None
         Me.BackColor = System.Drawing.Color.FromArgb(CType(CType(240, Byte), Integer), CType(CType(240, Byte), Integer), CType(CType(240, Byte), Integer))
         Me.CancelButton = Me.ESC
         Me.ClientSize = New System.Drawing.Size(584, 521)

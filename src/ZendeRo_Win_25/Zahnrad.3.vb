@@ -161,6 +161,8 @@ Partial Public Class Zahnrad
     Private Sub BrowserAnzeige()
         Dim Arten() As String = {"ZA780", "ZAN780", "ZANN780", "ZI780", "ZS780", "ZSR780"}
         Dim Ansichten() As String = {Sp.A(98) & " vereinfacht", Sp.A(97), Sp.A(101), Sp.A(98), Sp.A(102)}
+        ' Die Zahnstangen zeichnen in 1 bis 4 Seitenansicht, Umriss, Zahnkontur und Zahnkontur mit Schraffur.
+        Dim AnsichtenZS() As String = {Sp.ZA(1), Sp.ZA(2), Sp.ZA(3), Sp.ZA(4), Sp.A(102)}
         Dim TN, Knoten As TreeNode
         Dim Nodes() As TreeNode
 
@@ -168,7 +170,7 @@ Partial Public Class Zahnrad
         For a As Integer = 0 To Arten.Length - 1
             TN = L.Nodes.Add(Arten(a), Sp.ZA(20 + a), a * 5, a * 5)
             For v As Integer = 1 To 5
-                Knoten = TN.Nodes.Add(Arten(a) & "_" & v, Ansichten(v - 1), a * 5 + Math.Min(v, 4), a * 5 + Math.Min(v, 4))
+                Knoten = TN.Nodes.Add(Arten(a) & "_" & v, If(a < 4, Ansichten(v - 1), AnsichtenZS(v - 1)), a * 5 + Math.Min(v, 4), a * 5 + Math.Min(v, 4))
                 If v = 5 And Programm.ProgArtWahl = 0 Then
                     Knoten.ForeColor = Color.Gray
                     Knoten.Tag = "2D"
