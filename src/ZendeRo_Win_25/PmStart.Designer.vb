@@ -65,9 +65,11 @@ Partial Class PmStart
         Me.Controls.Add(Me.mnuTS)
         Me.FormBorderStyle = System.Windows.Forms.FormBorderStyle.None
         Me.Icon = CType(resources.GetObject("$this.Icon"), System.Drawing.Icon)
+        Me.Location = New System.Drawing.Point(-32000, -32000)
         Me.MaximizeBox = False
         Me.Name = "PmStart"
         Me.ShowInTaskbar = False
+        Me.StartPosition = System.Windows.Forms.FormStartPosition.Manual
         Me.WindowState = System.Windows.Forms.FormWindowState.Minimized
         Me.mnuTS.ResumeLayout(False)
         Me.mnuTS.PerformLayout()

@@ -74,7 +74,11 @@ Partial Public Class Übersicht
             mnuTsFix.ToolTipText = Sp.A(26)
             mnuTsErw.ToolTipText = Sp.A(25)
             mnuStVideo.ToolTipText = Sp.A(12)
+            mnuTsStartBcad.ToolTipText = Sp.A(30)
         End If
+        ' Aus heißt keine Tooltips, auch nicht die Texte des Designers (AutoToolTip).
+        mnuÜbersicht.ShowItemToolTips = Tipps
+        mnuTS.ShowItemToolTips = Tipps
 
         Stamm.Expand()
         L.EndUpdate()
