@@ -62,8 +62,10 @@ Public Class Issue22OnlineProjektTests
             Uhr.Dispose()
         End Try
 
-        Dim Zeichnungen = Directory.GetFiles(Stamm, "*.dwg", SearchOption.AllDirectories).Select(Function(d) Path.GetFileName(d)).OrderBy(Function(d) d).ToArray
-        Assert.Equal({"Anschlag_0001.dwg", "Spannbacke_0001.dwg"}, Zeichnungen)
+        ' Jede Zeichnung liegt in ihrem eigenen Ordner, wie auf dem Server.
+        Dim Zeichnungen = Directory.GetFiles(Stamm, "*_0001.*", SearchOption.AllDirectories).Select(Function(d) d.Substring(Stamm.Length).Replace(Path.DirectorySeparatorChar, "/"c)).OrderBy(Function(d) d, StringComparer.Ordinal).ToArray
+        Assert.Equal({"Vorrichtungen/Einzelteile/Anschlag_0001.dwg", "Vorrichtungen/Einzelteile/Anschlag_0001.wmf",
+                      "Vorrichtungen/Spannbacke_0001.dwg", "Vorrichtungen/Spannbacke_0001.wmf"}, Zeichnungen)
         ' Gewählt ist der zuletzt geladene Ordner, die Liste zeigt seine Zeichnung.
         Assert.Equal(Stamm & Path.Combine("Vorrichtungen", "Einzelteile") & Path.DirectorySeparatorChar, PV.L0_GewähltesProjektVerzeichnis())
         Assert.Contains("Anschlag_0001", PV.L1.Rows.Cast(Of DataGridViewRow).Select(Function(z) CStr(z.Cells("L1_DateiNamen").Value)))

@@ -26,7 +26,7 @@ Public Class OnlineTests
             Assert.Equal({"Flansche", "Platten"}, Texte(F.L.Nodes))
             Dim Platten As TreeNode = F.L.Nodes("/Download/PM-Daten-Bohrloch/Platten/")
             Assert.Equal({"Platten-4xM8_0001", "Platten-6xM10_0001"}, Texte(Platten.Nodes))
-            Assert.Equal("/Download/PM-Daten-Bohrloch/Platten/Platten-4xM8_0001", Platten.Nodes(0).Tag)
+            Assert.Equal("/Download/PM-Daten-Bohrloch/Platten/Platten-4xM8_0001", Platten.Nodes.Cast(Of TreeNode).Single(Function(k) k.Text = "Platten-4xM8_0001").Tag)
 
             ' Häkchen am Ordner wählt seine Zeichnungen, OK lädt sie mit den Beschreibungen.
             Platten.Checked = True

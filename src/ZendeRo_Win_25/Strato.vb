@@ -74,14 +74,16 @@ Module Strato
     ''' <summary>
     ''' Inhalt eines Server-Verzeichnisses mit "." und ".." an Stelle 0 und 1, denn die Aufrufer
     ''' überspringen die ersten beiden Einträge. OpenSSH liefert die Reihenfolge des
-    ''' Dateisystems, in der die beiden auch mitten in der Liste stehen können.
+    ''' Dateisystems, in der die beiden auch mitten in der Liste stehen können. Danach folgen die
+    ''' Unterordner, dann die Dateien, je nach Namen: die Aufrufer gehen die Liste rückwärts durch
+    ''' und speichern eine Zeichnung im zuletzt bearbeiteten Ordner.
     ''' </summary>
     ''' <param name="Pfad">Verzeichnis auf dem Server, z.B. "/Download/PM-Daten-BuS/"</param>
     Public Function VerzeichnisLesen(Pfad As String) As List(Of ISftpFile)
         Verbinden()
         Dim Liste = Client.ListDirectory(Pfad).ToList
         Dim Punkte = Liste.Where(Function(d) d.Name = "." OrElse d.Name = "..").OrderBy(Function(d) d.Name.Length).ToList
-        Return Punkte.Concat(Liste.Where(Function(d) Not Punkte.Contains(d))).ToList
+        Return Punkte.Concat(Liste.Where(Function(d) Not Punkte.Contains(d)).OrderBy(Function(d) If(d.IsDirectory, 0, 1)).ThenBy(Function(d) d.Name, StringComparer.Ordinal)).ToList
     End Function
 
     ''' <summary>
