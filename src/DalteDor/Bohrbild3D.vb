@@ -456,7 +456,8 @@ Public Class Bohrbild3D
                 If CAD.SearchBlockRef(Namen.Text, False) Is Nothing Then
                     Namen.ForeColor = Color.Black
                     FehlerInfoEingabe.Text = ""
-                    If Namen.ForeColor = Color.Black Then LochbildErstellen()
+                    ErstellenPrüfen()
+                    If FehlerInfoEingabe.Text = "" Then LochbildErstellen()
                 Else
                     Namen.ForeColor = Color.Red
                     FehlerInfoEingabe.Text = "Name ist in der Zeichnung schon vorhanden!"
@@ -468,6 +469,7 @@ Public Class Bohrbild3D
     Private Sub LochbildEinfügen(WieErstellen As Short)
         Dim Datei As String
         Dim Name As String
+        If ListeErstellen.SelectedItem Is Nothing Then Exit Sub
         Name = ListeErstellen.SelectedItem.ToString
         ' The path goes to the CAD side with forward slashes.
         Datei = PfadDwg3D.Replace("\", "/") & Name
@@ -558,7 +560,7 @@ Public Class Bohrbild3D
                                 ' pattern name on the first line.
                                 Text = Text.Replace("_", ",")
                             Else
-                                Text = Text & Bild.name
+                                Text = Text & vbNewLine & " - " & Bild.name
                             End If
                             Try
                                 Bild.Explode()
