@@ -263,9 +263,13 @@ Partial Friend Class CAD
     Public Shared Sub AltParameterSetzen()
         Try
             With BCadObj.ActiveDocument
-                ' CLAYER is restored first. Any failure jumps to the empty Catch and skips all the
-                ' variables after it.
-                .SetVariable("CLAYER", DatenAltParameter.CLAYER)
+                ' CLAYER is restored first. If that fails, the remaining variables are still
+                ' restored and the error flag is set.
+                Try
+                    .SetVariable("CLAYER", DatenAltParameter.CLAYER)
+                Catch exLayer As Exception
+                    DatenAltParameter.Fehler = True
+                End Try
                 .SetVariable("OSMODE", DatenAltParameter.OSMODE)
                 .SetVariable("3DOSMODE", DatenAltParameter.OSMODE3D)
                 .SetVariable("SNAPMODE", DatenAltParameter.SNAPMODE)
@@ -289,6 +293,7 @@ Partial Friend Class CAD
                 End If
             End With
         Catch ex As Exception
+            DatenAltParameter.Fehler = True
         End Try
     End Sub
     ''' <summary>
