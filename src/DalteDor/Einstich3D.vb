@@ -49,15 +49,15 @@ Public Class Einstich3D
         Reg.Vorgabe(Key, "TsFix", False)
 
         ' The suffix matches W, so each groove type keeps its own set of dimensions.
-        Reg.Vorgabe(Key, "d1_1", 8.0)
-        Reg.Vorgabe(Key, "d2_1", 10.0)
+        Reg.Vorgabe(Key, "d1_1", 10.0)
+        Reg.Vorgabe(Key, "d2_1", 8.0)
         Reg.Vorgabe(Key, "m_1", 0.9)
         Reg.Vorgabe(Key, "n_1", 0.6)
         Reg.Vorgabe(Key, "F1_1", 0.1)
         Reg.Vorgabe(Key, "F2_1", 0.1)
 
-        Reg.Vorgabe(Key, "d1_2", 10.0)
-        Reg.Vorgabe(Key, "d2_2", 6.5)
+        Reg.Vorgabe(Key, "d1_2", 6.5)
+        Reg.Vorgabe(Key, "d2_2", 10.0)
         Reg.Vorgabe(Key, "m_2", 2.0)
         Reg.Vorgabe(Key, "n_2", 0.5)
         Reg.Vorgabe(Key, "F1_2", 0.1)
