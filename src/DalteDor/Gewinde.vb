@@ -595,7 +595,7 @@ Partial Friend Class Gewinde
                 CAD.AddLine(P0, 5, 8)
                 CAD.AddLine(P0, 8, 3)
                 If mM.Checked = True Then : Layer.NummerSeiteErstellenSetzen(5, "ZE") : CAD.AddLine(P0, 10, 11) : End If
-                If mB.Checked = True Then : Layer.NummerSeiteErstellenSetzen(9, "ZE,true", False) : CAD.AddDimLinear(P0, 6, 2, -AbMutter, "V") : CAD.AddDimLinear(P0, 0, 5, AbMutter, "H", Toleranz1kl) : CAD.AddDimLinear(P0, 5, 3, AbMutter, "V") : End If
+                If mB.Checked = True Then : Layer.NummerSeiteErstellenSetzen(9, "ZE", False) : CAD.AddDimLinear(P0, 6, 2, -AbMutter, "V") : CAD.AddDimLinear(P0, 0, 5, AbMutter, "H", Toleranz1kl) : CAD.AddDimLinear(P0, 5, 3, AbMutter, "V") : End If
                 If mH.Checked = True Then : Layer.NummerSeiteErstellenSetzen(7, "ZE", False) : CAD.AddLine(P0, 0, 5) : End If
             Case 6
                 Grad = 270
@@ -753,16 +753,16 @@ Partial Friend Class Gewinde
                                 P3(0, 0) = (GW / 2) - Win1
                                 P3(0, 1) = P3(0, 1) - (Ls / 2)
                                 P2 = CAD.Polar(P3, 0, WinA, Win1)
+                                ' The first point is then forced to y = 0 and the arc centre is
+                                ' shifted by the same amount.
+                                P5(i, 0) = P2(0)
+                                P5(i, 1) = P2(1)
                                 If i = 1 Then
                                     P5(i, 1) = 0
                                     P3(0, 1) = P3(0, 1) - P2(1)
                                 Else
                                     P5(i, 1) = P2(1)
                                 End If
-                                ' This overwrites the y set just above, so of the i = 1 branch
-                                ' only the centre shift takes effect.
-                                P5(i, 0) = P2(0)
-                                P5(i, 1) = P2(1)
                                 P2 = CAD.Polar(P3, 0, WinB, Win1)
                                 P5(i + 1, 0) = P2(0)
                                 P5(i + 1, 1) = P2(1)
@@ -881,12 +881,11 @@ Partial Friend Class Gewinde
 
         End Select
         ' Example: "M10" with GewindeKernDurchmesser 12, Lo 15 and Lu 18 gives "M10x12
-        ' (15.0-18.0)", formatted with the current culture. Was 9 matches no case, so MutterTxt
-        ' and BlkName stay Nothing.
+        ' (15.0-18.0)", formatted with the current culture. Was 9 is labelled like Was 3.
         Select Case Was
             Case 1, 4 : MutterTxt = ToleranzM & "x" & GewindeKernDurchmesser & " (" & String.Format("{0:N1}", Lo) & "-" & String.Format("{0:N1}", Lu) & ")" : BlkName = "ASK|GEWINDEI"
             Case 2 : BlkName = "ASK|GEWINDEI" : MutterTxt = ToleranzM & "x" & GewindeKernDurchmesser
-            Case 3 : BlkName = "ASK|GEWINDEI" : MutterTxt = ToleranzM
+            Case 3, 9 : BlkName = "ASK|GEWINDEI" : MutterTxt = ToleranzM
             Case 5, 6, 8 : BlkName = "ASK|GEWINDEA" : MutterTxt = ToleranzM & "x" & GewindeKernDurchmesser
             Case 7 : BlkName = "ASK|GEWINDEA" : MutterTxt = ToleranzM
         End Select
