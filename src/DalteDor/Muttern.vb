@@ -462,6 +462,7 @@ Friend Class Muttern
 	Private Sub L2_SelectionChanged(sender As Object, e As EventArgs) Handles L2.SelectionChanged
 
 		If aktuall = False Then Exit Sub
+		If L2.SelectedRows.Count = 0 Then Exit Sub
 
 		Dim Nr As Short
 		Dim ViSplit As Array
