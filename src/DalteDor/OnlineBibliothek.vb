@@ -321,9 +321,9 @@ Public Class OnlineBibliothek
                     PfWmNa = PfWmNa & "OnlineWmf_" & DateTime.Now.Ticks.ToString & ".wmf"
 
                     If DownloadFile(UrlWmNa, PfWmNa) Then
-                        Dim FromStream = New FileStream(PfWmNa, FileMode.Open, FileAccess.Read)
-                        InfoBild.Image = Drawing.Image.FromStream(FromStream)
-                        FromStream.Close()
+                        Using FromStream = New FileStream(PfWmNa, FileMode.Open, FileAccess.Read)
+                            InfoBild.Image = Drawing.Image.FromStream(FromStream)
+                        End Using
                         ' The local preview path is kept for InfoBild_Click, which opens the
                         ' zoomed view from it.
                         InfoBild.Tag = PfWmNa
@@ -345,9 +345,10 @@ Public Class OnlineBibliothek
                         Else
                             ' Without a text file the background is taken from pixel (1,1) of the
                             ' preview.
-                            Dim BMP As New Bitmap(PfWmNa)
-                            Dim b = BMP.GetPixel(1, 1)
-                            InfoBild.BackColor = b
+                            Using BMP As New Bitmap(PfWmNa)
+                                Dim b = BMP.GetPixel(1, 1)
+                                InfoBild.BackColor = b
+                            End Using
                         End If
                     Else
                         InfoBild.Image = Nothing
@@ -414,7 +415,7 @@ Public Class OnlineBibliothek
 
 
     Private Sub ListeWählen(ListePosWählen As Boolean)
-        If aktuall Then
+        If aktuall AndAlso L.Nodes.Count > 0 Then
             aktuall = False
 
             For a As Short = 0 To L.Nodes.Count - 1
@@ -447,7 +448,7 @@ Public Class OnlineBibliothek
         Dim Suche = ""
         Dim Bild As Short
 
-        If aktuall Then
+        If aktuall AndAlso L.Nodes.Count > 0 Then
             L.Cursor = Cursors.WaitCursor
             Cursor = Cursors.WaitCursor
 
@@ -528,6 +529,7 @@ Public Class OnlineBibliothek
                             Try
                                 Directory.CreateDirectory(Pfad)
                             Catch ex As Exception
+                                MsgBox(Pfad & vbCrLf & ex.Message, MsgBoxStyle.Exclamation, Text)
                             End Try
                         End If
 
@@ -575,14 +577,15 @@ Public Class OnlineBibliothek
                                             InfoBild.BackColor = Gray
                                     End Select
                                 Case Else
-                                    Dim BMP As New Bitmap(Pfad & Buld & ".wmf")
-                                    Dim b = BMP.GetPixel(1, 1)
-                                    InfoBild.BackColor = b
+                                    Using BMP As New Bitmap(Pfad & Buld & ".wmf")
+                                        Dim b = BMP.GetPixel(1, 1)
+                                        InfoBild.BackColor = b
+                                    End Using
                             End Select
 
-                            Dim FromStream = New FileStream(Pfad & Buld & ".wmf", FileMode.Open, FileAccess.Read)
-                            InfoBild.Image = Drawing.Image.FromStream(FromStream)
-                            FromStream.Close()
+                            Using FromStream = New FileStream(Pfad & Buld & ".wmf", FileMode.Open, FileAccess.Read)
+                                InfoBild.Image = Drawing.Image.FromStream(FromStream)
+                            End Using
                             ' The .dwg is fetched last, so any exception in the preview steps
                             ' above skips it.
                             DownloadFile(Nod.Tag & ".dwg", Pfad & Buld & ".dwg")
