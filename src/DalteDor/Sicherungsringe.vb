@@ -842,6 +842,7 @@ Public Class Sicherungsringe
                     If CAD.ImPapierbereich() = True Then
                         CAD.AltParameterSetzen()
                         CAD.BksSetzen()
+                        CAD.ZurückEnde()
                         Fenster.EinAus(Me, True, True)
                         Exit Sub
                     End If
@@ -1175,6 +1176,7 @@ Public Class Sicherungsringe
                     If CAD.ImPapierbereich() = True Then
                         CAD.AltParameterSetzen()
                         CAD.BksSetzen()
+                        CAD.ZurückEnde()
                         Fenster.EinAus(Me, True, True)
                         Exit Sub
                     End If
@@ -1446,6 +1448,7 @@ Public Class Sicherungsringe
                         If CAD.ImPapierbereich() = True Then
                             CAD.AltParameterSetzen()
                             CAD.BksSetzen()
+                            CAD.ZurückEnde()
                             Fenster.EinAus(Me, True, True)
                             Exit Sub
                         End If
