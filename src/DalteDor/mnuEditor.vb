@@ -104,8 +104,8 @@ Public Class mnuEditor
                     e.Cancel = True
                 Case 6
                     DateiSichern()
-                    e.Cancel = False
-                    TaEm.EditMenü(True)
+                    e.Cancel = mnuSichern.Enabled
+                    If Not e.Cancel Then TaEm.EditMenü(True)
                 Case 7
                     e.Cancel = False
                     TaEm.EditMenü(True)
@@ -144,6 +144,16 @@ Public Class mnuEditor
                 ' "C:\M\Neu1.MNU".
                 mnuPfad = Path.Combine(Path.GetDirectoryName(mnuPfad), mnuDateiname & ".MNU")
                 If Not File.Exists(mnuPfad) Then
+                    If mnuSichern.Enabled Then
+                        Select Case MsgBox(Sp.Te(53),
+                                           vbQuestion + vbYesNoCancel, Sp.Te(0) & "  -  " & Sp.Te(48))
+                            Case 2
+                                Exit Sub
+                            Case 6
+                                DateiSichern()
+                                If mnuSichern.Enabled Then Exit Sub
+                        End Select
+                    End If
                     File.WriteAllText(mnuPfad, Dateiinhalt, Encoding.UTF8)
                     Reg.Schreiben("TaEm", "MENUNamen", mnuDateiname)
                     TaEm.DatenEinlesen()
