@@ -108,6 +108,8 @@ Partial Class MyApplication
 
         Dim index As Short, nachDirName As String
 
+        ' A program folder without this payload (here ProgramData\) has nothing to copy.
+        If Directory.Exists(vonPf) = False Then Exit Sub
         Try
             If Directory.Exists(nachPf) = False Then Directory.CreateDirectory(nachPf)
 
@@ -134,7 +136,7 @@ Partial Class MyApplication
 
             Next
         Catch ex As Exception
-
+            Throw
         End Try
 
 
