@@ -246,7 +246,7 @@ Partial Public Class Ansicht
 
                                 ' At Seite 0 this is the only place the start point is added to
                                 ' Arrow.
-                                Arrow = Arrow + "(List " + XYZ(0).ToString.Replace(",", ".") + " " + XYZ(1).ToString.Replace(",", ".") + " 0)"
+                                If Seite = 0 Then Arrow = Arrow + "(List " + XYZ(0).ToString.Replace(",", ".") + " " + XYZ(1).ToString.Replace(",", ".") + " 0)"
 
                                 Seite = Seite + 1
                             End While
