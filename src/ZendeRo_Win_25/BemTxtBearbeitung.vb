@@ -17,7 +17,7 @@ Public Class BemTxtBearbeitung
     Private Sub BemTxtBearbeitung_Load(eventSender As Object, eventArgs As EventArgs) Handles MyBase.Load
         Reg.Vorgabe(Key, "L", 0)
         Reg.Vorgabe(Key, "T", 0)
-        Reg.Schreiben(Key, "Wmin", 314)
+        Reg.Schreiben(Key, "Wmin", 312)
         Reg.Schreiben(Key, "Wmax", 312)
         Reg.Schreiben(Key, "Hmin", 600)
         Reg.Schreiben(Key, "Hmax", 600)
@@ -173,8 +173,8 @@ Public Class BemTxtBearbeitung
         If Nr = 23 Then Wahl23.Checked = True Else Wahl23.Checked = False
         If Nr = 24 Then Wahl24.Checked = True Else Wahl24.Checked = False
 
-        ' For Nr 1 to 12 this gives the OK button the same text as the selected button's tooltip.
-        If Reg.Lesen("O_EI", "mTT") Then mnuTsOK.ToolTipText = Sp.BT(Nr + 1)
+        ' This gives the OK button the same text as the selected button's tooltip.
+        If Reg.Lesen("O_EI", "mTT") Then mnuTsOK.ToolTipText = Sp.BT(If(Nr <= 12, Nr + 1, If(Nr = 13, 1, Nr)))
 
         ' prüfen applies only to the thread operations 1 to 3, and Eingabe only to the custom text
         ' operations 21 to 24.
@@ -255,11 +255,12 @@ Public Class BemTxtBearbeitung
                     If ElementAuswahl IsNot Nothing Then
                         ds = Listen.GewindeListen(1)
                         dl = Listen.GewindeListen(2)
+                        Dim alleGefunden As Boolean = True
                         ' count - 1 is -1 for an empty selection, so the loop body never runs.
                         Dim f As Integer = ElementAuswahl.count - 1
                         For i = 0 To f
-                            ' b is reset for every element, so after the loop it reflects only the
-                            ' last selected dimension.
+                            ' b is reset for every element. After the loop it is set from
+                            ' alleGefunden, which covers every checked rotated dimension.
                             b = False
                             If pr Then
                                 ' With checking on, only rotated linear dimensions are tested.
@@ -291,11 +292,13 @@ Public Class BemTxtBearbeitung
                                             End If
                                         Next
                                     End If
+                                    If Not b Then alleGefunden = False
                                 End If
                             Else
                                 ElementAuswahl.item(i).TextOverride = "M<>"
                             End If
                         Next
+                        b = alleGefunden
                     End If
                 Case 2
                     CAD.StatusAnzeige(Sp.BT(0) & " - " & Sp.BT(3), False, True)
@@ -568,8 +571,8 @@ Public Class BemTxtBearbeitung
                         Next
                     End If
                 Case 17
-                    ElementAuswahl = CAD.AuswahlsatzWählen("DIMENSION,ARC_DIMENSION", "")
                     CAD.StatusAnzeige(Sp.BT(0) & " - " & Sp.BT(17), False, True)
+                    ElementAuswahl = CAD.AuswahlsatzWählen("DIMENSION,ARC_DIMENSION", "")
                     If ElementAuswahl IsNot Nothing Then
                         Dim f1 As Integer = ElementAuswahl.count - 1
                         For i = 0 To f1
@@ -594,8 +597,8 @@ Public Class BemTxtBearbeitung
                         Next
                     End If
                 Case 18
-                    ElementAuswahl = CAD.AuswahlsatzWählen("DIMENSION,ARC_DIMENSION", "")
                     CAD.StatusAnzeige(Sp.BT(0) & " - " & Sp.BT(18), False, True)
+                    ElementAuswahl = CAD.AuswahlsatzWählen("DIMENSION,ARC_DIMENSION", "")
                     If ElementAuswahl IsNot Nothing Then
                         Dim f1 As Integer = ElementAuswahl.count - 1
                         For i = 0 To f1
