@@ -399,7 +399,7 @@ Partial Public Class Block
                          Optional TeileNr As String = "",
                          Optional TeileMaß As String = "")
 
-        Dim Groesse As String = CStr(StringInDouble(CStr(Skalierung)))
+        Dim Groesse As String = Fu.DoubleInString(Skalierung)
         Dim PmBlockNamen() As String = Erstellen("", AuswahlSatz, Anfang, Ende, TeileNr, TeileMaß)
         Dim LispWert As String
 
