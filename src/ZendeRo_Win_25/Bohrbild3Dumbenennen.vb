@@ -23,15 +23,23 @@ Public Class Bohrbild3Dumbenennen
     Private Sub OK_Button_Click(sender As Object, e As EventArgs) Handles OK_Button.Click
         Dim Pfad = CStr(Reg.Lesen("Pfad", "BohrBild"))
         Dim NewVorhaben = Eingabe.Text
+        Dim Schritt = 0
         Try
             ' Pfad must end with a separator. The new name is given without a folder, so the files
-            ' stay in Pfad. A failure on txt or wmf leaves the earlier files renamed.
+            ' stay in Pfad. A failure on txt or wmf renames the earlier files back.
             My.Computer.FileSystem.RenameFile(Pfad & EingabeAlt & ".dwg", NewVorhaben & ".dwg")
+            Schritt = 1
             My.Computer.FileSystem.RenameFile(Pfad & EingabeAlt & ".txt", NewVorhaben & ".txt")
+            Schritt = 2
             My.Computer.FileSystem.RenameFile(Pfad & EingabeAlt & ".wmf", NewVorhaben & ".wmf")
             DialogResult = DialogResult.OK
         Catch ex As Exception
-            MsgBox("Fehler beim Umbenennen eines Zeichnungsnamens" & vbNewLine & vbNewLine & ex.Message, MsgBoxStyle.Critical Or MsgBoxStyle.Information Or MsgBoxStyle.MsgBoxSetForeground, Text)
+            Try
+                If Schritt >= 2 Then My.Computer.FileSystem.RenameFile(Pfad & NewVorhaben & ".txt", EingabeAlt & ".txt")
+                If Schritt >= 1 Then My.Computer.FileSystem.RenameFile(Pfad & NewVorhaben & ".dwg", EingabeAlt & ".dwg")
+            Catch
+            End Try
+            MsgBox("Fehler beim Umbenennen eines Zeichnungsnamens" & vbNewLine & vbNewLine & ex.Message, MsgBoxStyle.Critical Or MsgBoxStyle.MsgBoxSetForeground, Text)
             DialogResult = DialogResult.Cancel
         End Try
         Close()
