@@ -279,6 +279,7 @@ Partial Public Class Bolzen
 
             Case Else
                 MsgBox("nix gewählt")
+                Exit Sub
         End Select
 
         L1.Items.Clear()
