@@ -22,74 +22,74 @@ Partial Public Class Bolzen
 
             If W2 <> "" Then
                 .Add(W2, W2)
-                .Item(1).SortMode = DataGridViewColumnSortMode.NotSortable
+                .Item(.Count - 1).SortMode = DataGridViewColumnSortMode.NotSortable
             End If
 
             If W3 <> "" Then
                 .Add(W3, W3)
-                .Item(2).SortMode = DataGridViewColumnSortMode.NotSortable
+                .Item(.Count - 1).SortMode = DataGridViewColumnSortMode.NotSortable
             End If
 
             If W4 <> "" Then
                 .Add(W4, W4)
-                .Item(3).SortMode = DataGridViewColumnSortMode.NotSortable
+                .Item(.Count - 1).SortMode = DataGridViewColumnSortMode.NotSortable
             End If
 
             If W5 <> "" Then
                 .Add(W5, W5)
-                .Item(4).SortMode = DataGridViewColumnSortMode.NotSortable
+                .Item(.Count - 1).SortMode = DataGridViewColumnSortMode.NotSortable
             End If
 
             If W6 <> "" Then
                 .Add(W6, W6)
-                .Item(5).SortMode = DataGridViewColumnSortMode.NotSortable
+                .Item(.Count - 1).SortMode = DataGridViewColumnSortMode.NotSortable
             End If
 
             If W7 <> "" Then
                 .Add(W7, W7)
-                .Item(6).SortMode = DataGridViewColumnSortMode.NotSortable
+                .Item(.Count - 1).SortMode = DataGridViewColumnSortMode.NotSortable
             End If
 
             If W8 <> "" Then
                 .Add(W8, W8)
-                .Item(7).SortMode = DataGridViewColumnSortMode.NotSortable
+                .Item(.Count - 1).SortMode = DataGridViewColumnSortMode.NotSortable
             End If
 
 
             If W9 <> "" Then
                 .Add(W9, W9)
-                .Item(8).SortMode = DataGridViewColumnSortMode.NotSortable
+                .Item(.Count - 1).SortMode = DataGridViewColumnSortMode.NotSortable
             End If
 
 
             If W10 <> "" Then
                 .Add(W10, W10)
-                .Item(9).SortMode = DataGridViewColumnSortMode.NotSortable
+                .Item(.Count - 1).SortMode = DataGridViewColumnSortMode.NotSortable
             End If
 
             If W11 <> "" Then
                 .Add(W11, W11)
-                .Item(10).SortMode = DataGridViewColumnSortMode.NotSortable
+                .Item(.Count - 1).SortMode = DataGridViewColumnSortMode.NotSortable
             End If
 
             If W12 <> "" Then
                 .Add(W12, W12)
-                .Item(11).SortMode = DataGridViewColumnSortMode.NotSortable
+                .Item(.Count - 1).SortMode = DataGridViewColumnSortMode.NotSortable
             End If
 
             If W13 <> "" Then
                 .Add(W13, W13)
-                .Item(12).SortMode = DataGridViewColumnSortMode.NotSortable
+                .Item(.Count - 1).SortMode = DataGridViewColumnSortMode.NotSortable
             End If
 
             If W14 <> "" Then
                 .Add(W14, W14)
-                .Item(13).SortMode = DataGridViewColumnSortMode.NotSortable
+                .Item(.Count - 1).SortMode = DataGridViewColumnSortMode.NotSortable
             End If
 
             If W15 <> "" Then
                 .Add(W15, W15)
-                .Item(14).SortMode = DataGridViewColumnSortMode.NotSortable
+                .Item(.Count - 1).SortMode = DataGridViewColumnSortMode.NotSortable
             End If
         End With
         aktuall = xaktuall
