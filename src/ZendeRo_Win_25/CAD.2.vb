@@ -197,7 +197,7 @@ Partial Class CAD
             If Pfadnamen Is Nothing Then
                 BCadObj.ActiveDocument.Close()
             Else
-                BCadObj.ActiveDocument.Close(Pfadnamen)
+                BCadObj.ActiveDocument.Close(True, Pfadnamen)
             End If
         Catch ex As Exception
             If Expert Then FehlerMeldung("CAD.DocClose")
@@ -263,7 +263,7 @@ Partial Class CAD
         'Übergabe: P=Punkte-Array, aPindex=Anfangspunktindex, ePindex=Endpunktindex
 
         Dim P1(2) As Double
-        Dim P2(3) As Double
+        Dim P2(2) As Double
         Try
             P1(0) = P(aPindex, 0)
             P1(1) = P(aPindex, 1)
