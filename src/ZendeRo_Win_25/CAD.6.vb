@@ -156,7 +156,7 @@ Partial Friend Class CAD
         Catch ex As Exception
             aP(0) = Anfangspunkt(0) : aP(1) = Anfangspunkt(1) : aP(2) = Anfangspunkt(2)
         End Try
-        eP(0) = AbstandX : eP(1) = AbstandY : eP(2) = AbstandZ
+        eP(0) = aP(0) + AbstandX : eP(1) = aP(1) + AbstandY : eP(2) = aP(2) + AbstandZ
         Try
             ' Short indices limit the range to 32767 entities.
             For I = Anfang To Ende - 1
@@ -177,7 +177,7 @@ Partial Friend Class CAD
             p1a(1) = P(P1, 1)
             p1a(2) = P(P1, 2)
             ' With no P2, the mirror line runs 100 units from point P1 at WinkelVonP1.
-            If P2 = Nothing Then        'Winkel nach oben
+            If P2 Is Nothing Then        'Winkel nach oben
                 p1e = Polar(P, CShort(P1), WinkelVonP1, 100)
             Else                        'Endpunkt angegeben
                 p1e(0) = P(P2, 0)
