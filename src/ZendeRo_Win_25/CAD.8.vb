@@ -323,7 +323,7 @@ Partial Class CAD
                     ' and wins.
                     AttArray(ei).TextString = Eigen
                 End If
-                For j = 0 To AttListe.Anzahl - 1
+                For j = 0 To AttListe.Anzahl
                     If BEbl = AttListe.La(j).BE Then
                         Buchs = AttListe.La(j).We
                         sK = AttListe.La(j).SK
