@@ -140,6 +140,7 @@ Optional PrüfenZeichnungVorhanden As Boolean = True,
     Public Shared Sub Starten(Optional ByVal VonFormObjekt As Form = Nothing)
         Try
             HinweisBox.Starten(Color.Green, Sp.CAD(1), Sp.A(38), , VonFormObjekt)
+            BCadObj = Nothing
             BCadObj = CreateObject(BcadSchlüsselNamen)
             BCadObj.Visible = True
             HinweisBox.Schliesen()
@@ -208,6 +209,7 @@ Optional PrüfenZeichnungVorhanden As Boolean = True,
         ' disabled; otherwise Fenster.EinAus handles it, and the same choice is reversed after the
         ' command.
         If vonObj IsNot Nothing Then If vonObj.mnuTsFix.checked Then vonObj.enabled = False Else Fenster.EinAus(vonObj, False)
+        Try
 
         Select Case BefehlKurzNamen
 
@@ -266,7 +268,9 @@ Optional PrüfenZeichnungVorhanden As Boolean = True,
             Case Else
                 Fenster.Starten(BefehlKurzNamen, KeyVonStarten)
         End Select
+        Finally
         If vonObj IsNot Nothing Then If vonObj.mnuTsFix.checked Then vonObj.enabled = True Else Fenster.EinAus(vonObj, True)
+        End Try
     End Sub
 
     ''' <summary>
