@@ -29,8 +29,8 @@ Public Class ElementeReduzieren
         Reg.Vorgabe(Key, "T2D_DE", True)
         Reg.Vorgabe(Key, "T2D_LK", True)
         ' Stored as text, the way LinienEntfernenKleinerWert_ValueChanged writes it with CStr. The
-        ' default uses a comma as decimal separator.
-        Reg.Vorgabe(Key, "T2D_LKW", "0,001")
+        ' default uses the decimal separator of the current culture.
+        Reg.Vorgabe(Key, "T2D_LKW", CStr(0.001D))
         Reg.Vorgabe(Key, "TsErw", False)
         Reg.Vorgabe(Key, "TsFix", False)
 
@@ -510,6 +510,7 @@ Public Class ElementeReduzieren
                 IO.File.Delete(TempPfad)
             End If
 
+            ReDim Preserve Datei(Zeile - 1)
             IO.File.WriteAllLines(TempPfad, Datei)
 
             Textanzeigen(Sp.ER(27), 2)
