@@ -96,7 +96,7 @@ Partial Module FU_Proflie
             Vol2 = AddExtruded(AddRegion(Eck, 0, 0), -LG, 0.0)
             Dim Vol3 = Vol2
             If T <> Da Then
-                Vol1 = AddExtruded(AddRegion(Eck, 1, 1), LG, 0.0)
+                Vol1 = AddExtruded(AddRegion(Eck, 1, 1), -LG, 0.0)
                 Vol3 = Subtraction3D(Vol2, Vol1)
             End If
 
