@@ -233,7 +233,7 @@ Partial Module FU_Proflie
 
                             ' This variant has no bottom fillet: 19 is straight below point 2 and
                             ' 20 drops from it to the bottom line.
-                            Punkt(19, 0) = Punkt(2, 0) : Punkt(19, 1) = Punkt(2, 1) - r2 + NeigB : Punkt(19, 2) = 0
+                            Punkt(19, 0) = Punkt(2, 0) : Punkt(19, 1) = Punkt(2, 1) - r1 + vSSr1 : Punkt(19, 2) = 0
 
                             Punkt(20, 0) = Punkt(19, 0) : Punkt(20, 1) = Punkt(14, 1) : Punkt(20, 2) = 0
 
