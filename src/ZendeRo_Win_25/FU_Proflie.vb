@@ -392,7 +392,7 @@ Partial Module FU_Proflie
             ' The inner solid is taken away only when there is a wall. With T zero the result
             ' stays a full bar.
             If T <> 0 Then
-                r2 = CAD.AddExtruded(CAD.AddRegion(Pkt, 5, 9), LG, 0)
+                r2 = CAD.AddExtruded(CAD.AddRegion(Pkt, 5, 9), -LG, 0)
                 r = CAD.Subtraction3D(r, r2)
             End If
 
