@@ -209,6 +209,7 @@ Partial Friend Class Federn
         ' off until the saved state is restored.
         aktuall = False
         '----------------------------------------------
+        Try
         d = CSng(D_d.Text)
         Reg.Schreiben(Key, "D_d", String.Format("{0:N2}", d))
         dm = CSng(D_Dm.Value)
@@ -223,6 +224,9 @@ Partial Friend Class Federn
         Windungen = Fix(CSng(D_Lg.Value) / d)
         If Windungen - 1 < D_n.Value Then D_n.Value = CDec(Windungen - 1)
         Reg.Schreiben(Key, "D_n", Fix(D_n.Value))
+        Catch ex As Exception
+            MsgBox("Überlauf: Korregieren Sie die Eingabe!", MsgBoxStyle.Information + MsgBoxStyle.MsgBoxSetForeground + MsgBoxStyle.SystemModal, Me.Text)
+        End Try
         aktuall = Aktuall1
     End Sub
     Private Sub D_md_Click(sender As Object, e As EventArgs) Handles D_md.Click
@@ -429,6 +433,7 @@ Partial Friend Class Federn
     ''' </summary>
     Private Sub L1_MouseDoubleClick(sender As Object, e As MouseEventArgs) Handles L1.MouseDoubleClick
         Dim Rz As DataGridViewRow
+        If L1.SelectedRows.Count = 0 Then Exit Sub
         Rz = L1.SelectedRows(0)
         Select Case ListeFederArtEingelesen
             Case "D"
