@@ -136,11 +136,11 @@ Partial Class Federn
                             Data(i, 0) = Data(0, 0) : Data(i, 1) = Data(i - 1, 1) - Bks : Data(i, 2) = Data(0, 2)
                             Data(i + 1, 0) = Data(1, 0) : Data(i + 1, 1) = Data(i - 1, 1) - B : Data(i + 1, 2) = Data(0, 2)
                         Next
-                        ' This row uses i as the loop leaves it, one step past its last value. For
-                        ' a whole A that is 2A+2, the array's last row. Example: A = 2 and BL = 10
+                        ' This row is the array's last row, 2A+2; for a whole A that is where i
+                        ' leaves the loop. Example: A = 2 and BL = 10
                         ' give B = 5 and row y values 0, 0, -2.5, -5, -7.5, -10, -10. The closing
-                        ' row is a left point level with the last right point at -BL.
-                        Data(i, 0) = Data(0, 0) : Data(i, 1) = Data(i - 1, 1) : Data(i, 2) = Data(0, 2)
+                        ' row is a left point level with row 2A+1 at -BL.
+                        Data(A * 2 + 2, 0) = Data(0, 0) : Data(A * 2 + 2, 1) = Data(A * 2 + 1, 1) : Data(A * 2 + 2, 2) = Data(0, 2)
 
                         If vZ.Checked Then
                             Layer.NummerSeiteErstellenSetzen(3, "ME", True, True, True)
@@ -316,7 +316,7 @@ Partial Class Federn
                         AB = CAD.Union3D(AB, WP)
                         ' The second cut runs through z = -BL and keeps the side toward the
                         ' origin. This trims the lower torus to the spring length.
-                        LCode = "(defun PM_Federn()(command " & Chr(34) & "_slice" & Chr(34) & " (entlast) " & Chr(34) & Chr(34) & " " & Chr(34) & "XY" & Chr(34) & " (list 0 0 -" & BL.ToString & ")" & " (list 0 0 0))(princ))"
+                        LCode = "(defun PM_Federn()(command " & Chr(34) & "_slice" & Chr(34) & " (entlast) " & Chr(34) & Chr(34) & " " & Chr(34) & "XY" & Chr(34) & " (list 0 0 -" & BL.ToString(System.Globalization.CultureInfo.InvariantCulture) & ")" & " (list 0 0 0))(princ))"
                         CAD.LispCodeStart(LCode, "(PM_Federn)", False, False, False, False)
                         If mM.Checked Then Layer.NummerSeiteErstellenSetzen(5, "ME", True, True, True) : CAD.AddLine(Dimension2d, 10, 11, 0, 0)
 
