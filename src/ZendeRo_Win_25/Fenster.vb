@@ -427,12 +427,12 @@ Public Class Fenster
         ElseIf Fix = True Then
             ' A pinned window has no border (set below). It is moved right by V, made 2*V narrower
             ' and V lower, then clamped so it stays inside monitor 0, or inside monitor 1 when
-            ' Left lies beyond monitor 0.
+            ' Left lies beyond monitor 0 and a second monitor exists.
             LfT = Reg.Lesen(Key, "L") + V
             ObT = Reg.Lesen(Key, "T")
             Wmin -= V + V
             Hmin -= V
-            If LfT < ScB(0) Then
+            If LfT < ScB(0) Or ZMons = 0 Then
                 If ObT + Hmin > ScH(0) Then
                     ObT = ScH(0) - Hmin
                 End If
