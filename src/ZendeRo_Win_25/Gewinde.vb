@@ -9,7 +9,7 @@ Partial Class Gewinde
     ''' </summary>
     Private Sub WahlAktive1(ByVal MenüAuswahl As Short)
         Dim i, Anfangswert As Short
-        Dim WA As Boolean() = {False, False, False, False, False}
+        Dim WA As Boolean() = {False, False, False, False, False, False, False}
 
         ' At most one of Wahl1 to Wahl8 ends checked. A value outside 1 to 8 unchecks all eight.
         If MenüAuswahl = 1 Then
@@ -111,9 +111,9 @@ Partial Class Gewinde
                 Ls.Enabled = True
                 LsM.Enabled = True
         End Select
-        Fu.BildAnzeigen("Gewinde_" & Anfangswert.ToString & "_" & MenüAuswahl.ToString & ".wmf", InfoBild, True, False)
         ' This is the same "GA" index that GeWa stores, 0 to 9, as mapped in GewindeEinlesen.
         Anfangswert = Reg.Lesen(Key, "GA")
+        Fu.BildAnzeigen("Gewinde_" & Anfangswert.ToString & "_" & MenüAuswahl.ToString & ".wmf", InfoBild, True, False)
         ' Überschrift holds one header text per column, separated by "|", starting at column 0. It
         ' must not have more parts than L2 has columns.
         Dim Cols As String() = LI.Überschrift.Split("|")
