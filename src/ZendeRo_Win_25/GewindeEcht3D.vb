@@ -540,10 +540,10 @@ Public Class GewindeEcht3D
                 MyBool(5) = True
                 L3Array = {"", "6G", "7G", "4H", "5H", "6H", "7H", "+0,05", "+0,1", "+0,15", "+0,2", "+0,3", "+0,4", "+0,5", "+0,7", "+1,0"}
             Case "DIN103W"
-                L3Array = {"", "7H", "8H", "-0,05", "-0,1", "-0,15", "-0,2", "-0,3", "-0,4", "-0,5", "-0,7", "-1,0", "-1,5", "-2,0"}
+                L3Array = {"", "7e", "8e", "-0,05", "-0,1", "-0,15", "-0,2", "-0,3", "-0,4", "-0,5", "-0,7", "-1,0", "-1,5", "-2,0"}
                 MyBool(5) = True
             Case "DIN103D"
-                L3Array = {"", "7e", "8e", "+0,05", "+0,1", "+0,15", "+0,2", "+0,3", "+0,4", "+0,5", "+0,7", "+1,0", "+1,5", "+2,0"}
+                L3Array = {"", "7H", "8H", "+0,05", "+0,1", "+0,15", "+0,2", "+0,3", "+0,4", "+0,5", "+0,7", "+1,0", "+1,5", "+2,0"}
                 MyBool(0) = True
                 MyBool(2) = False
                 MyBool(5) = True
@@ -987,6 +987,7 @@ Public Class GewindeEcht3D
                 ' 0.7853981633974483 is π/4, the 45° taper matching the "x45°" chamfer labels.
                 Acs3 = CType(AddExtruded(AddRegion(cP, 23, 23), Fase2, 0.7853981633974483), Acad3DSolid)
                 Acs2 = CType(Subtraction3D(Acs2, Acs3), Acad3DSolid)
+                Acs1 = CType(Union3D(Acs1, Acs2), Acad3DSolid)
             End If
 
             If Gf1 Then
@@ -994,6 +995,7 @@ Public Class GewindeEcht3D
                 cP(24, 3) = LA - 0.1
                 Acs3 = CType(AddExtruded(AddRegion(cP, 24, 24), -Fase1, 0.7853981633974483), Acad3DSolid)
                 Acs2 = CType(Subtraction3D(Acs2, Acs3), Acad3DSolid)
+                Acs1 = CType(Union3D(Acs1, Acs2), Acad3DSolid)
             End If
 
             cP(20, 3) = LA
@@ -1012,11 +1014,11 @@ Public Class GewindeEcht3D
             Call AddCircle(cP, 28)
             Call AddCircle(cP, 22)
 
-            If Gf1 Then Call AddCircle(cP, 23)
+            If Gf2 Then Call AddCircle(cP, 23)
             If Gewinde Then
                 Call AddCircle(cP, 27)
             Else
-                If Gf2 Then Call AddCircle(cP, 24)
+                If Gf1 Then Call AddCircle(cP, 24)
             End If
 
             Call ParameterSet("OSMODE", 4)
@@ -1131,7 +1133,7 @@ Public Class GewindeEcht3D
         cP(30, 0) = cP(0, 0)
         cP(30, 1) = cP(0, 1)
         cP(30, 2) = cP(0, 2) - LgG
-        cP(30, 3) = AR3
+        cP(30, 3) = AR2
         cP(31, 0) = cP(0, 0)
         cP(31, 1) = cP(0, 1)
         ' cP(32..35) lie on radius AR3 at depth BG. Lines from the tip cP(31) to them draw the
@@ -1422,6 +1424,7 @@ Public Class GewindeEcht3D
 
             If Gewinde Then
                 Acs2 = CType(AddExtruded(AddRegion(cP, 29, 29), -L, 0.0), Acad3DSolid)
+                Acs1 = CType(Union3D(Acs1, Acs2), Acad3DSolid)
             Else
                 Acs2 = CType(AddExtruded(AddRegion(cP, 29, 29), -LgG, 0.0), Acad3DSolid)
                 Acs1 = CType(Union3D(Acs1, Acs2), Acad3DSolid)
