@@ -463,6 +463,8 @@ Partial Public Class Gewindestift
         aktuall = False
         ListeEinlesen()
         aktuall = True
+        LängenPrüfen()
+        Reg.Schreiben(Key, "GW", WahlNr)
     End Sub
 #End Region
 
@@ -850,16 +852,17 @@ Partial Public Class Gewindestift
         Select Case True
             Case Vw < Min
                 L3T.BackColor = Color.Red
-                TT.Active = True
+                TT.Active = Reg.Lesen("O_EI", "mTT")
                 TT.SetToolTip(L3, Sp.Fe(9) & " " & Min.ToString)
             Case Vw > Max
                 L3T.BackColor = Color.Red
-                TT.Active = True
+                TT.Active = Reg.Lesen("O_EI", "mTT")
                 TT.SetToolTip(L3, Sp.Fe(10) & " " & Max.ToString)
             Case Else
                 ' This restores the label's normal back colour of 230, 230, 230.
                 L3T.BackColor = Color.FromArgb(230, 230, 230)
-                TT.Active = False
+                TT.Active = Reg.Lesen("O_EI", "mTT")
+                TT.SetToolTip(L3, "")
         End Select
     End Sub
 #End Region
@@ -1993,12 +1996,14 @@ Partial Public Class Gewindestift
                     Case "ISO4026_4", "ISO4027_4", "ISO4029_4", "ISO4766_4", "ISO7434_4", "ISO7436_4", "ISO2342_4", "ISO4028_4", "ISO7435_4"
                         Drehen = 0
 
-                        ' In paper space no solid is built. The parameters, the coordinate system
-                        ' and the window are restored here, because Exit Sub skips the restore at
-                        ' the end of the method.
+                        ' In paper space no solid is built. The parameters, the coordinate system,
+                        ' the status text, the undo group and the window are restored here, because
+                        ' Exit Sub skips the restore at the end of the method.
                         If CAD.ImPapierbereich Then
                             CAD.AltParameterSetzen()
                             CAD.BksSetzen()
+                            CAD.StatusAnzeige("", False, True)
+                            CAD.ZurückEnde()
                             Fenster.EinAus(Me, True, True)
                             Exit Sub
                         End If
@@ -2232,7 +2237,7 @@ Partial Public Class Gewindestift
                                 Me1 = CAD.AddExtruded(CAD.AddRegion(AWerte, 0, 0), AuBo * 1.5, 0)
 
                                 If Ansicht = "ISO4766_4" Then
-                                    ME2 = CAD.AddExtruded(CAD.AddRegion(AWerte, 1, 1), AuBo * 1.5, -(Winkel90 - Math.Tan(AuBo / ((PI2 - BSol) / 2))))
+                                    ME2 = CAD.AddExtruded(CAD.AddRegion(AWerte, 1, 1), AuBo * 1.5, -(Winkel90 - Math.Atan(AuBo / ((PI2 - BSol) / 2))))
                                 Else
                                     ME2 = CAD.AddExtruded(CAD.AddRegion(AWerte, 1, 1), AuBo * 1.5, -GradInBogenmass(45))
                                 End If
