@@ -354,6 +354,10 @@ Partial Module Listen
                 RefListeProgrammDaten = File.ReadAllLines(FName)
             Else
                 MsgBox("Nicht vorhanden. " & FName)
+                If RefListeProgrammDaten Is Nothing Then
+                    Ergebnis.Fehler = True
+                    Return Ergebnis
+                End If
             End If
         End If
 
