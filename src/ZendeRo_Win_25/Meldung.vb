@@ -50,6 +50,7 @@ Public Class Meldung
             Case Else : MsgBox("Fehler: Falscher Parameter. A/F/I notwendig") : S = {Nothing, Nothing, Nothing, Nothing}
         End Select
         Ja.Visible = S(0) : Nein.Visible = S(1) : OK.Visible = S(2) : Abbruch.Visible = S(3)
+        Me.Width = Br : Me.Height = Hö
 
         ' Only "BC" centres on the CAD window; if it cannot be reached, the CenterParent position
         ' stays.
@@ -63,8 +64,6 @@ Public Class Meldung
 
                 End Try
         End Select
-        ' This is applied after centring, so the centring used the size from before.
-        Me.Width = Br : Me.Height = Hö
     End Sub
     Private Sub Ja_Click(sender As Object, e As EventArgs) Handles Ja.Click
         JNO = "J" : Me.Close() : End Sub
