@@ -40,7 +40,7 @@ Partial Public Class NutenTaschen3D
                     TN_r2D = TN_cD / 2 - 0.1
                 End If
             Case "N" 'Wenn "N" Wert verändert wurde
-                If TN_nD <= TN_hD - TN_cD Then TN_hD = TN_nD + TN_cD + 1
+                If TN_nD >= TN_hD - TN_cD Then TN_hD = TN_nD + TN_cD + 1
             Case "R1" 'Wenn "R1" Wert verändert wurde
                 ' The radius cases raise b, then c, then h in this order, so each raised value
                 ' feeds the next test.
@@ -286,7 +286,7 @@ Partial Public Class NutenTaschen3D
         Pkt(10, 1) = Pkt(5, 1)
         Pkt(10, 2) = Pkt(0, 2)
         'Abstand
-        Pkt(11, 0) = Pkt(8, 0)
+        Pkt(11, 0) = Pkt(0, 0) + Ub - TNutR1
         Pkt(11, 1) = Pkt(4, 1)
         Pkt(11, 2) = Pkt(0, 2)
         Pkt(11, 3) = 0.41421356 'Tangente
