@@ -358,9 +358,11 @@ Partial Friend Class OFZ
 
 
         ' Brushes.Black and Brushes.DarkGray are shared system brushes, so only the two pens
-        ' created here are disposed.
+        ' and two fonts created here are disposed.
         Stift.Dispose()
         Bleistift.Dispose()
+        Font1.Dispose()
+        Font2.Dispose()
     End Sub
 
     Private Sub GenEin0_TextChanged(sender As Object, e As EventArgs) Handles GenEin0.TextChanged
