@@ -221,9 +221,9 @@ Partial Friend Class OFZ
 
                     End Select
 
-                    ' Runs for every W1 value. Values outside 0 to 11 add no label and leave row 4
-                    ' at 8.458.
-                    Call CAD.AddLwPolyline(Dim_Punkte, 1, 4, False)
+                    ' Runs for every W1 value except 0, which draws its own outline above. Values
+                    ' outside 0 to 11 add no label and leave row 4 at 8.458.
+                    If W1 <> 0 Then Call CAD.AddLwPolyline(Dim_Punkte, 1, 4, False)
 
                 Case 1
                     'verschiedenen Möglichkeiten der Werkstückhaltung gewählt
@@ -282,7 +282,7 @@ Partial Friend Class OFZ
                     End Select
 
                     ' Family 1 passes rows 0 to 4, where families 0 and 2 pass rows 1 to 4.
-                    Call CAD.AddLwPolyline(Dim_Punkte, 0, 4, False)
+                    If W2 <> 0 Then Call CAD.AddLwPolyline(Dim_Punkte, 0, 4, False)
 
                 Case 2
                     ' Family 2 adds the circle at row 5, (0, 3.266), with column 3 = 1.636.
@@ -342,7 +342,7 @@ Partial Friend Class OFZ
 
                     End Select
 
-                    Call CAD.AddLwPolyline(Dim_Punkte, 1, 4, False)
+                    If W3 <> 0 Then Call CAD.AddLwPolyline(Dim_Punkte, 1, 4, False)
 
                 Case 3
                     Select Case W4
@@ -514,9 +514,9 @@ Partial Friend Class OFZ
                             End Select
 
                             ' Each line steps down one height plus one unit: 3.5 + 0.35 = 3.85.
-                            ' Row 10's x is not reset here, so it stays where the last prefixed
-                            ' line left it.
+                            ' Row 10's x is reset to its start, so every line stays left-aligned.
                             Dim_Punkte(10, 1) = Dim_Punkte(10, 1) - Y_Wert - A_Pfeil_unten
+                            Dim_Punkte(10, 0) = Dim_Punkte(3, 0) + (A_Pfeil_unten * 8)
 
                         Next Temp_j
                     End If
