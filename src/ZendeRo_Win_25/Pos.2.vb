@@ -80,9 +80,8 @@ Partial Public Class Pos
                                 Else
                                     CAD.Prompt("- Keine 2D-Daten am gewählten Teil gefunden -", True, False)
                                     CAD.BefehlAbbruch(False)
-                                    ' A part without this data ends the whole loop, even in repeat
-                                    ' mode, so the later sources are not tried.
-                                    Exit Do
+                                    ' A part without this data leaves PNS.Fehler set, so the later
+                                    ' sources are still tried.
                                 End If
 
                                 '---------------   Ask Format    ------------------------------
@@ -312,11 +311,13 @@ Partial Public Class Pos
             ' On any error the prompt is cleared and the form is shown again, so the dialog stays
             ' usable.
             CAD.Prompt("", False, True)
+            CAD.BksSetzen()
             CAD.AltParameterSetzen()
             CAD.StatusAnzeige("", False, True)
 
             CAD.ZurückEnde()
             Fenster.EinAus(Me, True, True)
+            MsgBox(ex.Message, MsgBoxStyle.Exclamation)
             Aktuallisieren(False)
             E_Positionsnummer.Focus()
 
