@@ -170,7 +170,7 @@ Partial Public Class Pos
                             CAD.CommandSend("(setvar""OSMODE""0)(setvar""SNAPTYPE""0)(setvar""3DOSMODE""0)(setvar""SNAPMODE""1)(setvar""DYNMODE""0)", True, False)
                             With teil(0)
                                 pt1 = Fu.LispListErstellen(.center(0), .center(1), 0, False)
-                                pt2 = Fu.LispListErstellen(.center(0) - (.width / 2) - abstand, .center(1) - .Height - (abstand / 2), 0, False)
+                                pt2 = Fu.LispListErstellen(.center(0) - (.width / 2) - abstand, .center(1) - (.Height / 2) - abstand, 0, False)
                                 ' These three corners lie abstand outside the viewport edges. E.g.
                                 ' centre (100,50), width 80, height 40 gives (50,80), (150,80) and
                                 ' (150,20).
@@ -211,12 +211,14 @@ Partial Public Class Pos
                                             Continue For
                                     End Select
                                     CAD.Prompt("  ...bearbeite Position" & nr(i).ToString, True, False)
+                                    werte = Nothing
                                     For e = 2 To Definitionen.StkDaten.Length - 1
                                         If nr(i) = Definitionen.StkDaten(e).Split(CType(";"c, Char))(0).Trim(""""c) Then
                                             werte = Definitionen.StkDaten(e).Split(CType(";"c, Char))
                                             Exit For
                                         End If
                                     Next
+                                    If werte Is Nothing Then Continue For
                                     ' The multileader for nr(i) is taken from the end of the
                                     ' selection set. This relies on the LISP list and
                                     ' AuswahlsatzAlles listing the same multileaders in opposite
@@ -229,11 +231,15 @@ Partial Public Class Pos
                                         .Bezeichnung1 = x(0).ToString.Trim(""""c)
                                         .ZeichnungNr = x(1).ToString.Trim(""""c)
                                         .Bezeichnung2 = x(2).ToString.Trim(""""c)
-                                        ' A non-numeric quantity or one above 32767 throws here,
-                                        ' and the Catch sets it to 1. Fields assigned before the
-                                        ' failure keep the new values. Later fields keep whatever
-                                        ' PNS held from the previous item.
-                                        .Stückzahl = CShort(CInt(werte(2).ToString.Trim(""""c)))
+                                        ' A non-numeric quantity or one above 32767 is set to 1.
+                                        ' If a field is missing, fields assigned before it keep the
+                                        ' new values. Later fields keep whatever PNS held from the
+                                        ' previous item.
+                                        Try
+                                            .Stückzahl = CShort(CInt(werte(2).ToString.Trim(""""c)))
+                                        Catch exS As Exception
+                                            .Stückzahl = 1
+                                        End Try
                                         .Volumen = Fu.StringInDouble(werte(3).ToString.Trim(""""c))
                                         .Gewicht = Fu.StringInDouble(werte(5).ToString.Trim(""""c))
                                         .Bemerkung = werte(8).ToString.Trim(""""c)
