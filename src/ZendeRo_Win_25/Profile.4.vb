@@ -219,6 +219,11 @@ Partial Public Class Profile
         Nd.Nodes.Add(V & "0205", Sp.A(100), 23, 23) 'Breite
         Nd.Nodes.Add(V & "0206", Sp.A(102), 29, 29) 'Auflage
 
+        If Programm.ProgArtWahl = 0 Then
+            Nd.Nodes(Nd.Nodes.Count - 1).ForeColor = Color.Gray
+            Nd.Nodes(Nd.Nodes.Count - 1).Tag = "2D"
+        End If
+
 
         Nd = L.Nodes.Item(V).Nodes.Add(V & "04", Sp.Pro(55), 26, 26) 'Kunstofffenster'
         Nd.Nodes.Add(V & "0401", Sp.A(97), 26, 26) 'Länge
@@ -270,7 +275,7 @@ Partial Public Class Profile
         End If
 
         Nd = L.Nodes.Item(V).Nodes.Add(V & "04", Sp.Pro(28), 30, 30) 'Aussparung vorne
-        Nd.Nodes.Add(V & "0401", Sp.A(98), 30, 30) 'Länge
+        Nd.Nodes.Add(V & "0401", Sp.A(97), 30, 30) 'Länge
         Nd.Nodes.Add(V & "0402", Sp.A(99), 13, 13) 'Breite
         Nd.Nodes.Add(V & "0403", Sp.A(98), 16, 16) 'Breite
         Nd.Nodes.Add(V & "0404", Sp.A(102), 34, 34) 'herstellen
@@ -348,6 +353,11 @@ Partial Public Class Profile
         Nd.Nodes.Add(V & "0403", Sp.A(98), 38, 38) 'Breite
         Nd.Nodes.Add(V & "0404", Sp.A(100), 39, 39) 'Schräge
         Nd.Nodes.Add(V & "0405", Sp.A(102), 40, 40) 'Schräge
+
+        If Programm.ProgArtWahl = 0 Then
+            Nd.Nodes(Nd.Nodes.Count - 1).ForeColor = Color.Gray
+            Nd.Nodes(Nd.Nodes.Count - 1).Tag = "2D"
+        End If
 
         V = "IT"
 
@@ -567,11 +577,11 @@ Partial Public Class Profile
 
         Reg.Schreiben(Key, "Ein_3", Eingabe_3.Value)
 
-        ' Lowers Eingabe_4 when twice its value exceeds Eingabe_3. With Eingabe_3 = 10 and
+        ' Lowers Eingabe_4 when twice its value reaches or exceeds Eingabe_3. With Eingabe_3 = 10 and
         ' Eingabe_4 = 6, 10 < 12 holds, so Eingabe_4 becomes 4.9. Setting Eingabe_4 raises
         ' Eingabe_4_ValueChanged, which saves "Ein_4". The new value must lie within Eingabe_4's
         ' Minimum and Maximum, or the setter throws.
-        If Eingabe_3.Value < (Eingabe_4.Value * 2) Then Eingabe_4.Value = (Eingabe_3.Value / 2) - 0.1
+        If Eingabe_3.Value <= (Eingabe_4.Value * 2) Then Eingabe_4.Value = (Eingabe_3.Value / 2) - 0.1
 
 
     End Sub
