@@ -9,7 +9,7 @@ Partial Public Class Profile
     End Sub
 
     Private Sub L2_SelectedIndexChanged(sender As Object, e As EventArgs) Handles L2.SelectionChanged
-        If aktuall = True Then
+        If aktuall = True AndAlso L2.SelectedRows.Count > 0 Then
 
             ' Cleared so that setting the other list's selection below does not run that list's
             ' handler back into this one.
