@@ -252,7 +252,7 @@ Partial Public Class Profile
                 FU_Proflie.SeitenansichRechteckRohr(N, X, Y, GrößeZ, 0, AbMlVoll, AbMlHalb, Radius, ausrichtung, PolyEin, AbMlWinkelÖ, "")
             Case "FL03"
                 OFS = 0
-                FU_Proflie.SeitenansichRechteckRohr(N, Y, Y, GrößeZ, 0, AbMlVoll, AbMlHalb, Radius, ausrichtung, PolyEin, AbMlWinkelÖ, "")
+                FU_Proflie.SeitenansichRechteckRohr(N, Y, X, GrößeZ, 0, AbMlVoll, AbMlHalb, Radius, ausrichtung, PolyEin, AbMlWinkelÖ, "")
             Case "FL04"
                 OFS = 0
                 ' 3D views are refused in paper space. This guard restores the saved parameters
@@ -287,7 +287,7 @@ Partial Public Class Profile
                 FU_Proflie.DraufsichtRechteckRohr(N, X, X, GrößeZ, 0, AbMlVoll, AbMlHalb, Radius, ausrichtung, PolyEin, AbMlWinkelÖ)
             Case "VK02"
                 OFS = 0
-                FU_Proflie.SeitenansichRechteckRohr(N, X, Y, GrößeZ, 0, AbMlVoll, AbMlHalb, Radius, ausrichtung, PolyEin, AbMlWinkelÖ, "")
+                FU_Proflie.SeitenansichRechteckRohr(N, X, X, GrößeZ, 0, AbMlVoll, AbMlHalb, Radius, ausrichtung, PolyEin, AbMlWinkelÖ, "")
             Case "VK03"
                 OFS = 0
                 If CAD.ImPapierbereich Then
@@ -633,7 +633,7 @@ Partial Public Class Profile
                 OFS = 270
                 FU_Proflie.TStahlZeichnen(N, obj(1), obj(2), obj(3), obj(3), obj(3), obj(4), obj(5), GrößeZ, AbMlVoll, AbMlHalb, Radius, ausrichtung, PolyEin, AbMlWinkelÖ, "DR-HB", 2, 4)
             Case "TS0302"
-                OFS = 270
+                OFS = 0
                 FU_Proflie.TStahlZeichnen(N, obj(1), obj(2), obj(3), obj(3), obj(3), 0, 0, GrößeZ, AbMlVoll, AbMlHalb, Radius, ausrichtung, PolyEin, AbMlWinkelÖ, "S1", 0, 0)
             Case "TS0303"
                 OFS = 0
