@@ -1058,7 +1058,7 @@ Partial Class ProjektVerwaltung
         '
         Me.FSW_DWG.EnableRaisingEvents = True
         Me.FSW_DWG.Filter = "*.DWG"
-        Me.FSW_DWG.NotifyFilter = System.IO.NotifyFilters.DirectoryName
+        Me.FSW_DWG.NotifyFilter = CType((System.IO.NotifyFilters.FileName Or System.IO.NotifyFilters.LastWrite), System.IO.NotifyFilters)
         Me.FSW_DWG.SynchronizingObject = Me
         '
         'Panel3
