@@ -129,7 +129,7 @@ Public Class ProjektVerwaltungUmbenennen
                 ' The cursor steps back one place, assuming one character was removed per
                 ' keystroke. Assigning Text raises TextChanged again, but the second pass finds
                 ' nothing to strip, so it does not loop.
-                Eingabe.SelectionStart = Pos - 1
+                Eingabe.SelectionStart = Math.Max(0, Pos - 1)
                 Eingabe.SelectionLength = 0
             End If
         End If
