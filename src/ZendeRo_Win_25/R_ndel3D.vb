@@ -713,7 +713,7 @@ Public Class Rändel3D
 
             Case 5
 
-                Xdata = Fu3D.StrXdata(EAllgemein, Sp.RA3(6), "DIN82-RKV " & L.ToString, "",
+                Xdata = Fu3D.StrXdata(EAllgemein, Sp.RA3(6), "DIN82-RGV " & L.ToString, "",
                                       "D1", d1, "D2", d2, "B", B, "F1", F1, "F2", F2,
                                       "", -1, "", -1, "", -1, "", -1, "", -1,
                                       "", -1, "", -1, "", -1, "", -1, "", -1)
