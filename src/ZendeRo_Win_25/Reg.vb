@@ -138,9 +138,8 @@ Friend Class Reg
     Public Shared Function AskVorgabe(keyName As String, valueName As String, value As Object) As Boolean
         Try
             Dim Lese As Object = AskLesen(keyName, valueName)
-            ' Compares by value, not Is Nothing, so an empty string or zero also counts as missing
-            ' and gets overwritten.
-            If Lese = Nothing Then
+            ' Only an absent value counts as missing. An existing empty string or zero is kept.
+            If Lese Is Nothing Then
                 My.Computer.Registry.SetValue("HKEY_CURRENT_USER\SOFTWARE\ASK_ELDABEX\" & keyName, valueName, value)
             End If
             Return True
