@@ -354,6 +354,9 @@ Partial Friend Class Schweisszeichen
 
         End Select
 
+        myPen1.Dispose()
+        myPen2.Dispose()
+
 
     End Sub
 
