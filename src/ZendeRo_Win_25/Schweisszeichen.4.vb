@@ -201,7 +201,7 @@ Partial Class Schweisszeichen
             x(6, 2) = x(0, 2)
             OB1 = CAD.AddText(x, 6, L5.Text, 3.5, "LO")
             If OB1 IsNot Nothing Then
-                AbmText = CAD.TextLänge(OB1)
+                AbmText = CAD.TextLänge(OB1) + Pfeil_L
             Else
                 AbmText = 0
             End If
@@ -676,7 +676,7 @@ Partial Class Schweisszeichen
         ListeTextEinlesen(TextToTrenn, L6)
         L6.Text = Reg.Lesen(Key, "L6")
 
-        TextToTrenn = "|5(10)|10(10)|15(10)|5(10)|10(20)|15(20)|5x10(10)|10x10(10)|15x10(10)|5x20(10)|10x20(20)|15x20(20)|"
+        TextToTrenn = "|5(10)|10(10)|15(10)|5(20)|10(20)|15(20)|5x10(10)|10x10(10)|15x10(10)|5x20(10)|10x20(20)|15x20(20)|"
         ListeTextEinlesen(TextToTrenn, L7)
 
         L7.Text = Reg.Lesen(Key, "L7")
@@ -734,6 +734,7 @@ Partial Class Schweisszeichen
             Case Else
                 Eingabe_4.Visible = False
         End Select
+        Pfeil.Dispose()
 
     End Sub
 
