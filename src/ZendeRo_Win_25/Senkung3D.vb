@@ -373,8 +373,8 @@ Public Class Senkung3D
         Liste = Listen.SenkungsListen(normNamen)
         L1.Items.Clear()
 
-        Reg.Vorgabe(Key, "Pos_" & normNamen, 4)
         Komma = Liste.Daten.Split("♪"c)
+        Reg.Vorgabe(Key, PosNamenErstellen(), Math.Min(4, Komma.Length - 1))
         For i = 0 To CShort(Komma.Length - 1)
             Komma1 = Komma(i).Split("|")
             L1.Items.Add("M" & Komma1(0).ToString.Trim)
@@ -606,7 +606,7 @@ Public Class Senkung3D
                         Tt1 = Fu.StringInDouble(Lt1.Text)
                     End If
                 Case "T2" : If Liste.t1t2unterschiedlich Then Tt2 = Fu.StringInDouble(CStr(NeueKomma(i)))
-                Case "W" : SenkWinkel = Fu.StringInDouble(CStr(NeueKomma(i))) / 2.0
+                Case "W" : SenkWinkel = Fu.StringInDouble(CStr(NeueKomma(i)))
             End Select
         Next
 
@@ -711,7 +711,7 @@ Public Class Senkung3D
             If Me.F1.Enabled Then
                 Style = Fu3D.StrXdata(Art, Sp.SE3(7), S2, S1, "D1", DD1, "D2", DD2, "T1", Tt1, "T2", Tt2, "L", L, "F1", F1, "F2", F2, "", -1, "", -1, "", -1, "", -1, "", -1, "", -1, "", -1, "", -1)
             Else
-                Style = Fu3D.StrXdata(Art, Sp.SE3(7), S2, S1, "D1", DD1, "D2", DD2, "T1", Tt1, "T2", Tt2, "L", L, "F1", F1, "F2", F2, "", -1, "", -1, "", -1, "", -1, "", -1, "", -1, "", -1, "", -1)
+                Style = Fu3D.StrXdata(Art, Sp.SE3(7), S2, S1, "D1", DD1, "D2", DD2, "T1", Tt1, "T2", Tt2, "L", L, "F2", F2, "", -1, "", -1, "", -1, "", -1, "", -1, "", -1, "", -1, "", -1, "", -1)
             End If
         End If
         Return Style
