@@ -155,6 +155,12 @@ Public Class Tabelle
 		Dim addStyle As Boolean
 		If immerÜberschreiben = True Then
 			addStyle = True
+			For i = 0 To (tableStylesDictionary.Count - 1)
+				If styleName.ToUpper = tableStylesDictionary.Item(i).Name.ToString.ToUpper Then
+					tableStylesDictionary.Remove(tableStylesDictionary.Item(i).Name.ToString)
+					Exit For
+				End If
+			Next
 		Else
 			addStyle = True
 			' The name comparison ignores case.

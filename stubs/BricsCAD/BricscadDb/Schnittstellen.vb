@@ -281,6 +281,7 @@ Namespace BricscadDb
         Default ReadOnly Property Item(Index As Object) As AcadObject
         ReadOnly Property Count As Integer
         Function AddObject(Keyword As String, ObjectName As String) As AcadObject
+        Function Remove(Name As String) As AcadObject
     End Interface
 
     Public Interface AcadDictionaries

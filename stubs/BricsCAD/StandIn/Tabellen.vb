@@ -399,6 +399,13 @@ Namespace BricscadStandIn
             Return Einträge.Hinzu(New Tabellenstil(Keyword))
         End Function
 
+        Public Function Remove(Name As String) As AcadObject Implements AcadDictionary.Remove
+            Dim alt = Einträge.Suchen(Name)
+            If alt Is Nothing Then Throw Fehler.Ungültig("key " & Name)
+            Einträge.Liste.Remove(alt)
+            Return alt
+        End Function
+
         Public Function GetEnumerator() As IEnumerator Implements IEnumerable.GetEnumerator
             Return Einträge.GetEnumerator()
         End Function
