@@ -528,6 +528,7 @@ Public Class Text3D : Inherits System.Windows.Forms.Form
 
           Try
             For [OF] = 1 To RG.Count - 1
+              If [OF] > RG.Count - 1 Then Exit For
               If RG([OF] - 1).Xmax >= RG([OF]).Xmax Then
                 ' A region whose box lies strictly inside the previous box is treated as a hole.
                 ' It is extruded with the opposite taper and subtracted. It is then removed and
@@ -554,7 +555,7 @@ Public Class Text3D : Inherits System.Windows.Forms.Form
               End If
             Next
           Catch ex As Exception
-
+            Throw
           End Try
 
         Else
