@@ -38,6 +38,7 @@ Partial Class Toleranzen
                     Else
                         If T = "" Then
                             Auswahlsatz.Item(i).TextOverride = ""
+                            Auswahlsatz.Item(i).Update()
                         Else
                             ' InStr and InStrRev are 1-based and Substring is 0-based. For
                             ' "abc\A1;x}def", a=4 and b=9 keep "abc" and "def", and T replaces
@@ -129,7 +130,7 @@ Partial Class Toleranzen
                     Case "AcDb2LineAngularDimension"
                         ' The angle is converted from radians to degrees before formatting.
                         strBef = String.Format("{0:" & strFormat & "}", Fu.BogenmassInGrad(Auswahlsatz.Item(i).Measurement))
-                        strBef = strBef.TrimEnd("0")
+                        If strBef.Contains(Globalization.CultureInfo.CurrentCulture.NumberFormat.NumberDecimalSeparator) Then strBef = strBef.TrimEnd("0")
                     Case "AcDbRotatedDimension",
                          "AcDbDiametricDimension",
                          "AcDbRadialDimension",
@@ -137,7 +138,7 @@ Partial Class Toleranzen
                          "AcDbAlignedDimension",
                          "AcDbArcDimension"
                         strBef = String.Format("{0:" & strFormat & "}", Auswahlsatz.Item(i).Measurement)
-                        strBef = strBef.TrimEnd("0")
+                        If strBef.Contains(Globalization.CultureInfo.CurrentCulture.NumberFormat.NumberDecimalSeparator) Then strBef = strBef.TrimEnd("0")
                 End Select
                 If strBef <> "0" Then
                     ' These trims run after the zeros are trimmed: "10.000" becomes "10." and then
@@ -160,11 +161,13 @@ Partial Class Toleranzen
                         strTol = strTol.ToString().TrimEnd("^")
                         ' Letters collect in strOZ and digits in strNZ. With "H7^g6", the "^"
                         ' writes H/7, and g/6 is written after the loop.
+                        strOZ = ""
+                        strNZ = ""
                         For ii = 0 To strTol.Length - 1
                             [CHAR] = strTol.Substring(ii, 1)
                             Select Case [CHAR]
                                 Case "\"
-                                    ii = 1
+                                    ii += 1
                                 ' A sign marks a numeric deviation: the sign and the rest of the
                                 ' text from it are written, and the scan ends.
                                 Case "+" 'Tol oben
