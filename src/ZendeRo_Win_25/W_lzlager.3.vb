@@ -383,11 +383,11 @@ Partial Public Class Wälzlager
         Ku(88, 2) = 0
 
         Ku(90, 0) = Ku(0, 0)    ' Spiegelachse U 1
-        Ku(90, 1) = Ku(0, 0)    ' Spiegelachse U 2
-        Ku(90, 2) = Ku(0, 0) + Mb    ' Spiegelachse U 3
+        Ku(90, 1) = Ku(0, 1)    ' Spiegelachse U 2
+        Ku(90, 2) = Ku(0, 2) + Mb    ' Spiegelachse U 3
         Ku(91, 0) = Ku(0, 0)    ' Spiegelachse O 1
-        Ku(91, 1) = Ku(0, 0)    ' Spiegelachse O 2
-        Ku(91, 2) = Ku(0, 0) - Dy - Mb    ' Spiegelachse O 3
+        Ku(91, 1) = Ku(0, 1)    ' Spiegelachse O 2
+        Ku(91, 2) = Ku(0, 2) - Dy - Mb    ' Spiegelachse O 3
 
 #End Region
 
