@@ -79,8 +79,10 @@ Partial Public Class Wälzlager
                         ' and the window is switched back on here, because the normal end of this
                         ' method is not reached.
                         If CAD.ImPapierbereich Then
+                            CAD.StatusAnzeige("", False, True)
                             CAD.AltParameterSetzen()
                             CAD.BksSetzen()
+                            CAD.ZurückEnde()
                             Fenster.EinAus(Me, True, True)
                             Exit Sub
                         End If
@@ -178,9 +180,9 @@ Partial Public Class Wälzlager
             CAD.StatusAnzeige(Sp.Wälz(0) & "  -  " & Sp.A(74), False, True)
 
             Index2 = CAD.LetztesElementIndex()
-            ' Only view "5" goes to Einfügen or Tauschen. Every other view, including ISO335 view
-            ' 6, uses the 2d variants, and Tauschen gets -1 in place of BefVw.
-            If AkWahl.Daten(AkWahl.PosDatenSatz).AnsichsNr = "5" Then
+            ' View "5", or view "6" for ISO335, goes to Einfügen or Tauschen. Every other view,
+            ' including ISO335 view 5, uses the 2d variants, and Tauschen gets -1 in place of BefVw.
+            If (AkWahl.Daten(AkWahl.PosDatenSatz).AnsichsNr = "5" AndAlso AkWahl.Daten(AkWahl.PosDatenSatz).Normnamen <> "ISO335") OrElse (AkWahl.Daten(AkWahl.PosDatenSatz).AnsichsNr = "6" AndAlso AkWahl.Daten(AkWahl.PosDatenSatz).Normnamen = "ISO335") Then
                 Select Case WieErstellen
                     Case 0
                         Block.Einfügen("", Nothing, Index1, Index2, ProfilDaten.TeileNr, ProfilDaten.Maß, BefVw, 1, False, "", Nothing, Nothing, True)
