@@ -840,10 +840,13 @@ Partial Class Wälzlager
                 Listen = "  1| 3| 5| 2|1,0|0,2|0,3♪1,5| 4| 6| 2|1,0|0,3|0,3♪  2| 5| 8| 3|1,5|0,3|0,3♪2,5| 6| 9| 3|1,5|0,3|0,3♪  3| 6| 9| 4|1,5|0,3|0,3♪  4| 8|12| 3|2,0|0,3|0,3♪  4| 8|12| 4|2,0|0,3|0,3♪  4| 8|12| 6|2,0|0,3|0,3♪  5| 9|13| 4|2,0|0,3|0,3♪  5| 9|13| 5|2,0|0,3|0,3♪  5| 9|13| 8|2,0|0,3|0,3♪  6|10|14| 4|2,0|0,3|0,3♪  6|10|14| 8|2,0|0,3|0,3♪  6|10|14|10|2,0|0,3|0,3♪  7|11|15| 5|2,0|0,3|0,3♪  7|11|15| 8|2,0|0,3|0,3♪  7|11|15|10|2,0|0,3|0,3♪  8|12|16| 6|2,0|0,3|0,3♪  8|12|16| 8|2,0|0,3|0,3♪  8|12|16|12|2,0|0,3|0,3♪  9|14|19| 6|2,5|0,4|0,6♪  9|14|19|10|2,5|0,4|0,6♪  9|14|19|14|2,5|0,4|0,6♪ 10|16|22| 8|3,0|0,4|0,6♪ 12|18|24| 8|3,0|0,4|0,6♪ 12|18|24|12|3,0|0,4|0,6♪ 12|18|24|20|3,0|0,4|0,6♪ 14|20|26|10|3,0|0,4|0,6♪ 14|20|26|14|3,0|0,4|0,6♪ 14|20|26|20|3,0|0,4|0,6♪ 15|21|27|10|3,0|0,4|0,6♪ 15|21|27|15|3,0|0,4|0,6♪ 15|21|27|16|3,0|0,4|0,6♪ 16|22|28|12|3,0|0,4|0,6♪ 16|22|28|16|3,0|0,4|0,6♪ 16|22|28|25|3,0|0,4|0,6♪ 18|24|30|12|3,0|0,4|0,6♪ 18|24|30|18|3,0|0,4|0,6♪ 18|24|30|30|3,0|0,4|0,6♪ 20|26|32|15|3,0|0,4|0,6♪ 20|26|32|20|3,0|0,4|0,6♪ 20|26|32|25|3,0|0,4|0,6♪ 20|26|32|30|3,0|0,4|0,6♪ 22|28|34|15|3,0|0,4|0,6♪ 22|28|34|20|3,0|0,4|0,6♪ 22|28|34|25|3,0|0,4|0,6♪ 22|28|34|30|3,0|0,4|0,6♪ 25|32|39|20|3,5|0,6|0,8♪ 25|32|39|25|3,5|0,6|0,8♪ 25|32|39|30|3,5|0,6|0,8♪ 28|36|44|20|4,0|0,6|0,8♪ 28|36|44|20|4,0|0,6|0,8♪ 28|36|44|25|4,0|0,6|0,8♪ 28|36|44|30|4,0|0,6|0,8♪ 30|38|46|20|4,0|0,6|0,8♪ 30|38|46|25|4,0|0,6|0,8♪ 30|38|46|30|4,0|0,6|0,8♪ 32|40|48|20|4,0|0,6|0,8♪ 32|40|48|25|4,0|0,6|0,8♪ 32|40|48|30|4,0|0,6|0,8♪ 35|45|55|25|4,0|0,7|0,8♪ 35|45|55|35|4,0|0,7|0,8♪ 35|45|55|40|4,0|0,7|0,8♪ 38|48|58|25|5,0|0,7|0,8♪ 40|50|60|30|5,0|0,7|0,8♪ 40|50|60|40|5,0|0,7|0,8♪ 40|50|60|50|5,0|0,7|0,8♪ 42|52|62|30|5,0|0,7|0,8♪ 42|52|62|30|5,0|0,7|0,8♪ 42|52|62|30|5,0|0,7|0,8♪ 45|55|65|35|5,0|0,7|0,8♪ 45|55|65|45|5,0|0,7|0,8♪ 45|55|65|55|5,0|0,7|0,8♪ 48|58|68|35|5,0|0,7|0,8♪ 48|58|68|50|5,0|0,7|0,8♪ 50|60|70|35|5,0|0,7|0,8♪ 50|60|70|50|5,0|0,7|0,8♪ 55|65|75|40|5,0|0,7|0,8♪ 55|65|75|55|5,0|0,7|0,8♪ 60|72|84|50|8,0|0,8|0,8♪ 60|72|84|60|8,0|0,8|0,8"
                 Fu.BildAnzeigen("BuchseISO2795V.wmf", InfoBild, True, False)
             Case Else
-                ' After the message, execution still runs the fill below with Listen left as "".
-                ' Split then yields one empty entry, so L1 gets one empty item, L2 gets one row,
-                ' and the unfiltered count shows 1 rather than 0.
+                ' After the message, both lists are cleared, the count shows 0, and the fill
+                ' below is skipped.
                 MsgBox("nix gewählt")
+                L1.Items.Clear()
+                L2.Rows.Clear()
+                AnzahlKugellager.Text = "0"
+                Exit Sub
         End Select
         ' Auto-sizing is switched off while rows are added, so the grid does not re-measure
         ' columns and rows after every single cell. It is switched back to AllCells once the fill
@@ -876,13 +879,11 @@ Partial Class Wälzlager
                     L2.Rows(n).Cells(i).Value = DatenArray(i).ToString
                 Next
             Next
-            ' Without the filter, the count is simply the number of table entries. In the Case
-            ' Else path that number is 1, because of the single empty entry.
+            ' Without the filter, the count is simply the number of table entries.
             AnzahlKugellager.Text = Liste.Length.ToString
         Else        ' filter einsetzen '
-            ' The search text is taken as typed. It is not trimmed or stripped of spaces, unlike
-            ' the rows it is compared with.
-            Dim AbfrageString As String = SuchEingabe.Text
+            ' The search text is stripped of spaces, just like the rows it is compared with.
+            Dim AbfrageString As String = SuchEingabe.Text.Replace(" ", "")
             ' With NGZ set to 1, the search text is wrapped in pipes, so only a whole field
             ' matches. For example, "620" then finds no row at all, while "|6203|" finds only the
             ' row whose designation is exactly 6203. Without the wrap, "620" also matches 6203,
@@ -896,8 +897,8 @@ Partial Class Wälzlager
             For j = 0 To Liste.Length - 1
                 ' Every space is stripped from the row, and the row is wrapped in pipes, before
                 ' matching. For example, "     6203|  17|  40|..." becomes "|6203|17|40|...|0.6|",
-                ' and "6203 ETN9" compares as "6203ETN9". The search text is not stripped, so a
-                ' search text that contains a space never matches any row.
+                ' and "6203 ETN9" compares as "6203ETN9". The search text is stripped the same
+                ' way, so a search for "6203 ETN9" matches that row.
                 Comparetext = "|" & Liste(j).ToString.Replace(" ", "") & "|"
 
                 ' InStr returns the match position, and a position of 0 counts as False. An empty
@@ -932,14 +933,14 @@ Partial Class Wälzlager
         L2.AutoSizeRowsMode = DataGridViewAutoSizeRowsMode.AllCells
         '=============== Suchdaten übernehmen '
         PosAnzahl = AkWahl.Daten(AkWahl.PosDatenSatz).PosListe
-        ' An index that is negative or at least the row count makes L1.Items.Item throw. The empty
+        ' An index that is negative or at least the row count makes the selection throw. The empty
         ' Catch then leaves nothing selected, and the grid keeps its current scroll position.
-        ' L1.Text is set before the grid row is selected, so a failure at that step skips the
-        ' selection and the scroll as well.
+        ' L1 is selected by index before the grid row is selected, so a failure at that step skips
+        ' the selection and the scroll as well.
         Try
-            ' L1 must be filled before this line, because the item is looked up by the same index
+            ' L1 must be filled before this line, because the item is selected by the same index
             ' used for the grid row.
-            L1.Text = L1.Items.Item(PosAnzahl).ToString
+            L1.SelectedIndex = PosAnzahl
             ' L1 item n and L2 row n always come from the same table entry, because both are added
             ' in the same loop pass. That is why one index serves both.
             L2.Rows(PosAnzahl).Selected = True
