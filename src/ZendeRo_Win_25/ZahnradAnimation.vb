@@ -275,8 +275,8 @@ Public Class ZahnradAnimation
     Private Sub TS_AllesLöschen_Click(sender As Object, e As EventArgs) Handles TS_AllesLöschen.Click
 
         ListeLöschen(True)
-        ' gesichert is set True after either answer of the question.
-        gesichert = True
+        ' gesichert is set True only when the list is empty afterwards.
+        If L.GetNodeCount(True) = 1 Then gesichert = True
 
         Anzeige()
 
@@ -323,7 +323,7 @@ Public Class ZahnradAnimation
 
                 ZeichnungsListe.Clear()
 
-                For i As Short = 0 To Auswahl.Count - 1
+                For i As Integer = 0 To Auswahl.Count - 1
                     Dim obj As AcadEntity
                     obj = Auswahl.Item(i)
                     Dim txt As String = CAD.ASK_ZahnradInfoListeLesen(obj)
@@ -375,13 +375,13 @@ Public Class ZahnradAnimation
                                     Next a
 
                                 ' When the current node is deeper, the walk goes back to the first
-                                ' node whose level equals Ebene and appends the entry under it.
+                                ' node whose level is lower than Ebene and appends the entry under it.
                                 Case Is > .Ebene
                                     Dim a As Short
                                     For a = i To 0 Step -1
                                         Vorher = L.SelectedNode.PrevVisibleNode
                                         L.SelectedNode = Vorher
-                                        If L.SelectedNode.Level = .Ebene Then
+                                        If L.SelectedNode.Level < .Ebene Then
                                             PosNode = Vorher.Nodes.Insert(Vorher.Nodes.Count, "", .Text, .Art, .Art)
                                             Exit For
                                         Else
@@ -899,9 +899,10 @@ Public Class ZahnradAnimation
         Dim AS0 As Double
         Dim ASZ As Double
 
-        ' Each ZaDa index is a node's position in visible order from the root, so every node must
-        ' be expanded. GetNodeCount(True) counts collapsed nodes too, but NextVisibleNode skips
+        ' Each ZaDa index is a node's position in visible order from the root, so every node is
+        ' expanded first. GetNodeCount(True) counts collapsed nodes too, but NextVisibleNode skips
         ' them.
+        L.ExpandAll()
         ReDim ZaDa(L.GetNodeCount(True) - 1)
 
         ' AktuAll is the same field as aktuall. Clearing it keeps L_AfterSelect from highlighting
