@@ -196,12 +196,14 @@ Partial Public Class Zahnrad
             For Index = 1 To z Step 1
                 udi = udi - 1
                 'Abschnitt kopieren
-                AkEntity1.Copy()
-                AkEntity2.Copy()
-                Arczeichen.Copy()
-                AkEntity1.Rotate(Mittelpunkt, BogenmaßTeilung)
-                AkEntity2.Rotate(Mittelpunkt, BogenmaßTeilung)
-                Arczeichen.Rotate(Mittelpunkt, BogenmaßTeilung)
+                If Index < z Then
+                    AkEntity1.Copy()
+                    AkEntity2.Copy()
+                    Arczeichen.Copy()
+                    AkEntity1.Rotate(Mittelpunkt, BogenmaßTeilung)
+                    AkEntity2.Rotate(Mittelpunkt, BogenmaßTeilung)
+                    Arczeichen.Rotate(Mittelpunkt, BogenmaßTeilung)
+                End If
                 ' The last pass closes the ring with the first tooth's flank end in row 6.
                 If Index = z Then
                     Skelett(6, 3) = CAD.RadiusInAusbuchtung(Skelett, 7, 6, df / 2)
@@ -229,7 +231,7 @@ Partial Public Class Zahnrad
                    vbTab + "1. Wählen Sie ein anders Modul" + vbCrLf +
                    vbTab + "2. Erhöhen Sie die Zähnezahl" + vbCrLf +
                    vbTab + "3. Wählen wählen Sie einen anderen Verschiebefaktor",
-                   MsgBoxStyle.OkOnly + MsgBoxStyle.Critical + MsgBoxStyle.Exclamation + MsgBoxStyle.Information +
+                   MsgBoxStyle.OkOnly + MsgBoxStyle.Critical +
                    MsgBoxStyle.SystemModal + MsgBoxStyle.MsgBoxSetForeground, Text)
             Return Nothing
         End Try
@@ -365,7 +367,7 @@ Partial Public Class Zahnrad
             Reg.Schreiben(Key, "ZI_AD", ZI_AD.ToString)
         End If
         If ZI_AD > (da * 3) Then
-            ZI_AD = da / 3
+            ZI_AD = da * 3
             ZI_AD_E.Value = ZI_AD
             Reg.Schreiben(Key, "ZI_AD", ZI_AD.ToString)
         End If
@@ -431,13 +433,13 @@ Partial Public Class Zahnrad
         Return wert
     End Function
     ''' <summary>
-    ''' With m = 2, z = 20 and shift 1 (0.5 · m): 40 + 4 + 1 = 45.
+    ''' With m = 2, z = 20 and shift 1 (0.5 · m): 40 + 4 + 2 = 46.
     ''' </summary>
     Private Function DaBerechnung(ByVal d As Double, ByVal m As Double, Optional ByVal PvF As Double = 0) As Double
         'Lt DIN 780 ergibt sich der Da durchmesser aus:Teilkreis + 2*m + 2x
         'Hier:
         'Teilkreisdurchmesser = d, m = Modul=m, x=Profilverschiebung = PvF
-        Return d + 2 * m + PvF
+        Return d + 2 * m + 2 * PvF
     End Function
     Private Function DfBerechnung(ByVal d As Double, ByVal m As Double, ByVal c As Double,
                                   Optional ByVal PvF As Double = 0) As Double
@@ -466,7 +468,7 @@ Partial Public Class Zahnrad
             Dim EingriffsWinkelTan As Double = Math.Tan(EingriffsWinkelBogenmaß)
             Dim PvxLänge As Double = Pv * EingriffsWinkelTan
             sk(0, 0) = pu(0) : sk(0, 1) = pu(1) : sk(0, 2) = pu(2)
-            Return CAD.Polar(sk, 0, EingriffsWinkelTan, PvxLänge)
+            Return CAD.Polar(sk, 0, EingriffsWinkelBogenmaß, PvxLänge)
         Else
             Return pu
         End If
