@@ -226,7 +226,7 @@ Partial Public Class Zahnrad
                     Else : Layer.NummerSeiteErstellenSetzen(1, "ME", True, True, True)
                     End If
                     CadBefehl = CAD.AddLwPolyline(D, 0, 3, True)  'Kontur
-                    CadBefehl = CAD.AddCircle(D, 0)
+                    If D(0, 3) > 0 Then CadBefehl = CAD.AddCircle(D, 0)
                     If Ez = "ZAN780_2" Or Ez = "ZANN780_2" Then CadBefehl = CAD.AddLwPolyline(D, 22, 25, False)
                     If Ez = "ZANN780_2" Then CadBefehl = CAD.AddLwPolyline(D, 18, 21, False)
                     If Sx <> 0 Then
@@ -235,7 +235,7 @@ Partial Public Class Zahnrad
                         CAD.AddLine(D, 10, 11, 0, 0) 'Oeffnung
                     End If
                     If mH.Checked = True Then  'Teilkreis
-                        Layer.NummerSeiteErstellenSetzen(7, "ME, true", False, True, True)
+                        Layer.NummerSeiteErstellenSetzen(7, "ME", True, True, True)
                         CAD.AddLine(D, 14, 15, 0, 0)
                         CAD.AddLine(D, 16, 17, 0, 0)
                     End If
@@ -357,10 +357,10 @@ Partial Public Class Zahnrad
                     D(25, 0) = D(22, 0) : D(25, 1) = D(22, 1) - m2K : D(25, 2) = PbZ(2)
                     D(26, 0) = D(21, 0) : D(26, 1) = D(21, 1) - Ak : D(26, 2) = PbZ(2)
                     D(27, 0) = D(20, 0) : D(27, 1) = D(26, 1) : D(27, 2) = PbZ(2)
-                    D(28, 0) = D(27, 0) : D(28, 1) = D(25, 1) : D(28, 2) = PbZ(2)
+                    D(28, 0) = D(27, 0) : D(28, 1) = PbZ(1) - m1K / 2 : D(28, 2) = PbZ(2)
                     D(29, 0) = D(28, 0) - M1 : D(29, 1) = D(28, 1) : D(29, 2) = PbZ(2)
-                    D(30, 0) = D(29, 0) : D(30, 1) = D(23, 1) : D(30, 2) = PbZ(2)
-                    D(31, 0) = D(20, 0) : D(31, 1) = D(22, 1) : D(31, 2) = PbZ(2)
+                    D(30, 0) = D(29, 0) : D(30, 1) = PbZ(1) + m1K / 2 : D(30, 2) = PbZ(2)
+                    D(31, 0) = D(20, 0) : D(31, 1) = D(30, 1) : D(31, 2) = PbZ(2)
                     If vZ.Checked Then
                         Layer.NummerSeiteErstellenSetzen(3, "ME", True, True, True)
                     Else : Layer.NummerSeiteErstellenSetzen(1, "ME", True, True, True)
