@@ -49,10 +49,11 @@ Friend Class ZoomWmf
             ByVal eventSender As System.Object,
             ByVal eventArgs As System.Windows.Forms.FormClosingEventArgs)  Handles MyBase.FormClosing
         ' This runs on every close path, including Escape and mnuTsAus.
-        Reg.Schreiben(Key, "L", Left)
-        Reg.Schreiben(Key, "T", Top)
-        Reg.Schreiben(Key, "W", Width)
-        Reg.Schreiben(Key, "H", Height)
+        Dim B As Rectangle = If(WindowState = FormWindowState.Normal, Bounds, RestoreBounds)
+        Reg.Schreiben(Key, "L", B.Left)
+        Reg.Schreiben(Key, "T", B.Top)
+        Reg.Schreiben(Key, "W", B.Width)
+        Reg.Schreiben(Key, "H", B.Height)
     End Sub
     Private Sub ZoomWmf_Move(sender As Object, e As EventArgs) Handles MyBase.Move
         If aktuall Then Fenster.Schieben(Me)
