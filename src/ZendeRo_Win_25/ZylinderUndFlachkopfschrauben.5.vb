@@ -577,7 +577,7 @@ Partial Public Class ZylinderUndFlachkopfschrauben
                             ' body and no longer sit in the head.
                             CAD.Rotate(Zuletzt, Body, Poly, "X"c, Math.PI / 2)
                             AkObjekt = CAD.Subtraction3D(AkObjekt, CAD.AddExtruded(CAD.AddPolygon6(AKPunkte, 11, "R"), Ak_d, 0))
-                            If AkDateiname = "ISO4762_6" Then
+                            If AkDateiname = "DIN6912_6" Then
                                 ' Negated in place. Anything added later in this method that reads
                                 ' Ak_d gets the negative value.
                                 Ak_d = -Ak_d
@@ -1498,7 +1498,7 @@ Partial Public Class ZylinderUndFlachkopfschrauben
                         AKPunkte(14, 0) = AKPunkte(0, 0) + AkP
                         AKPunkte(14, 1) = AKPunkte(13, 1) - Ak_w
                         AKPunkte(14, 2) = AKPunkte(0, 2)
-                        AKPunkte(14, 3) = -CAD.RadiusInAusbuchtung(AKPunkte, 6, 7, Ak_w)
+                        AKPunkte(14, 3) = -CAD.RadiusInAusbuchtung(AKPunkte, 13, 14, Ak_w)
                         AKPunkte(15, 0) = AKPunkte(14, 0)
                         AKPunkte(15, 1) = AKPunkte(0, 1)
                         AKPunkte(15, 2) = AKPunkte(0, 2)
