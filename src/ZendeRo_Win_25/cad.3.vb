@@ -207,7 +207,7 @@ Partial Class CAD
             Dim Arr As Short = Liste.Length / 4 - 1
             Dim Sliste(0 To (Arr - 1) * 3 - 1) As Double
             '******************************************************************
-            Pa = Polar(Liste, 0, Angle(Liste, 0, 1), 10) : Pa(0) -= Liste(1, 0) : Pa(1) -= Liste(1, 1) : Pa(2) -= Liste(1, 2)
+            Pa = Polar(Liste, 1, Angle(Liste, 0, 1), 10) : Pa(0) -= Liste(0, 0) : Pa(1) -= Liste(0, 1) : Pa(2) -= Liste(0, 2)
             Pe = Polar(Liste, Arr, Angle(Liste, Arr - 1, Arr), 10) : Pe(0) -= Liste(Arr - 1, 0) : Pe(1) -= Liste(Arr - 1, 1) : Pe(2) -= Liste(Arr - 1, 2)
             '******************************************************************
             n = 0
