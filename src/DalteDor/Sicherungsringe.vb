@@ -431,6 +431,7 @@ Public Class Sicherungsringe
 
     Private Sub L2_SelectionChanged(ByVal sender As Object, ByVal e As EventArgs) Handles L2.SelectionChanged
 
+        If L2.SelectedRows.Count = 0 Then Exit Sub
         If aktuall = True Then
             ' The flag is held False while L1 is updated, so L1's handler does not reselect the
             ' row and loop back here.
