@@ -332,6 +332,7 @@ Partial Friend Class Gewinde
                 If CAD.ImPapierbereich = True Then
                     CAD.AltParameterSetzen()
                     CAD.BksSetzen()
+                    CAD.ZurückEnde()
                     Fenster.EinAus(Me, True)
                     Exit Sub
                 End If
@@ -730,6 +731,7 @@ Partial Friend Class Gewinde
                 If CAD.ImPapierbereich = True Then
                     CAD.AltParameterSetzen()
                     CAD.BksSetzen()
+                    CAD.ZurückEnde()
                     Fenster.EinAus(Me, True)
                     Exit Sub
                 End If

@@ -1944,6 +1944,7 @@ Friend Class Muttern
 				' form shown again before anything is drawn.
 				If CAD.ImPapierbereich() Then
 					CAD.AltParameterSetzen() : CAD.BksSetzen()
+					CAD.ZurückEnde()
 					Fenster.EinAus(Me, True, True)
 					Exit Sub
 				End If
@@ -1998,6 +1999,7 @@ Friend Class Muttern
 
 				If CAD.ImPapierbereich() Then
 					CAD.AltParameterSetzen() : CAD.BksSetzen()
+					CAD.ZurückEnde()
 					Fenster.EinAus(Me, True, True)
 					Exit Sub
 				End If
@@ -2060,6 +2062,7 @@ Friend Class Muttern
 
 				If CAD.ImPapierbereich() Then
 					CAD.AltParameterSetzen() : CAD.BksSetzen()
+					CAD.ZurückEnde()
 					Fenster.EinAus(Me, True, True)
 					Exit Sub
 				End If
