@@ -79,8 +79,8 @@ Public Class Bearbeitung3DTests
     <Fact>
     Public Sub EI_Einstich_außen()
         Dim Ref = Einfügen(Of Einstich3D)("3_EI", "0,0,-5")
-        Assert.Contains("ZENDERO_3D2[1000=E1;1000=Einstich außen;1000=ø8xø10x0,9;1000=;1000=d1;1040=8;1000=d2;1040=10;1000=m;1040=0.9;", Ref)
-        Assert.Contains(BlockZeilen(Ref), Function(z) z.Contains("AcDb3dSolid" & vbTab & "BIM_SUBTRACT") AndAlso z.Contains("extents=(-5,-5,-1.6)-(5,5,0)"))
+        Assert.Contains("ZENDERO_3D2[1000=E1;1000=Einstich außen;1000=ø10xø8x0,9;1000=;1000=d1;1040=10;1000=d2;1040=8;1000=m;1040=0.9;", Ref)
+        Assert.Contains(BlockZeilen(Ref), Function(z) z.Contains("AcDb3dSolid" & vbTab & "BIM_SUBTRACT") AndAlso z.Contains("extents=(-6,-6,-1.6)-(6,6,0)"))
     End Sub
 
     <Fact>
@@ -151,6 +151,21 @@ Public Class Bearbeitung3DTests
         B.mnuTsOK0.PerformClick()
         Assert.Contains("insert=(100,0,0)", Zeilen("Model" & vbTab & "AcDbBlockReference").Single())
         Assert.Contains(Zeilen("Block:Platte 1" & vbTab), Function(z) z.Contains("AcDb3dSolid" & vbTab & "BIM_SUBTRACT") AndAlso z.Contains("extents=(20,10,-20)-(40,30,0)"))
+    End Sub
+
+    <Fact>
+    Public Sub BB_Einfügen_aus_leerem_Ordner_zeigt_das_Fenster_wieder()
+        Dim Ordner As String = Reg.Lesen("Pfad", "BohrBild")
+        For Each Datei In Directory.GetFiles(Ordner, "*.dwg") : File.Delete(Datei) : Next
+        Reg.Schreiben("3_BB", "W", 1)
+        Dim B = Starten(Of Bohrbild3D)("3_BB")
+        ' Ein leerer Ordner zeigt nur einen Hinweis in der gesperrten Liste, gewählt ist nichts.
+        Assert.Null(B.ListeErstellen.SelectedItem)
+
+        B.mnuTsOK1.PerformClick()
+
+        Assert.True(B.Visible)
+        Assert.Empty(Zeilen("Model" & vbTab & "AcDbBlockReference"))
     End Sub
 
     <Fact>

@@ -63,6 +63,24 @@ Public Class GewindeBuSFedernTests
     End Sub
 
     <Fact>
+    Public Sub Z_GE_zeichnet_Durchgangsgewinde_M10_als_Block()
+        Reg.Schreiben("Z_GE", "Wahl1", 9)
+        Reg.Schreiben("Z_GE", "GA", 0)
+        Reg.Schreiben("Z_GE", "GA0Pos", 15)      ' M 10
+        Reg.Schreiben("O_EI", "mB", False)
+        Reg.Schreiben("O_EI", "mM", False)
+        Reg.Schreiben("O_EI", "mH", False)
+        Dim F = Starten(Of Gewinde)("Z_GE")
+
+        BricscadStandIn.Sitzung.Antwort("0,0")
+        F.mnuTsOK0.PerformClick()
+
+        ' Kernkreis und Gewindebogen; Blockname und Text wie beim Durchgangsgewinde der Art 3.
+        Assert.Equal({"AcDbCircle", "AcDbArc"}, BlockTypen())
+        Assert.Contains("ZENDERO_TEILE_NR[1000=ASK|GEWINDEI;1000=M 10;", Zeilen("Model" & vbTab & "AcDbBlockReference").Single())
+    End Sub
+
+    <Fact>
     Public Sub P_BS_geladene_Serie_wird_gelistet_und_gesichert()
         Dim Ziel As String = Path.Combine(Path.GetTempPath, Path.GetRandomFileName) & Path.DirectorySeparatorChar
         Directory.CreateDirectory(Ziel)
