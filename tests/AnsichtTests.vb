@@ -60,4 +60,29 @@ Public Class AnsichtTests
         Assert.Empty(Fehler.Select(Function(f) f.ToString))
     End Sub
 
+    <Fact>
+    Public Sub Polylinienschnitt_übergibt_jeden_Punkt_einmal()
+        Reg.Schreiben("V_AN", "SchnittWahl", 3)
+        Reg.Schreiben("V_AN", "SchnittMaPos", 9)
+        Fenster.Starten("V_AN", "UE")
+        Dim Ansicht As Ansicht = Fenster.ObjektSuchen("V_AN")
+        Dim Uhr = Stopwatch.StartNew
+        Do Until Ansicht.aktuall OrElse Uhr.Elapsed.TotalSeconds > 30
+            Application.DoEvents()
+            Thread.Sleep(20)
+        Loop
+        Assert.True(Ansicht.aktuall)
+
+        ' Drei Punkte, ESC beendet die Schnittlinie, Lage bei (60,80).
+        CAD.Starten()
+        BCadObj.ActiveDocument.ActiveSpace = 0
+        Ansicht.Tab.SelectedTab = Ansicht.TabSchnitt
+        BricscadStandIn.Sitzung.Antwort("10,20", "60,20", "110,40", "ESC", "60,80")
+        Ansicht.mnuTsOK0.PerformClick()
+
+        Assert.Equal(0, BricscadStandIn.Sitzung.OffeneAntworten)
+        Assert.Contains(BricscadStandIn.Sitzung.Befehlsprotokoll, Function(z) z.Contains("""_O""(List 10 20 0)(List 60 20 0)(List 110 40 0)""""(List 60 80 0)"))
+        Assert.Empty(Fehler.Select(Function(f) f.ToString))
+    End Sub
+
 End Class

@@ -248,6 +248,21 @@ Public Class Bearbeitung3DTests
     End Sub
 
     <Fact>
+    Public Sub P_ER_Vorgabe_löscht_bei_Dezimalpunkt_nur_Linien_unter_0_001()
+        ' Erster Start mit Dezimalpunkt in der Landeseinstellung: die Linie von 0.5 bleibt stehen.
+        Thread.CurrentThread.CurrentCulture = New CultureInfo("en-US")
+        My.Computer.Registry.CurrentUser.CreateSubKey("Software\ASK_PowerMenu\25\P_ER").DeleteValue("T2D_LKW", False)
+        Dim Modell As Object = CreateObject(BcadSchlüsselNamen).ActiveDocument.ModelSpace
+        Modell.AddLine(New Double() {0, 0, 0}, New Double() {50, 0, 0})
+        Modell.AddLine(New Double() {0, 0, 0}, New Double() {0.5, 0, 0})
+        Reg.Schreiben("P_ER", "Tab", 0)
+        Dim F = Starten(Of ElementeReduzieren)("P_ER")
+        F.mnuTsOK1.PerformClick()
+
+        Assert.Equal(2, CInt(Definitionen.BCadObj.ActiveDocument.ModelSpace.Count))
+    End Sub
+
+    <Fact>
     Public Sub ZF_Vorschaubild_im_Zoomfenster()
         Dim Datei As String = Reg.Lesen("Pfad", "App") & "3D_Bohrung_01.wmf"
         Using Bild As New Bitmap(40, 30)

@@ -209,16 +209,27 @@ Public Class ZeichnenBemaßungTests
 
     <Fact>
     Public Sub B_TB_setzt_M_nur_vor_Gewindedurchmesser()
-        ' Zuletzt gewählt ist ein Gewindemaß, sonst meldet ok, dass keines passte.
+        ' Zuletzt gewählt ist ein Gewindemaß; ok meldet trotzdem, dass zum ersten keines passte.
         Dim Kein = Modell.AddDimRotated(New Double() {0, 0, 0}, New Double() {11, 0, 0}, New Double() {5, 20, 0}, 0)
         Dim M10 = Modell.AddDimRotated(New Double() {0, 0, 0}, New Double() {10, 0, 0}, New Double() {5, 10, 0}, 0)
         Reg.Schreiben("B_TB", "Wahl", 1)
         Reg.Schreiben("B_TB", "prüfen", True)
         Dim F = Starten(Of BemTxtBearbeitung)("B_TB")
         Sitzung.Antwort("S:*")
-        F.mnuTsOK.PerformClick()
+        Dim Meldungen As New List(Of String)
+        Using Schließer As New System.Windows.Forms.Timer With {.Interval = 200}
+            AddHandler Schließer.Tick, Sub()
+                                           For Each M In Application.OpenForms.OfType(Of Meldung).ToList
+                                               Meldungen.Add(M.AnzeigeText.Text)
+                                               M.Close()
+                                           Next
+                                       End Sub
+            Schließer.Start()
+            F.mnuTsOK.PerformClick()
+        End Using
         Assert.Equal("M<>", M10.TextOverride)
         Assert.Equal("", Kein.TextOverride)
+        Assert.Single(Meldungen)
     End Sub
 
     <Fact>
