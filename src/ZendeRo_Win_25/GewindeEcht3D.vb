@@ -1136,23 +1136,23 @@ Public Class GewindeEcht3D
         cP(30, 3) = AR2
         cP(31, 0) = cP(0, 0)
         cP(31, 1) = cP(0, 1)
-        ' cP(32..35) lie on radius AR3 at depth BG. Lines from the tip cP(31) to them draw the
+        ' cP(32..35) lie on radius AR2 at depth BG. Lines from the tip cP(31) to them draw the
         ' drill point at the end.
         cP(31, 2) = cP(0, 2) - LS
 
 
-        cP(32, 0) = cP(0, 0) - AR3
+        cP(32, 0) = cP(0, 0) - AR2
         cP(32, 1) = cP(0, 1)
         cP(32, 2) = cP(30, 2)
-        cP(33, 0) = cP(0, 0) + AR3
+        cP(33, 0) = cP(0, 0) + AR2
         cP(33, 1) = cP(0, 1)
         cP(33, 2) = cP(30, 2)
         cP(34, 0) = cP(0, 0)
-        cP(34, 1) = cP(0, 1) - AR3
+        cP(34, 1) = cP(0, 1) - AR2
         cP(34, 2) = cP(30, 2)
 
         cP(35, 0) = cP(0, 0)
-        cP(35, 1) = cP(0, 1) + AR3
+        cP(35, 1) = cP(0, 1) + AR2
         cP(35, 2) = cP(30, 2)
 
         cP(36, 0) = cP(0, 0)
