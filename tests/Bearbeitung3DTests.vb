@@ -127,6 +127,28 @@ Public Class Bearbeitung3DTests
     End Sub
 
     <Fact>
+    Public Sub GC_Fase_am_Außengewinde_gehört_zum_Werkzeugkörper()
+        Dim Ref = Einfügen(Of GewindeEcht3D)("3_GC", "0,0,0", Sub(F)
+                                                                 F.L2.SelectedItem = "M 10"
+                                                                 F.F2.Value = 1
+                                                             End Sub)
+        Assert.Contains("1000=Außengewinde - DIN13 M10x", Ref)
+        ' Die Fase ist mit dem Gewinde ein Körper, kein zweiter daneben.
+        Assert.Single(BlockZeilen(Ref), Function(z) z.Contains("AcDb3dSolid"))
+    End Sub
+
+    <Fact>
+    Public Sub GC_Durchgangsgewinde_mit_der_Kernbohrung_ein_Körper()
+        Dim Ref = Einfügen(Of GewindeEcht3D)("3_GC", "0,0,0", Sub(F)
+                                                                 F.L1.SelectedNode = F.L1.Nodes.Find("DIN13GD", True)(0)
+                                                                 F.L2.SelectedItem = "M 10"
+                                                             End Sub)
+        Assert.Contains("1000=Innengewinde - DIN13 M10x", Ref)
+        ' Die Kernbohrung ist in den Werkzeugkörper vereinigt, kein zweiter Körper daneben.
+        Assert.Single(BlockZeilen(Ref), Function(z) z.Contains("AcDb3dSolid"))
+    End Sub
+
+    <Fact>
     Public Sub BB_Bohrbild_erstellen_und_einfügen()
         Dim Ordner As String = Reg.Lesen("Pfad", "BohrBild")
         For Each Datei In Directory.GetFiles(Ordner, "Platte 1.*") : File.Delete(Datei) : Next
