@@ -136,6 +136,25 @@ Public Class GewindeBuSFedernTests
     End Sub
 
     <Fact>
+    Public Sub M_FE_Druckfeder_Volumenkörper_wird_auf_die_Länge_mit_Komma_geschnitten()
+        Reg.Schreiben("M_FE", "WahlA", 3)
+        Reg.Schreiben("M_FE", "D_d", "1,00")
+        Reg.Schreiben("M_FE", "D_Dm", 10)
+        Reg.Schreiben("M_FE", "D_Lg", "20,5")
+        Reg.Schreiben("M_FE", "D_n", 5)
+        For Each Schalter In {"iSch", "mB", "mH", "mM"}
+            Reg.Schreiben("O_EI", Schalter, False)
+        Next
+        Dim F = Starten(Of Federn)("M_FE")
+
+        BricscadStandIn.Sitzung.Antwort("0,0")
+        F.mnuTsOK0.PerformClick()
+
+        ' Das untere Ende wird bei z = -20,5 geschnitten; LISP verlangt den Dezimalpunkt.
+        Assert.Contains(BricscadStandIn.Sitzung.Befehlsprotokoll, Function(z) z.Contains("""XY"" (list 0 0 -20.5) (list 0 0 0)"))
+    End Sub
+
+    <Fact>
     Public Sub Federliste_Zug_Filter_mit_und_ohne_ganze_Felder()
         Reg.Schreiben("M_FE", "WahlA", 2)
         Reg.Schreiben("M_FE", "FilterEin", True)
