@@ -72,8 +72,8 @@ Public Class Bearbeitung3DTests
     <Fact>
     Public Sub SE_Senkung_aus_der_Senkungsliste()
         Dim Ref = Einfügen(Of Senkung3D)("3_SE", "10,10,0")
-        Assert.Contains("ZENDERO_3D2[1000=S1;1000=Senkung;1000=DIN974-1 M3-m;1000=Senkung M3;1000=D1;1040=3.4;1000=D2;1040=6.5;1000=T1;1040=3.4;1000=L;1040=10;", Ref)
-        Assert.Contains(BlockZeilen(Ref), Function(z) z.Contains("AcDb3dSolid" & vbTab & "BIM_SUBTRACT") AndAlso z.Contains("extents=(-3.25,-3.25,-10)-(3.25,3.25,0)"))
+        Assert.Contains("ZENDERO_3D2[1000=S1;1000=Senkung;1000=DIN974-1 M8-m;1000=Senkung M8;1000=D1;1040=9;1000=D2;1040=15;1000=T1;1040=9;1000=L;1040=10;", Ref)
+        Assert.Contains(BlockZeilen(Ref), Function(z) z.Contains("AcDb3dSolid" & vbTab & "BIM_SUBTRACT") AndAlso z.Contains("extents=(-7.5,-7.5,-10)-(7.5,7.5,0)"))
     End Sub
 
     <Fact>

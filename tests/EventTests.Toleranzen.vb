@@ -48,6 +48,25 @@ Partial Public Class EventTests
     End Sub
 
     <Fact>
+    Public Sub Toleranzen_Liste_OhneNachkommastellen_BehältDieNullenDesNennmaßes()
+        ZeichnenVorbereiten()
+        Dim Maß = CreateObject("BricscadApp.AcadApplication.25.0").ActiveDocument.ModelSpace.AddDimRotated(New Double() {0, 0, 0}, New Double() {100, 0, 0}, New Double() {50, 10, 0}, 0)
+        Maß.TextOverride = "<>\A1;{\H0.3x;\H2.367x;\C1;\SH7^g6;}"
+        Reg.Schreiben("B_TO", "LW", 0)
+        Reg.Schreiben("B_TO", "LNK", "0")
+        Dim Toleranzen As Toleranzen = Öffnen("B_TO")
+        Toleranzen.Wahl7.PerformClick()
+        Assert.Equal({"100", "100"}, Toleranzen.L3.Rows.Cast(Of DataGridViewRow).Select(Function(z) CStr(z.Cells(0).Value)))
+
+        ' Abmaße nach ISO 286 für 100 mm, nicht für 1 mm: H7 +0,035/0, g6 -0,012/-0,034.
+        BricscadStandIn.Sitzung.Antwort("50,50")
+        Toleranzen.mnuTsOK0.PerformClick()
+        Dim Tabelle = BricscadStandIn.Sitzung.DumpText().Split({vbCrLf, vbLf}, StringSplitOptions.None).Single(Function(z) z.Contains("AcDbTable"))
+        Assert.Contains("100;H7;0,035;0 | 100;g6;-0,012;-0,034", Tabelle)
+        OhneFehler()
+    End Sub
+
+    <Fact>
     Public Sub Toleranzen_MaßstabUndVideo_AusDerWerkzeugleiste()
         Dim Toleranzen As Toleranzen = Öffnen("B_TO")
         Toleranzen.mnuTMassStab.PerformClick()

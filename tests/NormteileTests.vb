@@ -235,6 +235,17 @@ Public Class NormteileTests
         Assert.Contains("1000=ASK|002458;", Modellbereich().Single())
     End Sub
 
+    <Fact>
+    Public Sub T_Stahl_Seitenansicht_steht_wie_die_der_anderen_Tabellen()
+        ' Nur die Draufsicht (xx01) wird um 270° gedreht eingefügt, die Seitenansichten nicht.
+        Dim F = Starten(Of Profile)("M_PR")
+        Wählen(F.L, "TS0302", F.L1, Nothing)
+        BricscadStandIn.Sitzung.Antwort("100,50", "0")
+        F.mnuTsOK0.PerformClick()
+
+        Assert.Contains("insert=(100,50,0) rotation=0 ", Modellbereich().Single())
+    End Sub
+
     ' Wählt den Knoten und, wenn angegeben, die Größe in der Auswahlliste über der Tabelle.
     Private Shared Sub Wählen(L As TreeView, Knoten As String, L1 As ComboBox, Größe As String)
         L.SelectedNode = L.Nodes.Find(Knoten, True).Single()
