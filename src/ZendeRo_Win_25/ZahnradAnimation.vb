@@ -438,6 +438,7 @@ Public Class ZahnradAnimation
             Next i
 
 
+            L.ExpandAll()
             L.SelectedNode = L.Nodes(0)
 
             ' The root is skipped. Positions start at 001 in visible order; for example, the
