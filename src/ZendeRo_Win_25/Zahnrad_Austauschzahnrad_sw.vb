@@ -443,8 +443,8 @@ Partial Public Class Zahnrad
     End Function
     Private Function DfBerechnung(ByVal d As Double, ByVal m As Double, ByVal c As Double,
                                   Optional ByVal PvF As Double = 0) As Double
-        ' With c = 0.5 and shift 1: 40 − 4 − 1 + 1 = 36; ZI780 passes c = 0 and no shift.
-        Return d - 2 * m - 2 * c + PvF
+        ' With c = 0.5 and shift 1: 40 − 4 − 1 + 2 = 37; ZI780 passes c = 0 and no shift.
+        Return d - 2 * m - 2 * c + 2 * PvF
     End Function
     ''' <summary>
     ''' The factor is read from the Pvf control on every call, e.g. m = 2 and 0.5 give 1.
