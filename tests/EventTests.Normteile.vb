@@ -39,6 +39,25 @@ Partial Public Class EventTests
     End Sub
 
     <Fact>
+    Public Sub Wälzlager_SuchtextMitLeerzeichen_FindetDieBezeichnung()
+        ZeichnenVorbereiten()
+        Reg.Schreiben("M_KU", "Wahl", "0♪ISO15|1|0♪ISO104|2|0♪ISO335|1|0♪ISO2795J|1|0♪ISO2795V|1|0")
+        Reg.Schreiben("M_KU", "FilterEin", True)
+        Reg.Schreiben("M_KU", "NGZ", 1)
+        Try
+            Dim Wälzlager As Wälzlager = Öffnen("M_KU")
+            ' So wie die Liste sie zeigt, mit dem Leerzeichen in der Bezeichnung.
+            Wälzlager.SuchEingabe.Text = "6203 ETN9"
+            Warten(Function() Wälzlager.AnzahlKugellager.Text = "1")
+            Assert.Equal({"6203 ETN9"}, Wälzlager.L1.Items.Cast(Of String).ToArray)
+        Finally
+            Reg.Schreiben("M_KU", "FilterEin", False)
+            Reg.Schreiben("M_KU", "NGZ", 0)
+        End Try
+        OhneFehler()
+    End Sub
+
+    <Fact>
     Public Sub Wälzlager_MitLagerspiel_ZeichnetKugelnUmDasSpielKleiner()
         ZeichnenVorbereiten()
         Reg.Schreiben("M_KU", "Wahl", "0♪ISO15|5|0♪ISO104|2|0♪ISO335|1|0♪ISO2795J|1|0♪ISO2795V|1|0")
@@ -53,6 +72,20 @@ Partial Public Class EventTests
 
         ' 623 (3x10x4): Ringe und sechs Kugeln mit Radius 1,05 − 0,05 statt 1,05 (193,98 ohne Spiel).
         Assert.Contains("kind=sphere+sphere+sphere+sphere+sphere+sphere+revolution+revolution volume=190.02", BricscadStandIn.Sitzung.DumpText())
+        OhneFehler()
+    End Sub
+
+    <Fact>
+    Public Sub Wälzlager_Kegelrollenlager3D_WirdAls3DTeilEingefügt()
+        ZeichnenVorbereiten()
+        Reg.Schreiben("M_KU", "Wahl", "2♪ISO15|1|0♪ISO104|2|0♪ISO335|6|0♪ISO2795J|1|0♪ISO2795V|1|0")
+        Dim Wälzlager As Wälzlager = Öffnen("M_KU")
+        Assert.Equal("ISO335_6", Wälzlager.L.SelectedNode.Name)
+        BricscadStandIn.Sitzung.Antwort("0,0")
+        Wälzlager.mnuTsOK0.PerformClick()
+
+        ' Der Volumenkörper geht wie bei den anderen Lagern als 3D-Teil in die Zeichnung.
+        Assert.Contains("Command BMINSERT", BricscadStandIn.Sitzung.DumpText())
         OhneFehler()
     End Sub
 
