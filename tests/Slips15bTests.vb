@@ -73,7 +73,9 @@ Public Class Slips15bTests
         Zahnrad.L.SelectedNode = Knoten.Cast(Of TreeNode).Single(Function(k) k.Text = Sp.A(98))
         BricscadStandIn.Sitzung.Antwort("0,0")
         Zahnrad.mnuTsOK0.PerformClick()
-        Assert.Contains("AcDbSpline", BricscadStandIn.Sitzung.DumpText())
+        ' Die Zähne werden zu einer Region; der erste Zahn liegt nicht doppelt lose daneben.
+        Assert.Contains("AcDbRegion", BricscadStandIn.Sitzung.DumpText())
+        Assert.DoesNotContain("AcDbSpline", BricscadStandIn.Sitzung.DumpText())
         OhneFehler()
     End Sub
 
