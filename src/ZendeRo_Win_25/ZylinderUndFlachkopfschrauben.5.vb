@@ -504,6 +504,7 @@ Partial Public Class ZylinderUndFlachkopfschrauben
                         If CAD.ImPapierbereich() Then
                             CAD.AltParameterSetzen()
                             CAD.BksSetzen()
+                            CAD.ZurückEnde()
                             Fenster.EinAus(Me, True, True)
                             Exit Sub
                         End If
