@@ -163,6 +163,7 @@ Partial Public Class Bolzen
 
     Private Sub L2_SelectionChanged(sender As Object, e As EventArgs) _
         Handles L2.SelectionChanged
+        If L2.SelectedRows.Count = 0 Then Exit Sub
         If Not aktuall Then Exit Sub
         ' Reads the first selected row, so a row must be selected whenever aktuall is True. The
         ' row becomes the stored PosListe, and L1 is moved to match.

@@ -419,6 +419,7 @@ Partial Friend Class Federn
     End Sub
 
     Private Sub L1_SelectedIndexChanged(sender As Object, e As EventArgs) Handles L1.SelectionChanged
+        If L1.SelectedRows.Count = 0 Then Exit Sub
 
         ' The position is stored separately for each spring kind through the D or Z suffix. At
         ' least one row must be selected.

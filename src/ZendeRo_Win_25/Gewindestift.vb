@@ -489,6 +489,7 @@ Partial Public Class Gewindestift
     ''' the grid.
     ''' </summary>
     Private Sub L2_SelectionChanged(sender As Object, e As EventArgs) Handles L2.SelectionChanged
+        If L2.SelectedRows.Count = 0 Then Exit Sub
         If aktuall Then
             aktuall = False
             AkWahl.Daten(AkWahl.AKDatenSatz).Indexdatenliste = L2.SelectedRows(0).Index

@@ -336,6 +336,7 @@ Public Class Nut
         If aktuall Then Call Reg.Schreiben("O_EI", "mB", mB.Checked)
     End Sub
     Private Sub L1_SelectionChanged(sender As Object, e As EventArgs) Handles L1.SelectionChanged
+        If L1.SelectedRows.Count = 0 Then Exit Sub
         If aktuall Then
             Dim W As String = Reg.Lesen(Key, "BroPos")
             W = W.Substring(0, InStr(W, "\") - 1)

@@ -392,6 +392,7 @@ Public Class Scheiben
         End Try
     End Sub
     Private Sub L2_SelectionChanged(sender As Object, e As EventArgs) Handles L2.SelectionChanged
+        If L2.SelectedRows.Count = 0 Then Exit Sub
         If aktuall = True Then
             ' aktuall is dropped while the combo is set, so L1_SelectedIndexChanged does not
             ' select the row a second time. MultiSelect is off with full-row selection, so

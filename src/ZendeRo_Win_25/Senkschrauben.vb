@@ -332,6 +332,7 @@ Public Class Senkschrauben
     End Sub
 
     Private Sub L2_SelectionChanged(sender As Object, e As EventArgs) Handles L2.SelectionChanged
+        If L2.SelectedRows.Count = 0 Then Exit Sub
         If aktuall Then
             ' Setting L1.Text would raise L1_SelectedIndexChanged, which would select the row
             ' again.

@@ -337,6 +337,7 @@ Partial Public Class Sicherungen
 
     End Sub
     Private Sub L2_SelectionChanged(ByVal sender As Object, ByVal e As EventArgs) Handles L2.SelectionChanged
+        If L2.SelectedRows.Count = 0 Then Exit Sub
         If aktuall = False Then Exit Sub
         ' aktuall is cleared so that setting L1.Text does not re-enter L1_SelectedIndexChanged and
         ' select the row again.

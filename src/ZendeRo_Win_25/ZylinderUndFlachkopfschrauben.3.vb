@@ -184,6 +184,7 @@ Partial Public Class ZylinderUndFlachkopfschrauben
         End Try
     End Sub
     Private Sub L2_SelectionChanged(sender As Object, e As EventArgs) Handles L2.SelectionChanged
+        If L2.SelectedRows.Count = 0 Then Exit Sub
         If aktuall = True Then
             ' aktuall is cleared so that setting L1.Text does not run L1_SelectedIndexChanged,
             ' which would select a grid row again and call back into this handler.
