@@ -259,7 +259,7 @@ Partial Public Class Profile
                 ' and UCS and re-enables the form before leaving. The same guard appears in every
                 ' 3D case.
                 If CAD.ImPapierbereich Then
-                    CAD.AltParameterSetzen() : CAD.BksSetzen()
+                    CAD.AltParameterSetzen() : CAD.BksSetzen() : CAD.ZurückEnde()
                     Fenster.EinAus(Me, True, True) : Exit Sub
                 End If
                 ' 3D calls pass the length negated. Drehung records the orientation that the mitre
@@ -277,7 +277,7 @@ Partial Public Class Profile
                 FU_Proflie.SeitenansichRechteckRohr(N, obj(2), obj(1), GrößeZ, 0, AbMlVoll, AbMlHalb, Radius, ausrichtung, PolyEin, AbMlWinkelÖ, "")
             Case "FL0504"
                 If CAD.ImPapierbereich Then
-                    CAD.AltParameterSetzen() : CAD.BksSetzen()
+                    CAD.AltParameterSetzen() : CAD.BksSetzen() : CAD.ZurückEnde()
                     Fenster.EinAus(Me, True, True) : Exit Sub
                 End If
                 FU_Proflie.RechteckRohr3D(N, obj(1), obj(2), -GrößeZ, 0, AbMlVoll, AbMlHalb, AbMlWinkelÖ)
@@ -291,7 +291,7 @@ Partial Public Class Profile
             Case "VK03"
                 OFS = 0
                 If CAD.ImPapierbereich Then
-                    CAD.AltParameterSetzen() : CAD.BksSetzen()
+                    CAD.AltParameterSetzen() : CAD.BksSetzen() : CAD.ZurückEnde()
                     Fenster.EinAus(Me, True, True) : Exit Sub
                 End If
                 FU_Proflie.RechteckRohr3D(N, X, X, -GrößeZ, 0, AbMlVoll, AbMlHalb, AbMlWinkelÖ)
@@ -309,7 +309,7 @@ Partial Public Class Profile
             Case "SK0104"
                 OFS = 0
                 If CAD.ImPapierbereich Then
-                    CAD.AltParameterSetzen() : CAD.BksSetzen()
+                    CAD.AltParameterSetzen() : CAD.BksSetzen() : CAD.ZurückEnde()
                     Fenster.EinAus(Me, True, True) : Exit Sub
                 End If
                 FU_Proflie.SechskantZeichnen(N, obj(1), -GrößeZ, AbMlVoll, AbMlHalb, Radius, ausrichtung, PolyEin, AbMlWinkelÖ, "3D")
@@ -323,7 +323,7 @@ Partial Public Class Profile
             Case "RD03"
                 OFS = 0
                 If CAD.ImPapierbereich Then
-                    CAD.AltParameterSetzen() : CAD.BksSetzen()
+                    CAD.AltParameterSetzen() : CAD.BksSetzen() : CAD.ZurückEnde()
                     Fenster.EinAus(Me, True, True) : Exit Sub
                 End If
                 FU_Proflie.Rohr3D(N, GrößeX, 0, -GrößeZ, AbMlVoll, AbMlHalb, AbMlWinkelÖ)
@@ -337,7 +337,7 @@ Partial Public Class Profile
             Case "RO03"
                 OFS = 0
                 If CAD.ImPapierbereich Then
-                    CAD.AltParameterSetzen() : CAD.BksSetzen()
+                    CAD.AltParameterSetzen() : CAD.BksSetzen() : CAD.ZurückEnde()
                     Fenster.EinAus(Me, True, True) : Exit Sub
                 End If
                 ' Rohr3D takes the wall, as in RO0403, and works out the bore itself.
@@ -353,7 +353,7 @@ Partial Public Class Profile
             Case "RO0403", "RO0503", "RO0603"
                 OFS = 0
                 If CAD.ImPapierbereich Then
-                    CAD.AltParameterSetzen() : CAD.BksSetzen()
+                    CAD.AltParameterSetzen() : CAD.BksSetzen() : CAD.ZurückEnde()
                     Fenster.EinAus(Me, True, True) : Exit Sub
                 End If
                 FU_Proflie.Rohr3D(N, CType(obj(1), Double), CType(obj(2), Double), -GrößeZ, AbMlVoll, AbMlHalb, AbMlWinkelÖ)
@@ -373,7 +373,7 @@ Partial Public Class Profile
             Case "US0105"
                 OFS = 0
                 If CAD.ImPapierbereich Then
-                    CAD.AltParameterSetzen() : CAD.BksSetzen()
+                    CAD.AltParameterSetzen() : CAD.BksSetzen() : CAD.ZurückEnde()
                     Fenster.EinAus(Me, True, True) : Exit Sub
                 End If
                 FU_Proflie.UStahlZeichnen(N, obj(1), obj(2), obj(3), obj(4), obj(5), obj(6), obj(7), obj(8), -GrößeZ, AbMlVoll, AbMlHalb, Radius, ausrichtung, PolyEin, AbMlWinkelÖ, "3D", L1.Text)
@@ -394,7 +394,7 @@ Partial Public Class Profile
             Case "US0205"
                 OFS = 0
                 If CAD.ImPapierbereich Then
-                    CAD.AltParameterSetzen() : CAD.BksSetzen()
+                    CAD.AltParameterSetzen() : CAD.BksSetzen() : CAD.ZurückEnde()
                     Fenster.EinAus(Me, True, True) : Exit Sub
                 End If
                 FU_Proflie.AluProfilUzeichnen(N, obj(1), obj(2), obj(3), -GrößeZ, AbMlVoll, AbMlHalb, Radius, ausrichtung, PolyEin, AbMlWinkelÖ, "3D", L1.Text)
@@ -412,7 +412,7 @@ Partial Public Class Profile
             Case "LS0104"
                 OFS = 0
                 If CAD.ImPapierbereich Then
-                    CAD.AltParameterSetzen() : CAD.BksSetzen()
+                    CAD.AltParameterSetzen() : CAD.BksSetzen() : CAD.ZurückEnde()
                     Fenster.EinAus(Me, True, True) : Exit Sub
                 End If
                 FU_Proflie.LStahlZeichnen(N, obj(1), obj(1), obj(2), obj(3), obj(4), -GrößeZ, AbMlVoll, AbMlHalb, Radius, ausrichtung, PolyEin, AbMlWinkelÖ, "3D")
@@ -436,7 +436,7 @@ Partial Public Class Profile
             Case "LS0206"
                 OFS = 0
                 If CAD.ImPapierbereich Then
-                    CAD.AltParameterSetzen() : CAD.BksSetzen()
+                    CAD.AltParameterSetzen() : CAD.BksSetzen() : CAD.ZurückEnde()
                     Fenster.EinAus(Me, True, True) : Exit Sub
                 End If
                 FU_Proflie.LStahlZeichnen(N, obj(1), obj(2), obj(3), obj(4), obj(5), -GrößeZ, AbMlVoll, AbMlHalb, Radius, ausrichtung, PolyEin, AbMlWinkelÖ, "3D")
@@ -454,7 +454,7 @@ Partial Public Class Profile
             Case "LS0304"
                 OFS = 0
                 If CAD.ImPapierbereich Then
-                    CAD.AltParameterSetzen() : CAD.BksSetzen()
+                    CAD.AltParameterSetzen() : CAD.BksSetzen() : CAD.ZurückEnde()
                     Fenster.EinAus(Me, True, True) : Exit Sub
                 End If
                 FU_Proflie.LStahlZeichnenEinfach(N, obj(1), obj(1), obj(2), -GrößeZ, AbMlVoll, AbMlHalb, Radius, ausrichtung, PolyEin, AbMlWinkelÖ, "3D")
@@ -478,7 +478,7 @@ Partial Public Class Profile
             Case "LS0406"
                 OFS = 0
                 If CAD.ImPapierbereich Then
-                    CAD.AltParameterSetzen() : CAD.BksSetzen()
+                    CAD.AltParameterSetzen() : CAD.BksSetzen() : CAD.ZurückEnde()
                     Fenster.EinAus(Me, True, True) : Exit Sub
                 End If
                 FU_Proflie.LStahlZeichnenEinfach(N, obj(1), obj(2), obj(3), -GrößeZ, AbMlVoll, AbMlHalb, Radius, ausrichtung, PolyEin, AbMlWinkelÖ, "3D")
@@ -493,7 +493,7 @@ Partial Public Class Profile
             Case "HP0103"
                 OFS = 0
                 If CAD.ImPapierbereich Then
-                    CAD.AltParameterSetzen() : CAD.BksSetzen()
+                    CAD.AltParameterSetzen() : CAD.BksSetzen() : CAD.ZurückEnde()
                     Fenster.EinAus(Me, True, True) : Exit Sub
                 End If
                 FU_Proflie.RechteckRohr3DRadius(N, obj(1), obj(1), -GrößeZ, obj(2), AbMlVoll, AbMlHalb, AbMlWinkelÖ, 0.2, 0.2)
@@ -511,7 +511,7 @@ Partial Public Class Profile
             Case "HP0204"
                 OFS = 0
                 If CAD.ImPapierbereich Then
-                    CAD.AltParameterSetzen() : CAD.BksSetzen()
+                    CAD.AltParameterSetzen() : CAD.BksSetzen() : CAD.ZurückEnde()
                     Fenster.EinAus(Me, True, True) : Exit Sub
                 End If
                 FU_Proflie.RechteckRohr3DRadius(N, obj(1), obj(2), -GrößeZ, obj(3), AbMlVoll, AbMlHalb, AbMlWinkelÖ, 0.2, 0.2)
@@ -528,7 +528,7 @@ Partial Public Class Profile
             Case "HP0303"
                 OFS = 0
                 If CAD.ImPapierbereich Then
-                    CAD.AltParameterSetzen() : CAD.BksSetzen()
+                    CAD.AltParameterSetzen() : CAD.BksSetzen() : CAD.ZurückEnde()
                     Fenster.EinAus(Me, True, True) : Exit Sub
                 End If
                 FU_Proflie.RechteckRohr3DRadius(N, obj(1), obj(1), -GrößeZ, obj(2), AbMlVoll, AbMlHalb, AbMlWinkelÖ, obj(1) / 20 + obj(2), obj(1) / 20)
@@ -546,7 +546,7 @@ Partial Public Class Profile
             Case "HP0404"
                 OFS = 0
                 If CAD.ImPapierbereich Then
-                    CAD.AltParameterSetzen() : CAD.BksSetzen()
+                    CAD.AltParameterSetzen() : CAD.BksSetzen() : CAD.ZurückEnde()
                     Fenster.EinAus(Me, True, True) : Exit Sub
                 End If
                 FU_Proflie.RechteckRohr3DRadius(N, obj(1), obj(2), -GrößeZ, obj(3), AbMlVoll, AbMlHalb, AbMlWinkelÖ, obj(1) / 20 + obj(3), obj(1) / 20)
@@ -561,7 +561,7 @@ Partial Public Class Profile
             Case "HP0503"
                 OFS = 0
                 If CAD.ImPapierbereich Then
-                    CAD.AltParameterSetzen() : CAD.BksSetzen()
+                    CAD.AltParameterSetzen() : CAD.BksSetzen() : CAD.ZurückEnde()
                     Fenster.EinAus(Me, True, True) : Exit Sub
                 End If
                 FU_Proflie.RechteckRohr3DRadius(N, obj(1), obj(1), -GrößeZ, obj(2), AbMlVoll, AbMlHalb, AbMlWinkelÖ, 0.01, 0.01)
@@ -579,7 +579,7 @@ Partial Public Class Profile
             Case "HP0604"
                 OFS = 0
                 If CAD.ImPapierbereich Then
-                    CAD.AltParameterSetzen() : CAD.BksSetzen()
+                    CAD.AltParameterSetzen() : CAD.BksSetzen() : CAD.ZurückEnde()
                     Fenster.EinAus(Me, True, True) : Exit Sub
                 End If
                 FU_Proflie.RechteckRohr3DRadius(N, obj(1), obj(2), -GrößeZ, obj(3), AbMlVoll, AbMlHalb, AbMlWinkelÖ, 0.01, 0.01)
@@ -602,7 +602,7 @@ Partial Public Class Profile
             Case "TS0105"
                 OFS = 0
                 If CAD.ImPapierbereich Then
-                    CAD.AltParameterSetzen() : CAD.BksSetzen()
+                    CAD.AltParameterSetzen() : CAD.BksSetzen() : CAD.ZurückEnde()
                     Fenster.EinAus(Me, True, True) : Exit Sub
                 End If
                 FU_Proflie.TStahlZeichnen(N, obj(1), obj(1), obj(2), obj(2), obj(2), 0, 0, -GrößeZ, AbMlVoll, AbMlHalb, Radius, ausrichtung, PolyEin, AbMlWinkelÖ, "3D-S", 0, 0)
@@ -623,7 +623,7 @@ Partial Public Class Profile
             Case "TS0205"
                 OFS = 0
                 If CAD.ImPapierbereich Then
-                    CAD.AltParameterSetzen() : CAD.BksSetzen()
+                    CAD.AltParameterSetzen() : CAD.BksSetzen() : CAD.ZurückEnde()
                     Fenster.EinAus(Me, True, True) : Exit Sub
                 End If
                 FU_Proflie.TStahlZeichnen(N, obj(1), obj(1), obj(2), obj(2), obj(2), obj(3), obj(4), -GrößeZ, AbMlVoll, AbMlHalb, Radius, ausrichtung, PolyEin, AbMlWinkelÖ, "3D-HB", 2, 2)
@@ -644,11 +644,11 @@ Partial Public Class Profile
             Case "TS0305"
                 OFS = 0
                 If CAD.ImPapierbereich Then
-                    CAD.AltParameterSetzen() : CAD.BksSetzen()
+                    CAD.AltParameterSetzen() : CAD.BksSetzen() : CAD.ZurückEnde()
                     Fenster.EinAus(Me, True, True) : Exit Sub
                 End If
                 If CAD.ImPapierbereich Then
-                    CAD.AltParameterSetzen() : CAD.BksSetzen()
+                    CAD.AltParameterSetzen() : CAD.BksSetzen() : CAD.ZurückEnde()
                     Fenster.EinAus(Me, True, False) : Exit Sub
                 End If
                 FU_Proflie.TStahlZeichnen(N, obj(1), obj(2), obj(3), obj(3), obj(3), obj(4), obj(5), -GrößeZ, AbMlVoll, AbMlHalb, Radius, ausrichtung, PolyEin, AbMlWinkelÖ, "3D-HB", 2, 4)
@@ -669,7 +669,7 @@ Partial Public Class Profile
             Case "TS0405"
                 OFS = 0
                 If CAD.ImPapierbereich Then
-                    CAD.AltParameterSetzen() : CAD.BksSetzen()
+                    CAD.AltParameterSetzen() : CAD.BksSetzen() : CAD.ZurückEnde()
                     Fenster.EinAus(Me, True, True) : Exit Sub
                 End If
                 FU_Proflie.TStahlZeichnen(N, obj(1), obj(2), obj(3), obj(3), 0, 0, 0, -GrößeZ, AbMlVoll, AbMlHalb, Radius, ausrichtung, PolyEin, AbMlWinkelÖ, "3D-S", 0, 0)
@@ -689,7 +689,7 @@ Partial Public Class Profile
             Case "IT0104"
                 OFS = 0
                 If CAD.ImPapierbereich Then
-                    CAD.AltParameterSetzen() : CAD.BksSetzen()
+                    CAD.AltParameterSetzen() : CAD.BksSetzen() : CAD.ZurückEnde()
                     Fenster.EinAus(Me, True, True) : Exit Sub
                 End If
                 FU_Proflie.IStahlZeichnen(N, obj(1), obj(2), obj(4), obj(3), obj(3), obj(5), -GrößeZ, AbMlVoll, AbMlHalb, Radius, ausrichtung, PolyEin, AbMlWinkelÖ, "3D-I", 14)
@@ -707,7 +707,7 @@ Partial Public Class Profile
             Case "IT0204"
                 OFS = 0
                 If CAD.ImPapierbereich Then
-                    CAD.AltParameterSetzen() : CAD.BksSetzen()
+                    CAD.AltParameterSetzen() : CAD.BksSetzen() : CAD.ZurückEnde()
                     Fenster.EinAus(Me, True, True) : Exit Sub
                 End If
                 FU_Proflie.IStahlZeichnen(N, obj(1), obj(2), obj(4), obj(3), obj(3), obj(5), -GrößeZ, AbMlVoll, AbMlHalb, Radius, ausrichtung, PolyEin, AbMlWinkelÖ, "3D-IP", 0)
@@ -725,7 +725,7 @@ Partial Public Class Profile
             Case "IT0304"
                 OFS = 0
                 If CAD.ImPapierbereich Then
-                    CAD.AltParameterSetzen() : CAD.BksSetzen()
+                    CAD.AltParameterSetzen() : CAD.BksSetzen() : CAD.ZurückEnde()
                     Fenster.EinAus(Me, True, True) : Exit Sub
                 End If
                 FU_Proflie.IStahlZeichnen(N, obj(1), obj(2), obj(4), obj(3), obj(3), obj(5), -GrößeZ, AbMlVoll, AbMlHalb, Radius, ausrichtung, PolyEin, AbMlWinkelÖ, "3D-IP", 0)
@@ -743,7 +743,7 @@ Partial Public Class Profile
             Case "IT0404"
                 OFS = 0
                 If CAD.ImPapierbereich Then
-                    CAD.AltParameterSetzen() : CAD.BksSetzen()
+                    CAD.AltParameterSetzen() : CAD.BksSetzen() : CAD.ZurückEnde()
                     Fenster.EinAus(Me, True, True) : Exit Sub
                 End If
                 FU_Proflie.IStahlZeichnen(N, obj(1), obj(2), obj(4), obj(3), obj(3), obj(5), -GrößeZ, AbMlVoll, AbMlHalb, Radius, ausrichtung, PolyEin, AbMlWinkelÖ, "3D-IP", 0)
@@ -761,7 +761,7 @@ Partial Public Class Profile
             Case "IT0504"
                 OFS = 0
                 If CAD.ImPapierbereich Then
-                    CAD.AltParameterSetzen() : CAD.BksSetzen()
+                    CAD.AltParameterSetzen() : CAD.BksSetzen() : CAD.ZurückEnde()
                     Fenster.EinAus(Me, True, True) : Exit Sub
                 End If
                 FU_Proflie.IStahlZeichnen(N, obj(1), obj(2), obj(4), obj(3), obj(3), obj(5), -GrößeZ, AbMlVoll, AbMlHalb, Radius, ausrichtung, PolyEin, AbMlWinkelÖ, "3D-IP", 0)
@@ -779,7 +779,7 @@ Partial Public Class Profile
             Case "IT0604"
                 OFS = 0
                 If CAD.ImPapierbereich Then
-                    CAD.AltParameterSetzen() : CAD.BksSetzen()
+                    CAD.AltParameterSetzen() : CAD.BksSetzen() : CAD.ZurückEnde()
                     Fenster.EinAus(Me, True, True) : Exit Sub
                 End If
                 FU_Proflie.IStahlZeichnen(N, obj(1), obj(2), obj(4), obj(3), obj(3), obj(5), -GrößeZ, AbMlVoll, AbMlHalb, Radius, ausrichtung, PolyEin, AbMlWinkelÖ, "3D-IP", 0)
@@ -797,7 +797,7 @@ Partial Public Class Profile
             Case "IT0704"
                 OFS = 0
                 If CAD.ImPapierbereich Then
-                    CAD.AltParameterSetzen() : CAD.BksSetzen()
+                    CAD.AltParameterSetzen() : CAD.BksSetzen() : CAD.ZurückEnde()
                     Fenster.EinAus(Me, True, True) : Exit Sub
                 End If
                 FU_Proflie.IStahlZeichnen(N, obj(1), obj(2), obj(4), obj(3), obj(3), obj(5), -GrößeZ, AbMlVoll, AbMlHalb, Radius, ausrichtung, PolyEin, AbMlWinkelÖ, "3D-IP", 0)
@@ -815,7 +815,7 @@ Partial Public Class Profile
             Case "IT0804"
                 OFS = 0
                 If CAD.ImPapierbereich Then
-                    CAD.AltParameterSetzen() : CAD.BksSetzen()
+                    CAD.AltParameterSetzen() : CAD.BksSetzen() : CAD.ZurückEnde()
                     Fenster.EinAus(Me, True, True) : Exit Sub
                 End If
                 FU_Proflie.IStahlZeichnen(N, obj(1), obj(2), obj(4), obj(3), obj(3), obj(5), -GrößeZ, AbMlVoll, AbMlHalb, Radius, ausrichtung, PolyEin, AbMlWinkelÖ, "3D-IP", 0)
@@ -833,7 +833,7 @@ Partial Public Class Profile
             Case "IT0904"
                 OFS = 0
                 If CAD.ImPapierbereich Then
-                    CAD.AltParameterSetzen() : CAD.BksSetzen()
+                    CAD.AltParameterSetzen() : CAD.BksSetzen() : CAD.ZurückEnde()
                     Fenster.EinAus(Me, True, True) : Exit Sub
                 End If
                 FU_Proflie.IStahlZeichnen(N, obj(1), obj(2), obj(4), obj(3), obj(3), obj(5), -GrößeZ, AbMlVoll, AbMlHalb, Radius, ausrichtung, PolyEin, AbMlWinkelÖ, "3D-IP", 0)
@@ -912,7 +912,7 @@ Partial Public Class Profile
             Case "IH0105"
                 OFS = 0
                 If CAD.ImPapierbereich Then
-                    CAD.AltParameterSetzen() : CAD.BksSetzen()
+                    CAD.AltParameterSetzen() : CAD.BksSetzen() : CAD.ZurückEnde()
                     Fenster.EinAus(Me, True, True) : Exit Sub
                 End If
                 FU_Proflie.TStahlZeichnen(N, obj(1), obj(2), obj(4), obj(3), obj(5), obj(5), 0, -GrößeZ, AbMlVoll, AbMlHalb, Radius, ausrichtung, PolyEin, AbMlWinkelÖ, "3D-I", 14, 0)
@@ -920,7 +920,7 @@ Partial Public Class Profile
             Case "IH0205"
                 OFS = 0
                 If CAD.ImPapierbereich Then
-                    CAD.AltParameterSetzen() : CAD.BksSetzen()
+                    CAD.AltParameterSetzen() : CAD.BksSetzen() : CAD.ZurückEnde()
                     Fenster.EinAus(Me, True, True) : Exit Sub
                 End If
                 FU_Proflie.TStahlZeichnen(N, obj(1), obj(2), obj(4), obj(3), obj(5), 0, 0, -GrößeZ, AbMlVoll, AbMlHalb, Radius, ausrichtung, PolyEin, AbMlWinkelÖ, "3D-IP", 0, 0)
@@ -928,7 +928,7 @@ Partial Public Class Profile
             Case "IH0305"
                 OFS = 0
                 If CAD.ImPapierbereich Then
-                    CAD.AltParameterSetzen() : CAD.BksSetzen()
+                    CAD.AltParameterSetzen() : CAD.BksSetzen() : CAD.ZurückEnde()
                     Fenster.EinAus(Me, True, True) : Exit Sub
                 End If
                 FU_Proflie.TStahlZeichnen(N, obj(1), obj(2), obj(4), obj(3), obj(5), 0, 0, -GrößeZ, AbMlVoll, AbMlHalb, Radius, ausrichtung, PolyEin, AbMlWinkelÖ, "3D-IP", 0, 0)
@@ -936,7 +936,7 @@ Partial Public Class Profile
             Case "IH0405"
                 OFS = 0
                 If CAD.ImPapierbereich Then
-                    CAD.AltParameterSetzen() : CAD.BksSetzen()
+                    CAD.AltParameterSetzen() : CAD.BksSetzen() : CAD.ZurückEnde()
                     Fenster.EinAus(Me, True, True) : Exit Sub
                 End If
                 FU_Proflie.TStahlZeichnen(N, obj(1), obj(2), obj(4), obj(3), obj(5), 0, 0, -GrößeZ, AbMlVoll, AbMlHalb, Radius, ausrichtung, PolyEin, AbMlWinkelÖ, "3D-IP", 0, 0)
@@ -944,7 +944,7 @@ Partial Public Class Profile
             Case "IH0505"
                 OFS = 0
                 If CAD.ImPapierbereich Then
-                    CAD.AltParameterSetzen() : CAD.BksSetzen()
+                    CAD.AltParameterSetzen() : CAD.BksSetzen() : CAD.ZurückEnde()
                     Fenster.EinAus(Me, True, True) : Exit Sub
                 End If
                 FU_Proflie.TStahlZeichnen(N, obj(1), obj(2), obj(4), obj(3), obj(5), 0, 0, -GrößeZ, AbMlVoll, AbMlHalb, Radius, ausrichtung, PolyEin, AbMlWinkelÖ, "3D-IP", 0, 0)

@@ -1052,6 +1052,7 @@ Public Class Scheiben
                             If CAD.ImPapierbereich() = True Then
                                 CAD.AltParameterSetzen()
                                 CAD.BksSetzen()
+                                CAD.ZurückEnde()
                                 Fenster.EinAus(Me, True, True)
                                 Exit Sub
                             End If
@@ -1106,6 +1107,7 @@ Public Class Scheiben
                             If CAD.ImPapierbereich() = True Then
                                 CAD.AltParameterSetzen()
                                 CAD.BksSetzen()
+                                CAD.ZurückEnde()
                                 Fenster.EinAus(Me, True, True)
                                 Exit Sub
                             End If
@@ -1157,6 +1159,7 @@ Public Class Scheiben
                             If CAD.ImPapierbereich() = True Then
                                 CAD.AltParameterSetzen()
                                 CAD.BksSetzen()
+                                CAD.ZurückEnde()
                                 Fenster.EinAus(Me, True, True)
                                 Exit Sub
                             End If

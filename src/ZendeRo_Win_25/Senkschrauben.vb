@@ -1194,6 +1194,7 @@ Public Class Senkschrauben
                             If CAD.ImPapierbereich() Then
                                 CAD.AltParameterSetzen()
                                 CAD.BksSetzen()
+                                CAD.ZurückEnde()
                                 Fenster.EinAus(Me, True, True)
                                 Exit Sub
                             End If
@@ -1400,6 +1401,7 @@ Public Class Senkschrauben
                             If CAD.ImPapierbereich() Then
                                 CAD.AltParameterSetzen()
                                 CAD.BksSetzen()
+                                CAD.ZurückEnde()
                                 Fenster.EinAus(Me, True, True)
                                 Exit Sub
                             End If

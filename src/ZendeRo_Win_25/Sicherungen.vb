@@ -872,6 +872,7 @@ Partial Public Class Sicherungen
                 If CAD.ImPapierbereich() = True Then
                     CAD.AltParameterSetzen()
                     CAD.BksSetzen()
+                    CAD.ZurückEnde()
                     Fenster.EinAus(Me, True, True)
                     Exit Sub
                 End If
@@ -922,6 +923,7 @@ Partial Public Class Sicherungen
                 If CAD.ImPapierbereich() = True Then
                     CAD.AltParameterSetzen()
                     CAD.BksSetzen()
+                    CAD.ZurückEnde()
                     Fenster.EinAus(Me, True, True)
                     Exit Sub
                 End If
@@ -983,6 +985,7 @@ Partial Public Class Sicherungen
                 If CAD.ImPapierbereich() = True Then
                     CAD.AltParameterSetzen()
                     CAD.BksSetzen()
+                    CAD.ZurückEnde()
                     Fenster.EinAus(Me, True, True)
                     Exit Sub
                 End If
@@ -1036,6 +1039,7 @@ Partial Public Class Sicherungen
                 If CAD.ImPapierbereich() = True Then
                     CAD.AltParameterSetzen()
                     CAD.BksSetzen()
+                    CAD.ZurückEnde()
                     Fenster.EinAus(Me, True, True)
                     Exit Sub
                 End If
