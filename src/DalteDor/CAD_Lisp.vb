@@ -388,10 +388,14 @@ Partial Friend Class CAD
             Dim newTableStyle As BricscadDb.AcadTableStyle
             Dim TableOk As Boolean
             Dim IndexM As Short
-            ' With immerÜberschreiben, the existing-name check is skipped and AddObject is always
-            ' called.
+            ' With immerÜberschreiben, an existing style of that name is removed before AddObject.
             If immerÜberschreiben = True Then
                 TableOk = True
+                For IndexM = 0 To TableDict.Count - 1
+                    If TabellenStilNamen.ToUpper = TableDict.Item(CObj(IndexM)).Name.ToString.ToUpper Then
+                        TableDict.Remove(TableDict.Item(CObj(IndexM)).Name.ToString) : Exit For
+                    End If
+                Next
             Else
                 TableOk = True
                 For IndexM = 0 To TableDict.Count - 1
