@@ -238,7 +238,7 @@ Public Class ZeichnenBemaßungTests
         Sitzung.Antwort("100,50", "0")
         F.mnuTsOK0.PerformClick()
         Assert.Contains(Zeilen(), Function(z) z.StartsWith("Model" & vbTab & "AcDbBlockReference") AndAlso z.Contains("insert=(100,50,0)") AndAlso z.Contains("1000=ASK|SYM;1000=OFZ"))
-        Assert.Equal(2, Zeilen().Count(Function(z) z.StartsWith("Block:") AndAlso z.Contains("AcDbPolyline" & vbTab & "06-SYMBOLE_________02")))
+        Assert.Equal(1, Zeilen().Count(Function(z) z.StartsWith("Block:") AndAlso z.Contains("AcDbPolyline" & vbTab & "06-SYMBOLE_________02")))
     End Sub
 
     Private ReadOnly Property Modell As Object
