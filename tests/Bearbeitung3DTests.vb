@@ -70,6 +70,16 @@ Public Class Bearbeitung3DTests
     End Sub
 
     <Fact>
+    Public Sub NT_T_Nut_ist_auch_mit_verschiedenen_Radien_symmetrisch()
+        ' Vorgaben: a 5, b 10, c 3, h 8, n 1, r1 0,6, r2 1. Die obere Ecke rechts liegt wie die linke um r1 innen.
+        Reg.Schreiben("3_NT", "W", 3)
+        Dim Ref = Einfügen(Of NutenTaschen3D)("3_NT", "10,10,0")
+        Dim Umriss = BlockZeilen(Ref).Single(Function(z) z.Contains("AcDbPolyline"))
+        Assert.Contains("(-4.4,-5)b0.414214 (-5,-5.6) ", Umriss)
+        Assert.Contains("(5,-5.6)b0.414214 (4.4,-5) ", Umriss)
+    End Sub
+
+    <Fact>
     Public Sub SE_Senkung_aus_der_Senkungsliste()
         Dim Ref = Einfügen(Of Senkung3D)("3_SE", "10,10,0")
         Assert.Contains("ZENDERO_3D2[1000=S1;1000=Senkung;1000=DIN974-1 M8-m;1000=Senkung M8;1000=D1;1040=9;1000=D2;1040=15;1000=T1;1040=9;1000=L;1040=10;", Ref)

@@ -27,6 +27,25 @@ Partial Public Class EventTests
     End Sub
 
     <Fact>
+    Public Sub Pos_Wahl2D_TeilNurMitZeichnungsnummer_BekommtPosition()
+        ZeichnenVorbereiten()
+        Reg.Schreiben("V_PO", "Wahl", 1)
+        Reg.Schreiben("V_PO", "PosAuto", True)
+        Reg.Schreiben("V_PO", "PosAk", 7)
+        Dim Teil As Object = CreateObject(BcadSchlüsselNamen).ActiveDocument.ModelSpace.AddLine(New Double() {0, 0, 0}, New Double() {50, 0, 0})
+        CAD.ASK_ZeichNrSchreiben(Teil, {"Z-100", "Welle", "", "", "", "1:1", "C45", "2kg"})
+        Dim Pos As Pos = Öffnen("V_PO")
+
+        BricscadStandIn.Sitzung.Antwort("E:0@20,0", "40,30")
+        Pos.mnuTsOK0.PerformClick()
+
+        ' Ohne Teilenummer gilt die nächste Quelle, die Zeichnungsnummer.
+        Assert.Contains("ZENDERO_POS_NR[1000=7;1000=Z-100;1000=Welle", BricscadStandIn.Sitzung.DumpText())
+        Assert.Equal("8", CStr(Reg.Lesen("V_PO", "PosAk")))
+        OhneFehler()
+    End Sub
+
+    <Fact>
     Public Sub Pos_Wahl3D_OKImModellbereich_MeldetLayoutUndSetztNichts()
         ZeichnenVorbereiten()
         Dim Pos As Pos = Öffnen("V_PO")

@@ -152,6 +152,16 @@ Public Class NormteileTests
     End Sub
 
     <Fact>
+    Public Sub M_PR_Flachstahl_15x8_trägt_seine_Höhe()
+        Dim F = Starten(Of Profile)("M_PR")
+        Wählen(F.L, "FL0501", F.L1, "15x8")
+        BricscadStandIn.Sitzung.Antwort("100,50", "0")
+        F.mnuTsOK0.PerformClick()
+
+        Assert.Contains("1000=ASK|000755F;1000=FL 15x8x", Modellbereich().Single())
+    End Sub
+
+    <Fact>
     Public Sub Ausgabe_2D_verweigert_den_3D_Sicherungsring()
         Dim F = Starten(Of Sicherungsringe)("M_SR")
         Wählen(F.L, "DIN471_4", F.L1, "20")
