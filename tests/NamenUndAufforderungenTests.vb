@@ -8,7 +8,7 @@ Imports BricscadStandIn
 ''' 3D²-Senkungen, die Namen der Stufenbohrungen, die Aufforderungen von B_WE und B_SO und die
 ''' Werkzeugkästen im BricsCAD-Menü.
 ''' </summary>
-Public Class Texte16bTests
+Public Class NamenUndAufforderungenTests
     Implements IDisposable
 
     Private ReadOnly AlteKultur As CultureInfo = Thread.CurrentThread.CurrentCulture

@@ -7,7 +7,7 @@ Imports System.Threading
 ''' the BricsCAD stand-in and the local SFTP server (stubs/sftp/start.sh).
 ''' </summary>
 <Collection("Fenster")>
-Public Class Slips15bTests
+Public Class FensterBedienungTests
     Implements IDisposable
 
     Private ReadOnly Fehler As New List(Of Exception)

@@ -7,7 +7,7 @@ Imports System.Threading
 ''' der Nenndurchmesser) und der Umbenennen-Dialog von 3_BB, jedes Fenster wie die Übersicht es öffnet.
 ''' </summary>
 <Collection("Fenster")>
-Public Class Issue23Bearbeitung3DTests
+Public Class Bearbeitung3DTexteTests
     Implements IDisposable
 
     Private ReadOnly AlteKultur As CultureInfo = Thread.CurrentThread.CurrentCulture

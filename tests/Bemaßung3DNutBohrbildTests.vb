@@ -8,7 +8,7 @@ Imports BricscadStandIn
 ''' (3_BB) in Ausgabe 1, von ihrem Start bis zu dem, was sie in die Zeichnung des BricsCAD-Ersatzes
 ''' setzen. Die Picks des Benutzers stehen in der Warteschlange, eine leere Schlange ist ESC.
 ''' </summary>
-Public Class StandIn17aTests
+Public Class Bemaßung3DNutBohrbildTests
     Implements IDisposable
 
     Private ReadOnly AlteKultur As CultureInfo = Thread.CurrentThread.CurrentCulture

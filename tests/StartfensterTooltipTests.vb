@@ -6,7 +6,7 @@ Imports System.Threading
 ''' Issue 23, Punkt 8: die Tooltips der Übersicht folgen O_EI\mTT; BricsCAD starten hat seinen Text.
 ''' </summary>
 <Collection("Fenster")>
-Public Class Issue22StartTests
+Public Class StartfensterTooltipTests
     Implements IDisposable
 
     Private ReadOnly AlteKultur As CultureInfo = Thread.CurrentThread.CurrentCulture

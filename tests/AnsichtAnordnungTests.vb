@@ -6,7 +6,7 @@ Imports System.Threading
 ''' V_AN gespeichert, beim Öffnen wiederhergestellt und von _VIEWBASE befolgt.
 ''' </summary>
 <Collection("Fenster")>
-Public Class Issue22AnsichtAnordnungTests
+Public Class AnsichtAnordnungTests
     Implements IDisposable
 
     Private ReadOnly Fehler As New List(Of Exception)

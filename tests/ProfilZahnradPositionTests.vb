@@ -8,7 +8,7 @@ Imports System.Threading
 ''' werden wie aus der Übersicht geöffnet; die Picks kommen aus der Antwortliste, geprüft wird der
 ''' Auszug der Zeichnung.
 ''' </summary>
-Public Class StandIn17bTests
+Public Class ProfilZahnradPositionTests
     Implements IDisposable
 
     Private ReadOnly AlteKultur As CultureInfo = Thread.CurrentThread.CurrentCulture

@@ -7,7 +7,7 @@ Imports BricscadStandIn
 ''' Tooltips der Mittellinien-Varianten und der Schnittverlauf mit Aufforderungen und Überschrift;
 ''' die Knöpfe der Übersicht mit Tooltips.
 ''' </summary>
-Public Class Texte16aTests
+Public Class TooltipTexteTests
     Implements IDisposable
 
     Private ReadOnly AlteKultur As CultureInfo = Thread.CurrentThread.CurrentCulture

@@ -6,7 +6,7 @@ Imports System.Threading
 ''' gewählte Norm der 3D-Senkung (3_SE) beim Wechsel der Reihe, jeweils aus dem Fenster heraus.
 ''' </summary>
 <Collection("Fenster")>
-Public Class Issue22NutSenkungTests
+Public Class NutSenkungTests
     Implements IDisposable
 
     Private ReadOnly Fehler As New List(Of Exception)

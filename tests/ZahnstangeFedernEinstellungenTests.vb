@@ -7,7 +7,7 @@ Imports System.Threading
 ''' wie die Übersicht es öffnet.
 ''' </summary>
 <Collection("Fenster")>
-Public Class Issue23ZahnradFedernTests
+Public Class ZahnstangeFedernEinstellungenTests
     Implements IDisposable
 
     Private ReadOnly AlteKultur As CultureInfo = Thread.CurrentThread.CurrentCulture

@@ -8,7 +8,7 @@ Imports System.Threading
 ''' stubs/sftp/start.sh) und issue 23 item 4 (Rückfragen beim Löschen in V_OE).
 ''' </summary>
 <Collection("Fenster")>
-Public Class Issue22OnlineProjektTests
+Public Class ProjektVerwaltungTests
     Implements IDisposable
 
     Private ReadOnly Fehler As New List(Of Exception)

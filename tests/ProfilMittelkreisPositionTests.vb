@@ -8,7 +8,7 @@ Imports System.Threading
 ''' aus der Antwortliste, geprüft wird der Auszug der Zeichnung oder das Fenster.
 ''' </summary>
 <Collection("Fenster")>
-Public Class Issue22ProfilPosTests
+Public Class ProfilMittelkreisPositionTests
     Implements IDisposable
 
     Private ReadOnly AlteKultur As CultureInfo = Thread.CurrentThread.CurrentCulture

@@ -8,7 +8,7 @@ Imports BricscadStandIn
 ''' hinter der Lizenzprüfung, mit den Picks aus der Warteschlange des BricsCAD-Ersatzes. Meldungen
 ''' des Programms werden gesammelt und geschlossen.
 ''' </summary>
-Public Class Slips15aTests
+Public Class JobErgebnisTests
     Implements IDisposable
 
     Private ReadOnly AlteKultur As CultureInfo = Thread.CurrentThread.CurrentCulture

@@ -7,7 +7,7 @@ Imports System.Threading
 ''' each window opened as the program opens it.
 ''' </summary>
 <Collection("Fenster")>
-Public Class Issue23FensterTests
+Public Class FensterTexteTests
     Implements IDisposable
 
     Private ReadOnly AlteKultur As CultureInfo = Thread.CurrentThread.CurrentCulture
