@@ -2,7 +2,7 @@ Imports System.Globalization
 Imports System.Threading
 
 ''' <summary>
-''' Issue 22, Punkt 7: die Anordnung der Nebenansichten auf der Karte "Ansicht" von V_AN wird unter
+''' Die Anordnung der Nebenansichten auf der Karte "Ansicht" von V_AN wird unter
 ''' V_AN gespeichert, beim Öffnen wiederhergestellt und von _VIEWBASE befolgt.
 ''' </summary>
 <Collection("Fenster")>

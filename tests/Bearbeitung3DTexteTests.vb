@@ -3,7 +3,7 @@ Imports System.IO
 Imports System.Threading
 
 ''' <summary>
-''' Ausgabe 23, Texte und Maße der 3D²-Bearbeitungen: 3_GC (Gewindeauslauf, Gangzahl), 3_EI (Liste
+''' Texte und Maße der 3D²-Bearbeitungen: 3_GC (Gewindeauslauf, Gangzahl), 3_EI (Liste
 ''' der Nenndurchmesser) und der Umbenennen-Dialog von 3_BB, jedes Fenster wie die Übersicht es öffnet.
 ''' </summary>
 <Collection("Fenster")>

@@ -3,7 +3,7 @@ Imports System.IO
 Imports System.Threading
 
 ''' <summary>
-''' Slips of issue 15 (items 11 to 19), each job run from its window as the overview opens it, on
+''' Slips found in use, each job run from its window as the overview opens it, on
 ''' the BricsCAD stand-in and the local SFTP server (stubs/sftp/start.sh).
 ''' </summary>
 <Collection("Fenster")>

@@ -2,7 +2,7 @@ Imports System.IO
 Imports System.Text
 
 ''' <summary>
-''' The windows that Fenster.ObjektSuchen names and the members their callers use (issue 7).
+''' The windows that Fenster.ObjektSuchen names and the members their callers use.
 ''' </summary>
 <Collection("Fenster")>
 Public Class FensterTests

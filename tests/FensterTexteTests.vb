@@ -3,7 +3,7 @@ Imports System.IO
 Imports System.Threading
 
 ''' <summary>
-''' Issue 23, items 5 to 7: the texts of FensterLayoutStart, Referenzliste and BegrüßungStart,
+''' The texts of FensterLayoutStart, Referenzliste and BegrüßungStart,
 ''' each window opened as the program opens it.
 ''' </summary>
 <Collection("Fenster")>

@@ -4,7 +4,7 @@ Imports System.Threading
 Imports BricscadStandIn
 
 ''' <summary>
-''' Fehler aus dem Gebrauch (Issue 15, Punkte 1 bis 10): jeder Job wie aus der Übersicht gestartet,
+''' Fehler aus dem Gebrauch: jeder Job wie aus der Übersicht gestartet,
 ''' hinter der Lizenzprüfung, mit den Picks aus der Warteschlange des BricsCAD-Ersatzes. Meldungen
 ''' des Programms werden gesammelt und geschlossen.
 ''' </summary>

@@ -4,7 +4,7 @@ Imports System.Threading
 Imports BricscadStandIn
 
 ''' <summary>
-''' Texte der Sprachdatei dort, wo das Programm sie zeigt (Issue 16, Teil B): die Reihen der
+''' Texte der Sprachdatei dort, wo das Programm sie zeigt: die Reihen der
 ''' 3D²-Senkungen, die Namen der Stufenbohrungen, die Aufforderungen von B_WE und B_SO und die
 ''' Werkzeugkästen im BricsCAD-Menü.
 ''' </summary>

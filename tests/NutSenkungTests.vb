@@ -2,7 +2,7 @@ Imports System.Globalization
 Imports System.Threading
 
 ''' <summary>
-''' Issue 22, Punkte 2 und 6: die 3D-Knoten der Bohrungsnuten in der 2D-Ausgabe (Z_NU) und die
+''' Die 3D-Knoten der Bohrungsnuten in der 2D-Ausgabe (Z_NU) und die
 ''' gewählte Norm der 3D-Senkung (3_SE) beim Wechsel der Reihe, jeweils aus dem Fenster heraus.
 ''' </summary>
 <Collection("Fenster")>

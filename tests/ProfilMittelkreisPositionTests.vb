@@ -2,7 +2,7 @@ Imports System.Globalization
 Imports System.Threading
 
 ''' <summary>
-''' Issue 22 (Punkte 3 und 4) und Issue 23 (Punkt 9): Profil entlang eines Pfades mit Mittelkreis
+''' Profil entlang eines Pfades mit Mittelkreis
 ''' (M_PR, OK4), 3D-Positionen "alle" für zwei verschiedene Teile und die Beschriftungen
 ''' Bezeichnung 1 und 2 (V_PO). Die Fenster werden wie aus der Übersicht geöffnet; die Picks kommen
 ''' aus der Antwortliste, geprüft wird der Auszug der Zeichnung oder das Fenster.

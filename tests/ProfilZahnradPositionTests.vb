@@ -2,7 +2,7 @@ Imports System.Globalization
 Imports System.Threading
 
 ''' <summary>
-''' Jobs, die auf Ergebnisse des BricsCAD-Ersatzes angewiesen sind (Issue 17, Punkte 3 bis 5): Profil
+''' Jobs, die auf Ergebnisse des BricsCAD-Ersatzes angewiesen sind: Profil
 ''' mit Gehrung und entlang eines Pfades (M_PR), 3D-Zahnrad (M_ZA), 3D-Positionsnummern einzeln und
 ''' für ein ganzes Ansichtsfenster (V_PO) und der Maßstab eines neuen Schnitts (V_AN). Die Fenster
 ''' werden wie aus der Übersicht geöffnet; die Picks kommen aus der Antwortliste, geprüft wird der

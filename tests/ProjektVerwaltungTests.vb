@@ -4,8 +4,8 @@ Imports System.Reflection
 Imports System.Threading
 
 ''' <summary>
-''' Issue 22 item 5 (Projektdaten der Online-Bibliothek in V_OE, lokaler SFTP-Server
-''' stubs/sftp/start.sh) und issue 23 item 4 (Rückfragen beim Löschen in V_OE).
+''' Projektdaten der Online-Bibliothek in V_OE (lokaler SFTP-Server
+''' stubs/sftp/start.sh) und Rückfragen beim Löschen in V_OE.
 ''' </summary>
 <Collection("Fenster")>
 Public Class ProjektVerwaltungTests

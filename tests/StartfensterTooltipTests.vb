@@ -2,8 +2,8 @@ Imports System.Globalization
 Imports System.Threading
 
 ''' <summary>
-''' Issue 22, Punkt 1: das verborgene Startfenster PmStart deckt die Übersicht nicht zu.
-''' Issue 23, Punkt 8: die Tooltips der Übersicht folgen O_EI\mTT; BricsCAD starten hat seinen Text.
+''' Das verborgene Startfenster PmStart deckt die Übersicht nicht zu.
+''' Die Tooltips der Übersicht folgen O_EI\mTT; BricsCAD starten hat seinen Text.
 ''' </summary>
 <Collection("Fenster")>
 Public Class StartfensterTooltipTests

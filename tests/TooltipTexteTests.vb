@@ -3,7 +3,7 @@ Imports System.Threading
 Imports BricscadStandIn
 
 ''' <summary>
-''' Texte der Sprachdatei an der Stelle, an der das Programm sie zeigt (issue 16, Teil A): die
+''' Texte der Sprachdatei an der Stelle, an der das Programm sie zeigt: die
 ''' Tooltips der Mittellinien-Varianten und der Schnittverlauf mit Aufforderungen und Überschrift;
 ''' die Knöpfe der Übersicht mit Tooltips.
 ''' </summary>

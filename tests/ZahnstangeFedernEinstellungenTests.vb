@@ -2,7 +2,7 @@ Imports System.Globalization
 Imports System.Threading
 
 ''' <summary>
-''' Issue 23, Punkte 3, 10 und 12: die Ansichtsknoten der Zahnstangen heißen nach ihrer Zeichnung,
+''' Die Ansichtsknoten der Zahnstangen heißen nach ihrer Zeichnung,
 ''' Federn und die Karte Fenster der Einstellungen zeigen ihre Elemente ganz, jedes Fenster geöffnet
 ''' wie die Übersicht es öffnet.
 ''' </summary>
