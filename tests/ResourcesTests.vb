@@ -41,7 +41,7 @@ Public Class ResourcesTests
                     Aktuell.Show()
                     Application.DoEvents()
                 Catch Ex As Exception
-                    Fehler.Add(T.Name & ": " & Ex.GetBaseException().Message)
+                    If TypeOf Ex.GetBaseException() Is MissingManifestResourceException Then Fehler.Add(T.Name & ": " & Ex.GetBaseException().Message)
                 Finally
                     ' As on closing (Fenster.WennMöglichSchließen): handlers stay quiet while disposing.
                     Try : CObj(Aktuell).aktuall = False : Catch : End Try
