@@ -157,11 +157,10 @@ Optional PrüfenZeichnungVorhanden As Boolean = True,
     End Sub
     Public Shared Function Bereich()
         Try
-            ' ActiveSpace 1 is model space and 0 is paper space.
             Select Case BCadObj.ActiveDocument.ActiveSpace
-                Case 1
+                Case BricscadDb.AcActiveSpace.acModelSpace
                     Bereich = BCadObj.ActiveDocument.ModelSpace
-                Case 0
+                Case BricscadDb.AcActiveSpace.acPaperSpace
                     ' Switches from a floating viewport back to paper space, so the returned
                     ' collection matches where new objects appear.
                     BCadObj.ActiveDocument.MSpace = False
@@ -181,9 +180,9 @@ Optional PrüfenZeichnungVorhanden As Boolean = True,
         ' No exception handler here: BCadObj must already hold an instance with an active
         ' document.
         Select Case BCadObj.ActiveDocument.ActiveSpace
-            Case 1
+            Case BricscadDb.AcActiveSpace.acModelSpace
                 ImPapierbereich = False
-            Case 0
+            Case BricscadDb.AcActiveSpace.acPaperSpace
                 MsgBox(Sp.CAD(3), MsgBoxStyle.Information + MsgBoxStyle.MsgBoxSetForeground + MsgBoxStyle.SystemModal, Programm.Überschrift)
                 ImPapierbereich = True
         End Select
@@ -192,9 +191,9 @@ Optional PrüfenZeichnungVorhanden As Boolean = True,
     Public Shared Function ImModellbereich(Optional Anzeige As Boolean = True) As Boolean
         ImModellbereich = False
         Select Case BCadObj.ActiveDocument.ActiveSpace
-            Case 0
+            Case BricscadDb.AcActiveSpace.acPaperSpace
                 ImModellbereich = False
-            Case 1
+            Case BricscadDb.AcActiveSpace.acModelSpace
                 If Anzeige Then Meldung.FehlerAnzeige(Sp.CAD(4), "I", "BC",, 410, 170)
                 ImModellbereich = True
         End Select
