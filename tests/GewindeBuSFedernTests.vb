@@ -81,6 +81,25 @@ Public Class GewindeBuSFedernTests
     End Sub
 
     <Fact>
+    Public Sub Z_GE_Gewindetabellen_zeigen_die_Maße_nach_dem_Muster_ihrer_Nachbarzeilen()
+        Reg.Schreiben("Z_GE", "GA", 6)
+        Dim F = Starten(Of Gewinde)("Z_GE")
+        ' Norm (GA), Gewinde, Spalte und der Wert, den Steigung und Nachbarzeilen vorgeben.
+        For Each Soll In {"1|M 12x1|L1_MutterKern|10,917", "1|M 12x1,25|L1_BolzenAußen|10,466",
+                          "5|TR 60x3|L1_BolzenKern|56,5", "5|TR 70x10|L1_BolzenKern|59",
+                          "6|Rd 44x1/6|L1_MutterKern|40,19", "6|Rd 52x1/6|L1_MutterAußen|52",
+                          "6|Rd 78x1/6|L1_BolzenKern|78,423", "6|Rd 120x1/4|L1_MutterKern|114,285",
+                          "7|S 38x7|L1_BolzenAußen|25,825", "7|S 42x7|L1_BolzenAußen|29,825",
+                          "7|S 50x3|L1_MutterKern|45,5", "7|S 75x10|L1_MutterAußen|75", "7|S 85x4|L1_BolzenAußen|78,058",
+                          "8|KS 24|L1_MutterAußen|24,1", "8|KS 40|L1_BolzenKern|37", "8|KS 50|L1_BolzenKern|46"}
+            Dim T = Soll.Split("|"c)
+            F.GeWa.SelectedIndex = CInt(T(0))
+            Dim Zeile = F.L2.Rows.Cast(Of DataGridViewRow).Single(Function(z) CStr(z.Cells("L1_G").Value) = T(1))
+            Assert.Equal(Soll, String.Join("|", T(0), T(1), T(2), CDbl(Zeile.Cells(T(2)).Value)))
+        Next
+    End Sub
+
+    <Fact>
     Public Sub P_BS_geladene_Serie_wird_gelistet_und_gesichert()
         Dim Ziel As String = Path.Combine(Path.GetTempPath, Path.GetRandomFileName) & Path.DirectorySeparatorChar
         Directory.CreateDirectory(Ziel)
