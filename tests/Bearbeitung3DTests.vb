@@ -347,6 +347,8 @@ Public Class Bearbeitung3DTests
         Dim Mns = File.ReadAllText(Reg.Lesen("Pfad", "Menü") & "PMmechanical3D².mns")
         Assert.Contains("3_BO", Mns)
         Assert.Contains("T_BR", Mns)
+        ' Erst die Leerzeile vor ***TOOLBARS beendet POP1; die Hilfeeinträge stehen noch darin.
+        Assert.Contains("ID_ASK_HD", Mns.Substring(Mns.IndexOf("***POP1")).Split({vbCrLf & vbCrLf}, StringSplitOptions.None)(0))
     End Sub
 
     <Fact>
