@@ -84,6 +84,22 @@ Public Class ZeichnenBemaßungTests
     End Sub
 
     <Fact>
+    Public Sub Z_MI_Lichtkante_verbindet_gleich_laufende_Linien_nicht_über_Kreuz()
+        ' Beide senkrecht nach oben; die Enden der Lücke liegen nur gerundet auf gleicher Höhe.
+        Modell.AddLine(New Double() {0, 15, 0}, New Double() {0, 92.3, 0})
+        Modell.AddLine(New Double() {30, 19, 0}, New Double() {30, 114.3, 0})
+        Reg.Schreiben("Z_MI", "Wahl", 5)
+        Reg.Schreiben("Z_MI", "AbstandB", 5)
+        Dim F = Starten(Of Linien)("Z_MI")
+        Sitzung.Antwort("0,42.4", "30,42.4")
+        F.mnuTsOK0.PerformClick()
+
+        Dim Kanten = Zeilen().Where(Function(z) z.StartsWith("Model" & vbTab & "AcDbLine" & vbTab & "05-")).ToArray()
+        Assert.Equal(2, Kanten.Length)
+        Assert.All(Kanten, Sub(z) Assert.Matches("start=\(-10,[0-9.]+,0\) end=\(40,[0-9.]+,0\)", z))
+    End Sub
+
+    <Fact>
     Public Sub Z_RA_rundet_zwei_gewählte_Linien_ab()
         Modell.AddLine(New Double() {0, 0, 0}, New Double() {50, 0, 0})
         Modell.AddLine(New Double() {0, 0, 0}, New Double() {0, 40, 0})

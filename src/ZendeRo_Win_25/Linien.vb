@@ -676,9 +676,10 @@ Friend Class Linien
 
                                     ' The connecting lines must join gap ends on matching sides.
                                     ' When the picked lines run in opposite directions, the angles
-                                    ' 1→5 and 2→6 differ by 0.001 rad or more. Kante then pairs 1
-                                    ' with 6 and 2 with 5.
-                                    If Math.Abs(winkel - ww) < 1 / 1000 Then
+                                    ' 1→5 and 2→6 differ by 0.001 rad or more, taken over a full
+                                    ' turn so that 0 and nearly 2π count as equal. Kante then pairs
+                                    ' 1 with 6 and 2 with 5.
+                                    If Math.Abs(Math.IEEERemainder(winkel - ww, 2 * Math.PI)) < 1 / 1000 Then
                                         Kante = False
                                     Else
                                         Kante = True
