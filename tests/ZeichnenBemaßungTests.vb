@@ -45,6 +45,13 @@ Public Class ZeichnenBemaßungTests
     End Sub
 
     <Fact>
+    Public Sub F_LS_Layer_aus_macht_Layer_0_aktuell()
+        CAD.FunktionStarten(Nothing, "F_LS", "3", "BC")
+        Assert.True(Layer.Aus(3, False))
+        Assert.Equal("0", Variable("CLAYER"))
+    End Sub
+
+    <Fact>
     Public Sub Z_LI_CI_RE_starten_den_Befehl_auf_ihrem_Layer()
         ' Zei.Start handelt nur, wenn BricsCAD schon läuft (ObjektSuchen = 2).
         For Each Fall In {({"Z_LI1", "LINE", "01-SICHTBARE_KANTE_01"}), ({"Z_CI2", "CIRCLE", "02-GEWINDE_LINIE___01"}), ({"Z_RE5", "RECTANG", "05-MITTELLINIE_____01"})}

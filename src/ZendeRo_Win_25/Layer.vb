@@ -144,7 +144,7 @@ Public Class Layer
             ' The current layer cannot be frozen, so layer 0 is made current before the freeze
             ' below.
             AktLayer = BCadObj.ActiveDocument.ActiveLayer.Name
-            If Nr = AktLayer Then Call NullSetzen()
+            If InStr(AktLayer, Nr) <> 0 Then Call NullSetzen()
 
             LS = BCadObj.ActiveDocument.Layers.Count
             For I = 0 To LS - 1
