@@ -52,6 +52,13 @@ Public Class ZeichnenBemaßungTests
     End Sub
 
     <Fact>
+    Public Sub Layer_der_Seite_5_wird_als_Seite_05_gefunden()
+        Assert.True(CAD.Start(False, True))
+        Layer.NummerSeiteErstellenSetzen(3, "5")
+        Assert.True(Layer.NummerSeiteIstEin(3, "5"))
+    End Sub
+
+    <Fact>
     Public Sub Z_LI_CI_RE_starten_den_Befehl_auf_ihrem_Layer()
         ' Zei.Start handelt nur, wenn BricsCAD schon läuft (ObjektSuchen = 2).
         For Each Fall In {({"Z_LI1", "LINE", "01-SICHTBARE_KANTE_01"}), ({"Z_CI2", "CIRCLE", "02-GEWINDE_LINIE___01"}), ({"Z_RE5", "RECTANG", "05-MITTELLINIE_____01"})}

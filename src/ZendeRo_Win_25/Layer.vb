@@ -671,7 +671,7 @@ Public Class Layer
 
     ''' <summary>
     ''' Eight abbreviations map to pages stored under "O_LS". Any other value is returned
-    ''' left-padded with spaces, not zeros, to two characters: "5" gives " 5".
+    ''' left-padded with zeros to two characters: "5" gives "05".
     ''' </summary>
     Public Shared Function SeitenNamenVorgabeSuchen(LayerSeitenNamenVorgabe As String) As String
         '  =======================================================================
@@ -693,7 +693,7 @@ Public Class Layer
             Case "RS"
                 Return Reg.Lesen("O_LS", "RS")
             Case Else
-                Return LayerSeitenNamenVorgabe.PadLeft(2)
+                Return LayerSeitenNamenVorgabe.PadLeft(2, "0")
         End Select
 
     End Function
