@@ -1,5 +1,5 @@
 ''' <summary>
-''' Normteile: Filter und Lagerspiel der Wälzlager (M_KU), Fase der Kerbstifte mit Fase (M_BZ).
+''' Normteile: Filter und Lagerspiel der Wälzlager (M_KU), Fase der Kerbstifte mit Fase, Kernlochspitze und Fase der Zylinderstifte (M_BZ).
 ''' </summary>
 Partial Public Class EventTests
 
@@ -110,6 +110,25 @@ Partial Public Class EventTests
         Finally
             Reg.Schreiben("M_BZ", "ME_F", 0)
         End Try
+        OhneFehler()
+    End Sub
+
+    <Fact>
+    Public Sub Bolzen_ZylinderstiftMitInnengewinde_KernlochspitzeUnter30Grad_InSeitenansichtUnd3D()
+        ZeichnenVorbereiten()
+        Reg.Schreiben("M_BZ", "Wahl", "8♪ISO2338A|1|5|10♪ISO2338B|1|5|10♪ISO2338C|1|5|10♪ISO2340A|1|5|10♪ISO2340B|1|5|10♪ISO2341A|1|5|10♪ISO2341B|1|5|10♪ISO8734|1|5|10♪ISO8735|1|3|10♪ISO2340ME|1|5|10♪ISO2341ME|1|5|10")
+        Dim Bolzen As Bolzen = Öffnen("M_BZ")
+        BricscadStandIn.Sitzung.Antwort("0,0")
+        Bolzen.mnuTsOK0.PerformClick()
+        ' d 12, Kernloch 4,917 bis 16 tief: die Spitze liegt tan 30° · 4,917 / 2 darunter.
+        Assert.Contains("(-2.4585,-16) (0,-17.419416) (2.4585,-16)", BricscadStandIn.Sitzung.DumpText())
+
+        ' Dieselbe Spitze im Kernloch des Volumenkörpers (neue Zeichnung, der Blockname bleibt gleich).
+        ZeichnenVorbereiten()
+        Bolzen.L.SelectedNode = Bolzen.L.Nodes.Find("ISO8735_4", True).Single
+        BricscadStandIn.Sitzung.Antwort("0,0")
+        Bolzen.mnuTsOK0.PerformClick()
+        Assert.Contains("volume=2895.039635 ", BricscadStandIn.Sitzung.DumpText())
         OhneFehler()
     End Sub
 

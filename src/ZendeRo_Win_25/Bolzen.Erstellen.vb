@@ -1672,7 +1672,7 @@ Namespace ZendeRo_Win_25
                     Punkte(18, 1) = Punkte(6, 1) - Es
                     Punkte(18, 2) = Punkte(6, 2)
                     Punkte(19, 0) = Punkte(6, 0)
-                    Punkte(19, 1) = Punkte(18, 1) - Tan(Fu.BogenmassInGrad(30)) * Eb / 2
+                    Punkte(19, 1) = Punkte(18, 1) - Tan(Fu.GradInBogenmass(30)) * Eb / 2
                     Punkte(19, 2) = Punkte(6, 2)
                     Punkte(21, 0) = Punkte(6, 0) + Eb / 2
                     Punkte(21, 1) = Punkte(17, 1)
@@ -1889,7 +1889,7 @@ Namespace ZendeRo_Win_25
                     Punkte(13, 1) = Punkte(6, 1) - Es
                     Punkte(13, 2) = Punkte(6, 2)
                     Punkte(12, 0) = Punkte(6, 0)
-                    Punkte(12, 1) = Punkte(13, 1) - Tan(Fu.BogenmassInGrad(30)) * Eb / 2
+                    Punkte(12, 1) = Punkte(13, 1) - Tan(Fu.GradInBogenmass(30)) * Eb / 2
                     Punkte(12, 2) = Punkte(6, 2)
                     Punkte(17, 0) = Punkte(7, 0)
                     Punkte(17, 1) = Punkte(7, 1)
