@@ -132,4 +132,16 @@ Partial Public Class EventTests
         OhneFehler()
     End Sub
 
+    <Fact>
+    Public Sub Bolzen_GehärteterZylinderstift3D_FasenbreiteAusFasenlänge()
+        ZeichnenVorbereiten()
+        Reg.Schreiben("M_BZ", "Wahl", "7♪ISO2338A|1|5|10♪ISO2338B|1|5|10♪ISO2338C|1|5|10♪ISO2340A|1|5|10♪ISO2340B|1|5|10♪ISO2341A|1|5|10♪ISO2341B|1|5|10♪ISO8734|4|5|10♪ISO8735|1|3|10♪ISO2340ME|1|5|10♪ISO2341ME|1|5|10")
+        Dim Bolzen As Bolzen = Öffnen("M_BZ")
+        BricscadStandIn.Sitzung.Antwort("0,0")
+        Bolzen.mnuTsOK0.PerformClick()
+        ' d 3, Länge 18, Fase 0,8 unter 15° wie in der Seitenansicht (nicht die Kuppenhöhe 0,45).
+        Assert.Contains("volume=123.528376 ", BricscadStandIn.Sitzung.DumpText())
+        OhneFehler()
+    End Sub
+
 End Class

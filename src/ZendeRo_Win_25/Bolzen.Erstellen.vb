@@ -1561,7 +1561,7 @@ Namespace ZendeRo_Win_25
 
                 Case "ISO8734_4"
                     Wink = 270
-                    Ls = Tan(DeilAlpha) * ED
+                    Ls = Tan(DeilAlpha) * Em
                     Dim Punkte(11, 3) As Double
                     Punkte(0, 0) = Einfügepunkt(0)
                     Punkte(0, 1) = Einfügepunkt(1) + Eo
