@@ -437,7 +437,7 @@ Public Class Nut
         Next
         ' At least one length must fall inside the row's range.
         Me.L_L.SelectedIndex = 0
-        Me.L_L.Text = Me.L_L.SelectedIndex
+        Me.L_L.Text = Me.L_L.SelectedItem
 
         W = L1.SelectedRows(0).Cells(0).Value.ToString '1
         I = InStr(W, "-")
