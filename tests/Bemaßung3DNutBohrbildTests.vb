@@ -91,6 +91,17 @@ Public Class Bemaßung3DNutBohrbildTests
     End Sub
 
     <Fact>
+    Public Sub Z_NU_3D_flache_Nut_bemaßt_die_Breite()
+        Dim F = Starten(Of Nut)("Z_NU")
+        F.mB.Checked = True
+        F.L0.SelectedNode = F.L0.Nodes("DIN6885-1").Nodes(0).Nodes(3)   ' Welle, 3D, 4x10x2,5
+        Sitzung.Antwort("300,50", "0")
+        F.mnuTsOK0.PerformClick()
+        Dim Maße = Zeilen("Block:").Where(Function(z) z.Contains("AcDbRotatedDimension")).ToArray()
+        Assert.Contains(Maße, Function(z) z.Contains("measurement=4 angle=1.570796"))
+    End Sub
+
+    <Fact>
     Public Sub BB_Bohrbild_erstellen_lässt_die_Platte_stehen()
         Dim Ordner As String = Reg.Lesen("Pfad", "BohrBild")
         For Each Datei In Directory.GetFiles(Ordner, "Platte 17.*") : File.Delete(Datei) : Next

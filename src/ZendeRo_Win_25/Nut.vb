@@ -690,7 +690,7 @@ Public Class Nut
                         End If
                         If mB.Checked Then
                             Call Layer.NummerSeiteErstellenSetzen(9, "ZE", True, True, True)
-                            Call CAD.AddDimLinear(P, 1, 0, CSng(-B / 2 - MAbM), "V", "")
+                            Call CAD.AddDimLinear(P, 3, 0, CSng(-B / 2 - MAbM), "V", "")
                             If mM.Checked Then
                                 Call CAD.AddDimLinear(P, 11, 12, CSng(B / 2 + MAbM + MAbMB), "H", "(<>)")
                                 Call CAD.AddDimLinear(P, 7, 9, CSng(MAbM - MlÜs), "H", "")
