@@ -54,6 +54,16 @@ Public Class Bearbeitung3DTests
     End Sub
 
     <Fact>
+    Public Sub BO_Sacklochbohrung_anderer_Spitzenwinkel_speichert_die_neue_Tiefe()
+        Reg.Schreiben("3_BO", "W", 2) : Reg.Schreiben("3_BO", "B2_D1", 20) : Reg.Schreiben("3_BO", "B2_L1", 12) : Reg.Schreiben("3_BO", "B2_W1", 0)
+        Dim F = Starten(Of Bohrung3D)("3_BO")
+        ' 80°: 12 + 10 / tan 40° gibt 23,9175; so steht die Tiefe beim nächsten Öffnen wieder da.
+        F.B2_W1.SelectedIndex = 8
+        Assert.Equal(23.9175, CDbl(F.B2_L2.Value), 4)
+        Assert.Equal(CDbl(F.B2_L2.Value), CDbl(Reg.Lesen("3_BO", "B2_L2")))
+    End Sub
+
+    <Fact>
     Public Sub GZ_Gewindezapfen_steht_auf_dem_Körper()
         Dim Ref = Einfügen(Of GewindeZapfen3D)("3_GZ", "0,0,20")
         Assert.Contains("insert=(0,0,20)", Ref)

@@ -417,12 +417,9 @@ Partial Public Class Bohrung3D
 
     Private Sub B2_W1_SelectedIndexChanged(sender As Object, e As EventArgs) Handles B2_W1.SelectedIndexChanged
         If aktuall Then
-            Reg.Schreiben(Key, "B2_W1", B2_W1.SelectedIndex)
-            ' aktuall is cleared so that setting B2_L2 does not fire B2_EingabePrüpfen("L2"),
-            ' which would recompute L1 from the new L2.
-            aktuall = False
-            B2_L2.Value = Fu3D.LängeBerechnen(2, B2_D1.Value, B2_L1.Value, B2_L2.Value, Fu3D.WertAusListeLesen(B2_W1))
-            aktuall = True
+            ' Stores the angle and the recomputed L2, as B3 and B4 do; a value the control rejects
+            ' turns the field red instead of throwing.
+            B2_EingabePrüpfen("W1")
         End If
     End Sub
 
