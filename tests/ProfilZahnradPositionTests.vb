@@ -139,6 +139,22 @@ Public Class ProfilZahnradPositionTests
     End Sub
 
     <Fact>
+    Public Sub V_PO_alle_3D_Positionen_lassen_die_des_anderen_Ansichtsfensters_stehen()
+        MutternImLayout(1)
+        CObj(BCadObj.ActiveDocument.PaperSpace).AddPViewport(New Double() {300, 100, 0}, 100, 80).Layer = "Drafting Viewports"
+        Reg.Schreiben("V_PO", "Wahl", 3)
+        Dim P = Starten(Of Pos)("V_PO")
+        BricscadStandIn.Sitzung.Antwort("E:0@150,100")
+        P.mnuTsOK0.PerformClick()
+        BricscadStandIn.Sitzung.Antwort("E:1@300,100")
+        P.mnuTsOK0.PerformClick()
+
+        ' Jedes Ansichtsfenster behält seine Nummer.
+        Assert.Equal(2, Papierbereich().Count(Function(z) z.Contains("AcDbMLeader")))
+        Assert.Empty(Meldungen)
+    End Sub
+
+    <Fact>
     Public Sub V_AN_Schnitt_bekommt_ein_Ansichtsfenster_im_gewählten_Maßstab()
         MutternImLayout(1)
         Reg.Schreiben("V_AN", "SchnittWahl", 1)

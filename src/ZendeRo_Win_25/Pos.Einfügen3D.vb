@@ -162,9 +162,10 @@ Partial Public Class Pos
                             Dim pt1 As String
                             Dim pt2 As String
                             CAD.Prompt("Vorhandene 3D-Positionen werden gelöscht...", False, False)
-                            ' This erases every multileader on the balloon layer (layer 6 of the PN page,
-                            ' where the balloons are made) in the whole drawing, not only in this viewport.
-                            Dim cmds As String = "(setq as(ssadd))(setq as(ssget""X""'((-4 . ""<and"")(0 . ""MULTILEADER"")(8 . """ & Layer.RegLesen(6, Layer.SeitenNamenVorgabeSuchen("PN")).AKNamen & """)(-4 . ""AND>""))))" &
+                            ' This erases the multileaders on the balloon layer (layer 6 of the PN page,
+                            ' where the balloons are made) that point into this viewport (a crossing window
+                            ' over its frame), so the balloons of the other viewports stay.
+                            Dim cmds As String = "(setq as(ssadd))(setq as(ssget""_C"" " & Fu.LispListErstellen(teil(0).center(0) - (teil(0).width / 2), teil(0).center(1) - (teil(0).Height / 2), 0, False) & " " & Fu.LispListErstellen(teil(0).center(0) + (teil(0).width / 2), teil(0).center(1) + (teil(0).Height / 2), 0, False) & " '((-4 . ""<and"")(0 . ""MULTILEADER"")(8 . """ & Layer.RegLesen(6, Layer.SeitenNamenVorgabeSuchen("PN")).AKNamen & """)(-4 . ""AND>""))))" &
                                                 "(if( < 0 (sslength as))(command""_ERASE""as""""))"
                             CAD.CommandSend(cmds, True, False)
                             CAD.CommandSend("(setvar""OSMODE""0)(setvar""SNAPTYPE""0)(setvar""3DOSMODE""0)(setvar""SNAPMODE""1)(setvar""DYNMODE""0)", True, False)
