@@ -58,6 +58,23 @@ Public Class NormteileTests
     End Sub
 
     <Fact>
+    Public Sub M_SC_3D_Scheibe_im_Papierbereich_räumt_die_Statuszeile_wieder_ab()
+        Definitionen.Programm.ProgArtWahl = 2
+        Dim F = Starten(Of Scheiben)("M_SC")
+        Wählen(F.L, "ISO7089_4", F.L1, "M 10")
+        CreateObject(BcadSchlüsselNamen).ActiveDocument.ActiveSpace = 0
+        ' Der Hinweis, dass im Papierbereich kein Körper entsteht, wird bestätigt.
+        Dim Uhr As New System.Windows.Forms.Timer With {.Interval = 100}
+        AddHandler Uhr.Tick, Sub() Application.OpenForms.Cast(Of Form).Where(Function(o) o.GetType.Name = "MessageBoxForm").ToList.ForEach(Sub(o) o.Close())
+        Uhr.Start()
+        F.mnuTsOK0.PerformClick()
+        Uhr.Dispose()
+
+        Assert.Empty(Modellbereich())
+        Assert.Equal("", BCadObj.ActiveDocument.GetVariable("MODEMACRO"))
+    End Sub
+
+    <Fact>
     Public Sub M_SSI_Federring_DIN7980_als_2D_Block()
         Dim F = Starten(Of Sicherungen)("M_SSI")
         Wählen(F.L, "DIN7980_1", F.L1, "M10")

@@ -330,6 +330,7 @@ Partial Friend Class Gewinde
                 ' Solids are not built in paper space. The saved parameters and UCS are restored
                 ' before returning.
                 If CAD.ImPapierbereich = True Then
+                    CAD.StatusAnzeige("")
                     CAD.AltParameterSetzen()
                     CAD.BksSetzen()
                     CAD.ZurückEnde()
@@ -729,6 +730,7 @@ Partial Friend Class Gewinde
                 Grad = 0
 
                 If CAD.ImPapierbereich = True Then
+                    CAD.StatusAnzeige("")
                     CAD.AltParameterSetzen()
                     CAD.BksSetzen()
                     CAD.ZurückEnde()

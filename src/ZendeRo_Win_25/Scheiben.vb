@@ -1050,6 +1050,7 @@ Public Class Scheiben
                             ' parameters and the Bks itself and shows the window again before it
                             ' leaves.
                             If CAD.ImPapierbereich() = True Then
+                                CAD.StatusAnzeige("", False, True)
                                 CAD.AltParameterSetzen()
                                 CAD.BksSetzen()
                                 CAD.ZurückEnde()
@@ -1105,6 +1106,7 @@ Public Class Scheiben
                             Dim r As Double = EndmesserSkecke / 2
                             Winkel = 0
                             If CAD.ImPapierbereich() = True Then
+                                CAD.StatusAnzeige("", False, True)
                                 CAD.AltParameterSetzen()
                                 CAD.BksSetzen()
                                 CAD.ZurückEnde()
@@ -1157,6 +1159,7 @@ Public Class Scheiben
                             Dim r As Double = EndmesserSkecke / 2
                             Winkel = 0
                             If CAD.ImPapierbereich() = True Then
+                                CAD.StatusAnzeige("", False, True)
                                 CAD.AltParameterSetzen()
                                 CAD.BksSetzen()
                                 CAD.ZurückEnde()

@@ -872,6 +872,7 @@ Partial Public Class Sicherungen
                 If CAD.ImPapierbereich() = True Then
                     CAD.AltParameterSetzen()
                     CAD.BksSetzen()
+                    CAD.StatusAnzeige("", False, True)
                     CAD.ZurückEnde()
                     Fenster.EinAus(Me, True, True)
                     Exit Sub
@@ -923,6 +924,7 @@ Partial Public Class Sicherungen
                 If CAD.ImPapierbereich() = True Then
                     CAD.AltParameterSetzen()
                     CAD.BksSetzen()
+                    CAD.StatusAnzeige("", False, True)
                     CAD.ZurückEnde()
                     Fenster.EinAus(Me, True, True)
                     Exit Sub
@@ -985,6 +987,7 @@ Partial Public Class Sicherungen
                 If CAD.ImPapierbereich() = True Then
                     CAD.AltParameterSetzen()
                     CAD.BksSetzen()
+                    CAD.StatusAnzeige("", False, True)
                     CAD.ZurückEnde()
                     Fenster.EinAus(Me, True, True)
                     Exit Sub
@@ -1039,6 +1042,7 @@ Partial Public Class Sicherungen
                 If CAD.ImPapierbereich() = True Then
                     CAD.AltParameterSetzen()
                     CAD.BksSetzen()
+                    CAD.StatusAnzeige("", False, True)
                     CAD.ZurückEnde()
                     Fenster.EinAus(Me, True, True)
                     Exit Sub
