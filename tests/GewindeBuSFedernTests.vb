@@ -174,6 +174,23 @@ Public Class GewindeBuSFedernTests
     End Sub
 
     <Fact>
+    Public Sub M_FE_Volumenkörper_im_Papierbereich_schließt_Rückgängig_und_Statuszeile()
+        Reg.Schreiben("M_FE", "WahlA", 3)
+        Dim F = Starten(Of Federn)("M_FE")
+        CreateObject(BcadSchlüsselNamen).ActiveDocument.ActiveSpace = 0
+        ' Der Hinweis, dass im Papierbereich kein Körper entsteht, wird bestätigt.
+        Dim Uhr As New System.Windows.Forms.Timer With {.Interval = 100}
+        AddHandler Uhr.Tick, Sub() Application.OpenForms.Cast(Of Form).Where(Function(o) o.GetType.Name = "MessageBoxForm").ToList.ForEach(Sub(o) o.Close())
+        Uhr.Start()
+        F.mnuTsOK0.PerformClick()
+        Uhr.Dispose()
+
+        Dim Protokoll = BricscadStandIn.Sitzung.Befehlsprotokoll
+        Assert.Equal(Protokoll.Where(Function(z) z = "StartUndoMark").Count, Protokoll.Where(Function(z) z = "EndUndoMark").Count)
+        Assert.Equal("", BCadObj.ActiveDocument.GetVariable("MODEMACRO"))
+    End Sub
+
+    <Fact>
     Public Sub Federliste_Zug_Filter_mit_und_ohne_ganze_Felder()
         Reg.Schreiben("M_FE", "WahlA", 2)
         Reg.Schreiben("M_FE", "FilterEin", True)

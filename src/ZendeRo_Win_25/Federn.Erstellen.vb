@@ -264,10 +264,12 @@ Partial Class Federn
                         If CAD.ImPapierbereich() Then
                             CAD.AltParameterSetzen()
                             CAD.BksSetzen()
+                            CAD.StatusAnzeige("", False, True)
+                            CAD.ZurückEnde()
                             Fenster.EinAus(Me, True, True)
                             ' Nothing has been drawn yet at this point, so leaving here adds no
-                            ' entities and no block. Parameters, UCS and the form are restored as
-                            ' at the normal end.
+                            ' entities and no block. Parameters, UCS, status line, undo mark and the
+                            ' form are restored as at the normal end.
                             Exit Sub
                         End If
 
@@ -341,6 +343,8 @@ Partial Class Federn
                         If CAD.ImPapierbereich() Then
                             CAD.AltParameterSetzen()
                             CAD.BksSetzen()
+                            CAD.StatusAnzeige("", False, True)
+                            CAD.ZurückEnde()
                             Fenster.EinAus(Me, True, True)
                             Exit Sub
                         End If
