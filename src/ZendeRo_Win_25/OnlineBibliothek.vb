@@ -560,6 +560,9 @@ Public Class OnlineBibliothek
                             ' Buld is the name after the last "/".
                             Dim Buld = Nod.Tag.ToString.Substring(InStrRev(Nod.Tag, "/"))
                             DownloadFile(Nod.Tag & ".wmf", Pfad & Buld & ".wmf")
+                            ' The .dwg is fetched before the preview steps, so an exception in
+                            ' them does not skip it.
+                            DownloadFile(Nod.Tag & ".dwg", Pfad & Buld & ".dwg")
                             Select Case ProgrammWahl
                                 Case "BS"
                                     ' For BS the text file was fetched into the same folder by the
@@ -586,10 +589,8 @@ Public Class OnlineBibliothek
                             Using FromStream = New FileStream(Pfad & Buld & ".wmf", FileMode.Open, FileAccess.Read)
                                 InfoBild.Image = Drawing.Image.FromStream(FromStream)
                             End Using
-                            ' The .dwg is fetched last, so any exception in the preview steps
-                            ' above skips it.
-                            DownloadFile(Nod.Tag & ".dwg", Pfad & Buld & ".dwg")
                         Catch ex As Exception
+                            MsgBox(Nod.Tag & vbCrLf & ex.Message, MsgBoxStyle.Exclamation, Text)
                         End Try
 
                         Nod = Liste(Nod, False)
